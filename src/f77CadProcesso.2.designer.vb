@@ -1,0 +1,54 @@
+Partial Class f77CadProcesso
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents picTitulo As VBLibrary.VB6PictureBox
+    Public WithEvents lblTitulo As VBLibrary.VB6Label
+    Public WithEvents lblSubtitulo As VBLibrary.VB6Label
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents FrameFiltro As VBLibrary.VB6FrameNoBorder
+    Public WithEvents cmdRestaura As VBLibrary.VB6CommandButton
+    Public WithEvents Frame9 As VBLibrary.VB6Frame
+    Public WithEvents txeProcesso As VBLibrary.VB6TextBox
+    Public WithEvents cmdBuscaProcesso As VBLibrary.VB6CommandButton
+    Public WithEvents Label19 As VBLibrary.VB6Label
+    Public WithEvents Frame8 As VBLibrary.VB6Frame
+    Public WithEvents cmdBuscaCPF As VBLibrary.VB6CommandButton
+    Public WithEvents txeArgumentoCPF As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label18 As VBLibrary.VB6Label
+    Public WithEvents frBuscaAlfa As VBLibrary.VB6Frame
+    Public WithEvents optArgum_001 As VBLibrary.VB6OptionButton
+    Public WithEvents optArgum_000 As VBLibrary.VB6OptionButton
+    Public WithEvents txArgumento As VBLibrary.VB6TextBox
+    Public WithEvents cmdBuscaNome As VBLibrary.VB6CommandButton
+    Public WithEvents Label17 As VBLibrary.VB6Label
+    Public WithEvents cmdFiltro As VBLibrary.VB6CommandButton
+    Public WithEvents Frame2 As VBLibrary.VB6Frame
+    Public WithEvents opOrdemExib_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opOrdemExib_000 As VBLibrary.VB6OptionButton
+    Public WithEvents Frame1 As VBLibrary.VB6Frame
+    Public WithEvents opSitProc_002 As VBLibrary.VB6OptionButton
+    Public WithEvents opSitProc_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opSitProc_000 As VBLibrary.VB6OptionButton
+    Public WithEvents grGrid As VBLibrary.VB6MSFlexGrid
+    Public WithEvents SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents txNumero As VBLibrary.VB6MaskEdBox
+    Public WithEvents cmdemails As VBLibrary.VB6CommandButton
+    Public WithEvents chkCnjTst_001 As VBLibrary.VB6CheckBox
+    Public WithEvents chkCnjTst_000 As VBLibrary.VB6CheckBox
+    Public WithEvents cmdAdvReclam As VBLibrary.VB6CommandButton
+    Public WithEvents cmdMotivoRel As VBLibrary.VB6CommandButton
+    Public WithEvents cmdAdvDefesa As VBLibrary.VB6CommandButton
+    Public WithEvents Frame7 As VBLibrary.VB6Frame
+    Public WithEvents cmdPlist_003 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlist_002 As VBLibrary.VB6CommandButton
+    Public WithEvents txRegiao As VBLibrary.VB6TextBox
+    Public WithEvents txComarca As VBLibrary.VB6TextBox
+    Public WithEvents txReclamante As VBLibrary.VB6TextBox
+    Public WithEvents txEmpresa As VBLibrary.VB6TextBox
+    Public WithEvents txFilial As VBLibrary.VB6TextBox
+    Public WithEvents txtCodOutorgante As VBLibrary.VB6TextBox
+    Public WithEvents cmdOutorgante As VBLibrary.VB6CommandButton
+End Class
