@@ -17,7 +17,7 @@ dotnet build PrcJud.sln -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 out=$(mktemp)
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/PrcJud.Tests/bin/Debug/net48/PrcJud.Tests.dll -parallel none -noshadow 2>&1 | tee "$out"
+LANG=pt_BR.UTF-8 MONO_IOMAP=all xvfb-run -a mono "$runner" tests/PrcJud.Tests/bin/Debug/net48/PrcJud.Tests.dll -parallel none -noshadow 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
 set -e
 total=$(grep -oE 'Total: [0-9]+' "$out" | tail -1 | grep -oE '[0-9]+' || echo 0)
