@@ -83,6 +83,70 @@ Friend Class F77CadAdvRec
         Me.Show(0, Nothing)
     End Sub
 
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button)
+        On Error GoTo L1
+        Select Case Button.Key
+            Case "SAI"
+                Unload6(Me)
+                Exit Sub
+            Case "SELECT"
+                RaiseEvent Selecao(oADVR)
+                Unload6(Me)
+                Exit Sub
+            Case "EDITA"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                fInclusao = False
+                CRTBAR1.CR_SetBarra("2112100")
+            Case "INCLUI"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                sLimpaTela()
+                fInclusao = True
+                txcodAdvReclam.Enabled = True
+                cmdAdvDef.Enabled = True
+                CRTBAR1.CR_SetBarra("2222100")
+                cmdAdvDef.SetFocus()
+            Case "EXCLUI"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivDelete, 0) Then Exit Sub
+                If oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    Exit Select
+                End If
+                oADVR.Processo = mNumero
+                oADVR.codAdvReclam = txcodAdvReclam.Text
+                oCadADVR.Exclui(oADVR)
+                oAudit.CR_Registra("Cad. Processos/Exclui/Adv. Reclamante/Processo: " & mNumero & " Advogado: " & txcodAdvReclam.Text)
+                sCarregaAdvReclamante(mNumero)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Case "SALVA"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                If Not VB6Methods.IsNumeric6(txcodAdvReclam.Text) Then
+                    oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
+                    Exit Sub
+                End If
+                Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
+                With oADVR
+                    .Processo = mNumero
+                    .codAdvReclam = txcodAdvReclam.Text
+                    .Preponderante = chkPreponderante.Value
+                End With
+                If fInclusao Then oCadADVR.Inclui(oADVR) Else oCadADVR.Edita(oADVR)
+                oAudit.CR_Registra("Cad. Processos/" & If(fInclusao, "Inclui", "Edita") & "/Adv. Reclamante/Processo: " & mNumero & " Advogado: " & txcodAdvReclam.Text)
+                sCarregaAdvReclamante(mNumero)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Case "CANCELA"
+                CRTBAR1.CR_SetBarra("1222220")
+                fInclusao = False
+                sLimpaTela()
+                sCarregaGrade()
+        End Select
+L0:
+        Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+L1:
+        J_sExibeMsg(Err, "Operação")
+        Resume L0
+    End Sub
+
     Private Sub chkPreponderante_Click() Handles chkPreponderante.Click
         If fLoading Then Exit Sub
         CRTBAR1.CR_SetBarra("2221100")

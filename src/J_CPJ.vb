@@ -163,7 +163,7 @@ L_ERRO:
         P_Rec(2).CodRecurso = "ESCRIT"
         P_Rec(3).CodRecurso = "ENDER"
         P_Rec(4).CodRecurso = "JUIZES"
-        P_Rec(5).CodRecurso = "MOTEND"
+        P_Rec(5).CodRecurso = "MOTAUD"
         P_Rec(6).CodRecurso = "MOTDEP"
         P_Rec(7).CodRecurso = "TPFASE"
         P_Rec(8).CodRecurso = "PROCESSO"
@@ -209,7 +209,7 @@ L_ERRO:
                             P_Rec(3).Privilegio = .PrivilegioIndividual
                         Case "JUIZES"
                             P_Rec(4).Privilegio = .PrivilegioIndividual
-                        Case "MOTJUD"
+                        Case "MOTAUD"
                             P_Rec(5).Privilegio = .PrivilegioIndividual
                         Case "MOTDEP"
                             P_Rec(6).Privilegio = .PrivilegioIndividual
@@ -361,8 +361,9 @@ L_ERRO:
                 ' therefore has no effect on entries after this one.
                 Case "PROCESSO"
                     P_Priv.Processo = P_Rec(nFunc).Privilegio
+                    I_sPrivilegiosCustom = P_Priv.Processo
                     If Not CR_f76ChecaUsrPriv(P_Priv.Processo, CRSegMgr80.crEnumPrivilegios.crExecutar, 1) Then
-                        FMDI.mnuProcesso.Enabled = False
+                        FMDI.mnuProcessos.Enabled = False
                         CType(FMDI, VBLibrary.VB6Form).Controls6("Toolbar").Buttons("PROCESSO").Enabled = False
                         nBloqueio = 1
                     Else
@@ -439,7 +440,7 @@ L_ERRO:
                     If nBloqueio = 0 Then
                         P_Priv.RelatEsp = P_Rec(nFunc).Privilegio
                         If Not CR_f76ChecaUsrPriv(P_Priv.RelatEsp, CRSegMgr80.crEnumPrivilegios.crImprimir, 1) Then
-                            FMDI.mnuRelOpc(8).Enabled = False
+                            FMDI.mnuRelOpc(9).Enabled = False
                         End If
                     End If
 

@@ -478,7 +478,7 @@ SaiErro:
             Case 7 'relatório de depósitos judiciais
                 f77ProcDepJud.Show()
             Case 9 'relatórios especiais
-                f77DlgRelatEspecial.Show()
+                f77Relatorios.Show()
         End Select
 
 

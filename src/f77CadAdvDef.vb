@@ -106,6 +106,70 @@ Friend Class f77CadAdvDef
         Me.Show(0, Nothing)
     End Sub
 
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button)
+        On Error GoTo Trata_Erro
+        Select Case Button.Key
+            Case "SAI"
+                VBLibrary.VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "SELECT"
+                RaiseEvent Selecao(oADVD)
+                VBLibrary.VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "EDITA"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                fInclusao = False
+                CRTBAR1.CR_SetBarra("2112100")
+            Case "INCLUI"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                sLimpaTela()
+                fInclusao = True
+                txcodAdvDefesa.Enabled = True
+                cmdAdvDef.Enabled = True
+                CRTBAR1.CR_SetBarra("2222100")
+                cmdAdvDef.SetFocus()
+            Case "EXCLUI"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivDelete, 0) Then Exit Sub
+                If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    Exit Select
+                End If
+                oADVD.Processo = mNumero
+                oADVD.codAdvDefesa = txcodAdvDefesa.Text
+                oCadADVD.Exclui(oADVD)
+                oAudit.CR_Registra("Cad. Processos/Exclui/Adv. Defesa/Processo: " & mNumero & " Advogado: " & txcodAdvDefesa.Text)
+                sCarregaAdvDefesa(mNumero)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Case "SALVA"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                If Not VBLibrary.VB6Methods.IsNumeric6(txcodAdvDefesa.Text) Then
+                    CR77Lib.oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
+                    Exit Sub
+                End If
+                Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+                With oADVD
+                    .Processo = mNumero
+                    .codAdvDefesa = txcodAdvDefesa.Text
+                    .Preponderante = chkPreponderante.Value
+                End With
+                If fInclusao Then oCadADVD.Inclui(oADVD) Else oCadADVD.Edita(oADVD)
+                oAudit.CR_Registra("Cad. Processos/" & If(fInclusao, "Inclui", "Edita") & "/Adv. Defesa/Processo: " & mNumero & " Advogado: " & txcodAdvDefesa.Text)
+                sCarregaAdvDefesa(mNumero)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Case "CANCELA"
+                CRTBAR1.CR_SetBarra("1222220")
+                fInclusao = False
+                sLimpaTela()
+                sCarregaGrade()
+        End Select
+Sair:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+        J_CPJ.J_sExibeMsg(Err, "Operação")
+        Resume Sair
+    End Sub
+
     Private Sub chkPreponderante_Click() Handles chkPreponderante.Click
 
         If fLoading = False Then

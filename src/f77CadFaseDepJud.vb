@@ -104,6 +104,100 @@ Partial Friend Class f77CadFaseDepJud
 
     End Sub
 
+    Private Sub CRTBAR1_Clicado(ByVal button As VBLibrary.VB6Button)
+        On Error GoTo L1
+        Select Case button.Key
+            Case "SAI"
+                VBLibrary.VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "SELECT"
+                RaiseEvent Selecao(oFDJ)
+                VBLibrary.VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "EDITA"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                fInclusao = False
+                SSTab1.Tab = 1
+                SSTab1.TabCaption(1) = "Edição"
+                SSTab1.TabEnabled(1) = True
+                CRTBAR1.CR_SetBarra("2112100")
+            Case "INCLUI"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                Call sLimpaTela()
+                fInclusao = True
+                CRTBAR1.CR_SetBarra("2222100")
+                SSTab1.Enabled = True
+                SSTab1.Tab = 1
+                SSTab1.TabEnabled(1) = True
+                SSTab1.TabCaption(1) = "Inclusão"
+                txDataDeposito.Enabled = True
+                cmdMotAud.Enabled = True
+                txDataDeposito.SetFocus()
+            Case "EXCLUI"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivDelete, 0) Then Exit Sub
+                If oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.Voltar)
+                    Exit Select
+                End If
+                With oFDJ
+                    .Processo = TxProcesso.Text
+                    .CodFase = txCodFase.Text
+                    .DataFase = txDataFase.FormattedText
+                    .DataDeposito = txDataDeposito.FormattedText
+                    .CodMotivo = Val(txCodMotivo.Text)
+                End With
+                oCadFDJ.Exclui(oFDJ)
+                oAudit.CR_Registra("Proc/Fase/DepJud/Exclui/Processo: " & mNumero & "/" & txCodFase.Text & "/" & txDataDeposito.FormattedText)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.Voltar)
+            Case "SALVA"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                If Not VBLibrary.VB6Methods.IsDate6(txDataDeposito.FormattedText) Then
+                    Call oErr.CR_ExibeErros(22, "", 16, "Crítica", 1)
+                    Exit Sub
+                End If
+                If Val(txCodMotivo.Text) = 0 Then
+                    VBLibrary.VB6Methods.MsgBox6("Falta Motivo do Depósito!", MsgBoxStyle.Critical, "Crítica")
+                    Exit Sub
+                End If
+                If Trim(txValor.Text) = "" Then txValor.Text = "0"
+                If Not VBLibrary.VB6Methods.IsNumeric6(txValor.Text) Then
+                    Call oErr.CR_ExibeErros(24, "", 16, "Crítica", 1)
+                    txValor.SetFocus()
+                    Exit Sub
+                End If
+                MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+                With oFDJ
+                    .Processo = TxProcesso.Text
+                    .CodFase = txCodFase.Text
+                    .DataFase = txDataFase.FormattedText
+                    .DataDeposito = txDataDeposito.FormattedText
+                    .Valor = CDbl(txValor.Text)
+                    .CodMotivo = Val(txCodMotivo.Text)
+                    .Pago = If(chkPago.Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked, 1, 0)
+                End With
+                If fInclusao Then
+                    oCadFDJ.Inclui(oFDJ)
+                Else
+                    oCadFDJ.Edita(oFDJ)
+                End If
+                oAudit.CR_Registra("Proc/Fase/DepJud/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & mNumero & "/" & txCodFase.Text & "/" & txDataDeposito.FormattedText)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.Voltar)
+            Case "CANCELA"
+                CRTBAR1.CR_SetBarra("1222200")
+                SSTab1.Tab = 0
+                SSTab1.TabCaption(1) = "..."
+                SSTab1.TabEnabled(1) = False
+                fInclusao = False
+                Call sCarregaGrade()
+        End Select
+L0:
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+L1:
+        Call J_sExibeMsg(Err, "Operação")
+        Resume L0
+    End Sub
+
     Private Sub chkPago_Click() Handles chkPago.Click
 
         If fLoading Then Exit Sub

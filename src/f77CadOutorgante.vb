@@ -210,7 +210,7 @@ Sai_CRTBAR1_Click:
 
 Erro_CRTBAR1_Click:
 
-    CR_s77ExibeMsg(Err, "Operação")
+    J_sExibeMsg(Err, "Operação")
     Resume Sai_CRTBAR1_Click
 
   End Sub
@@ -227,7 +227,7 @@ Erro_CRTBAR1_Click:
 
     Me.Icon = FMDI.Icon
 
-    CR_s77SetLeftPos(Me, 0)
+    J_SetLeftPos(Me, 0)
 
     CR_s77SetRPreviewDim(Report1, lblTitulo.Caption)
 
@@ -246,7 +246,7 @@ Erro_CRTBAR1_Click:
     ' Unload always completes even if saving the position fails.
     On Error Resume Next
 
-    CR_s77SetLeftPos(Me, 1)
+    J_SetLeftPos(Me, 1)
     o77CadOutorgante = Nothing
     o77Outorgante = Nothing
 
@@ -508,7 +508,7 @@ Sai_Sub:
 
 Erro_Sub:
 
-    CR_s77ExibeMsg(Err, "Carga da Tela")
+    J_sExibeMsg(Err, "Carga da Tela")
     Resume Sai_Sub
 
   End Sub
@@ -557,7 +557,7 @@ Sai_Sub:
 
 Erro_Sub:
 
-    CR_s77ExibeMsg(Err, "Busca Dados")
+    J_sExibeMsg(Err, "Busca Dados")
     Resume Sai_Sub
 
   End Sub
@@ -598,7 +598,7 @@ Sai_Sub:
 
 Erro_Sub:
 
-    CR_s77ExibeMsg(Err, "Limpeza da Tela")
+    J_sExibeMsg(Err, "Limpeza da Tela")
     Resume Sai_Sub
 
   End Sub

@@ -442,7 +442,7 @@ erro_CRTBAR1_Clicado:
 
         ' Errors in any button are shown and then end at the exit label. Nothing is rethrown to
         ' the caller.
-        CR_s77ExibeMsg(Err(), "Operação")
+        J_sExibeMsg(Err(), "Operação")
 
         Resume Sai_CRTBAR1_Clicado
 
@@ -528,7 +528,7 @@ Sai_sCarregaObjeto:
 
 erro_sCarregaObjeto:
 
-        CR_s77ExibeMsg(Err(), "Busca Dados")
+        J_sExibeMsg(Err(), "Busca Dados")
 
         Resume Sai_sCarregaObjeto
 
@@ -663,7 +663,7 @@ Sai_sCarregaGrade:
 
 erro_sCarregaGrade:
 
-        CR_s77ExibeMsg(Err(), "Carga da Tela")
+        J_sExibeMsg(Err(), "Carga da Tela")
 
         Resume Sai_sCarregaGrade
 
@@ -725,7 +725,7 @@ Sai_sLimpaTela:
 
 erro_sLimpaTela:
 
-        CR_s77ExibeMsg(Err(), "Limpeza da Tela")
+        J_sExibeMsg(Err(), "Limpeza da Tela")
 
         Resume Sai_sLimpaTela
 
@@ -754,7 +754,7 @@ erro_sLimpaTela:
 
         Me.Icon = FMDI.Icon
 
-        CR_s77SetLeftPos(Me, 0)
+        J_SetLeftPos(Me, 0)
 
         CR_s77SetRPreviewDim(Report1, lblTitulo.Caption)
 
@@ -806,7 +806,7 @@ erro_sLimpaTela:
         ' Errors are ignored, so unloading always completes.
         On Error Resume Next
 
-        CR_s77SetLeftPos(Me, 1)
+        J_SetLeftPos(Me, 1)
 
         oCRCadPes80 = Nothing
 

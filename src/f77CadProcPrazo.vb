@@ -177,8 +177,8 @@ Friend Class f77CadProcPrazo
                     .CodigoPrazo = txCodigoPrazo.Text
                     .DataPublicacao = txDataPublicacao.FormattedText
                     ' An empty due date is stored as "" rather than the mask's placeholder text.
-                    .DataVencimento = If(Trim(oModObj.GetTextBoxValue(txDataVencimento)) <> "", txDataVencimento.FormattedText, "")
-                    .DataProtocolo = If(Trim(oModObj.GetTextBoxValue(txDataProtocolo)) <> "", txDataProtocolo.FormattedText, "")
+                    .DataVencimento = If(Trim(CRLib80.CRBiblioteca.GetTextBoxValue(txDataVencimento)) <> "", txDataVencimento.FormattedText, "")
+                    .DataProtocolo = If(Trim(CRLib80.CRBiblioteca.GetTextBoxValue(txDataProtocolo)) <> "", txDataProtocolo.FormattedText, "")
                 End With
                 If fInclusao Then
                     oCadPPr.Inclui(oPPr)
@@ -204,7 +204,7 @@ Erro_Clicado_Resume:
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Erro_Clicado:
-        CR_s77ExibeMsg(Err, "Operação")
+        J_sExibeMsg(Err, "Operação")
         Resume Erro_Clicado_Resume
     End Sub
     Private Sub sCarregaObjeto()
@@ -234,7 +234,7 @@ Err_sCarregaObjeto_Resume:
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Err_sCarregaObjeto:
-        CR_s77ExibeMsg(Err, "Busca Dados")
+        J_sExibeMsg(Err, "Busca Dados")
         Resume Err_sCarregaObjeto_Resume
     End Sub
     Private Sub sCarregaGrade()
@@ -294,7 +294,7 @@ Err_sCarregaGrade_Resume:
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Err_sCarregaGrade:
-        CR_s77ExibeMsg(Err, "Carga da Tela")
+        J_sExibeMsg(Err, "Carga da Tela")
         Resume Err_sCarregaGrade_Resume
     End Sub
     Private Sub sLimpaTela()
@@ -311,7 +311,7 @@ Err_sLimpaTela_Resume:
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Err_sLimpaTela:
-        CR_s77ExibeMsg(Err, "Limpeza da Tela")
+        J_sExibeMsg(Err, "Limpeza da Tela")
         Resume Err_sLimpaTela_Resume
     End Sub
     Private Sub Form_Load() Handles MyBase.Load
@@ -420,7 +420,7 @@ Err_sLimpaTela:
         If Not fLoading Then CRTBAR1.CR_SetBarra("2221100")
     End Sub
     Private Sub txDataPublicacao_KeyUp(ByRef KeyCode As Short, ByRef Shift As Short) Handles txDataPublicacao.KeyUp
-        If oLib.CR_fIsDate(txDataPublicacao.FormattedText) And oModObj.GetTextBoxValue(txDataPublicacao).Length = 8 And Trim(txCodigoPrazo.Text) <> "" Then
+        If oLib.CR_fIsDate(txDataPublicacao.FormattedText) And CRLib80.CRBiblioteca.GetTextBoxValue(txDataPublicacao).Length = 8 And Trim(txCodigoPrazo.Text) <> "" Then
             ' This runs on every key release, so the due date follows the publication date as it
             ' is typed. It is cleared until all eight digits form a valid date and a deadline code
             ' is chosen.

@@ -139,6 +139,114 @@ Friend Class f77CadReclamante
         Me.Show()
     End Sub
 
+    Private Sub CRTBAR1_Clicado(ByVal Button As VB6Button)
+        On Error GoTo Trata_Erro
+        Dim sCodEmpresa As String
+        Dim oRecmte As o77RecmteColab
+        Select Case Button.Key
+            Case "SAI"
+                VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "SELECT"
+                RaiseEvent Selecao(oREC)
+                VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "EDITA"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                fInclusao = False
+                SSTab1.Tab = 1
+                SSTab1.TabCaption(1) = "Edição"
+                SSTab1.TabEnabled(1) = True
+                CRTBAR1.CR_SetBarra("2112100")
+            Case "INCLUI"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                sLimpaTela()
+                fInclusao = True
+                frIdColab.Enabled = True
+                CRMATR1.CR_iBloqueado = False
+                CRTBAR1.CR_SetBarra("2222100")
+                SSTab1.Enabled = True
+                SSTab1.Tab = 1
+                SSTab1.TabEnabled(1) = True
+                SSTab1.TabCaption(1) = "Inclusão"
+            Case "EXCLUI"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivDelete, 0) Then Exit Sub
+                If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    Exit Select
+                End If
+                oREC.Processo = mNumero
+                oREC.Identificacao = txIdentificacao.Text
+                oCadREC.Exclui(oREC)
+                oAudit.CR_Registra("Cad. Processos/Exclui/Reclamante/Processo: " & mNumero & " Identificação: " & txIdentificacao.Text)
+                sCarregaReclamante(mNumero)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Case "SALVA"
+                If Not CR_f76ChecaUsrPriv(J_CPJ.I_sPrivilegiosCustom, CRSegMgr80.crEnumPrivilegios.crPrivUpdate, 0) Then Exit Sub
+                ' Colaborador precisa da pessoa escolhida no seletor; terceiro, da identificação proposta.
+                If Trim(txIdentificacao.Text) = "" Or (chkColab.Value = 1 And lCodPessoa <= 0) Then
+                    VB6Methods.MsgBox6("Falta identificação do reclamante!", vbCritical, "Crítica")
+                    Exit Sub
+                End If
+                If Trim(txNomeReclamante.Text) = "" Then
+                    VB6Methods.MsgBox6("Falta nome do reclamante!", vbCritical, "Crítica")
+                    txNomeReclamante.SetFocus()
+                    Exit Sub
+                End If
+                Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+                sCodEmpresa = HSIS.CodEmpresa
+                If chkColab.Value = 1 Then
+                    oRecmte = oCadREC.BuscaRecmte(lCodPessoa)
+                    If Not oRecmte Is Nothing Then sCodEmpresa = oRecmte.CodEmpresa
+                Else
+                    lCodPessoa = 0
+                    lNroMatricula = txIdentificacao.Text
+                End If
+                With oREC
+                    .Processo = mNumero
+                    .Identificacao = txIdentificacao.Text
+                    .NomeReclamante = txNomeReclamante.Text
+                    .TipoIdentificacao = chkColab.Value
+                    .CodPessoa = lCodPessoa
+                    .CodEmpresa = sCodEmpresa
+                    .NroFilial = Val(txNroFilial.Text)
+                    .CodLotacao = txCodLotacao.Text
+                    .Preponderante = chkPreponderante.Value
+                    .CodAgrupamento = sCodAgrupMatr
+                    .CodTipoPessoa = sTipoPessoa
+                    .Matricula = Val(lNroMatricula)
+                    .CPF = txCPF.Text
+                    .RG = txRG.Text
+                    .RazaoSocial = txtRazaoSocial.Text
+                    .CNPJ = mskCnpj.Text
+                    .EndRua = txtEndRua.Text
+                    .EndNumero = txtEndNumero.Text
+                    .EndComplem = txtEndComplem.Text
+                    .EndBairro = txtEndBairro.Text
+                    .EndCidade = txtEndCidade.Text
+                    .EndEstado = txtEndEstado.Text
+                    .EndCEP = mskEndCEP.Text
+                End With
+                If fInclusao Then oCadREC.Inclui(oREC) Else oCadREC.Edita(oREC)
+                oAudit.CR_Registra("Cad. Processos/" & If(fInclusao, "Inclui", "Edita") & "/Reclamante/Processo: " & mNumero & " Identificação: " & txIdentificacao.Text)
+                sCarregaReclamante(mNumero)
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Case "CANCELA"
+                CRTBAR1.CR_SetBarra("1222220")
+                SSTab1.Tab = 0
+                SSTab1.TabCaption(1) = "..."
+                SSTab1.TabEnabled(1) = False
+                fInclusao = False
+                sCarregaGrade()
+        End Select
+Sai:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+        J_CPJ.J_sExibeMsg(Err, "Operação")
+        Resume Sai
+    End Sub
+
     ''' <summary>
     ''' Switching between employee and third party clears every field on both frames.
     ''' </summary>

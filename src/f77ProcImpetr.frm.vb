@@ -162,7 +162,7 @@ Class f77ProcImpetrImp
             oErr.CR_Msg(714, 64, "Crítica")
             Exit Sub
         End If
-        With oCmdDialog
+        With CmdDialog_old
             .DialogTitle = "Gravar Arquivo Em"
             .CancelError = True
             .Filter = "(*.txt)|*.txt"

@@ -43,11 +43,13 @@ Partial Class f77Relatorios
         Me.Label1 = New VBLibrary.VB6Label
         Me.lblAdvogado = New VBLibrary.VB6Label
         Me.Label3 = New VBLibrary.VB6Label
+        Me.PL1 = New CRPLst80.PL
         CType(Me.picTitulo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.picTitulo.SuspendLayout()
         Me.Frame3.SuspendLayout()
         Me.Frame1.SuspendLayout()
         CType(Me.CRTBAR1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PL1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'txCodAdv
@@ -288,6 +290,17 @@ Partial Class f77Relatorios
         Me.Label3.TabIndex = 14
         Me.Label3.Text = "Advogado"
         '
+        'PL1
+        '
+        Me.PL1.BackColor = System.Drawing.SystemColors.Control
+        Me.PL1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PL1.InvisibleAtRuntime = True
+        Me.PL1.KeyPreview = True
+        Me.PL1.Location = New System.Drawing.Point(400, 140)
+        Me.PL1.Name = "PL1"
+        Me.PL1.Size = New System.Drawing.Size(22, 22)
+        Me.PL1.TabIndex = 15
+        '
         'f77Relatorios
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -304,6 +317,7 @@ Partial Class f77Relatorios
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblAdvogado)
         Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.PL1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Location = New System.Drawing.Point(0, -3)
         Me.MaxButton = False
@@ -320,11 +334,13 @@ Partial Class f77Relatorios
         Me.Frame1.ResumeLayout(False)
         Me.Frame1.PerformLayout()
         CType(Me.CRTBAR1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PL1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
     Public WithEvents txCodAdv As VBLibrary.VB6TextBox
+    Public WithEvents PL1 As CRPLst80.PL
     Public WithEvents cmdPLst_001 As VBLibrary.VB6CommandButton
     Public WithEvents picTitulo As VBLibrary.VB6PictureBox
     Public WithEvents lblSubtitulo As VBLibrary.VB6Label

@@ -113,6 +113,40 @@ Err_CRTBAR1_Clicado:
 		lblAdvogado.Caption = ""
 	End Sub
 
+    Private Sub cmdPLst_Click(ByRef Index As Short)
+        ' The hourglass set here is cleared by PL1_Change or PL1_TrapError.
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+        With PL1
+            .DBClasse = HSIS.BDClasse
+            .DBConexao = HSIS.BDConexao
+            .Tipo = CRPLst80.crEnumTipoPickList.PL_Padrao
+            .Indice = Index
+            .Titulo = "Advogados"
+            .Campo1 = "cadCodAdvocacia"
+            .Campo2 = "cadNomeExtenso"
+            .Sql = "CST_GST_ADVOCACIA"
+            .SqlOrdCod = "ORDER BY cadCodAdvocacia ASC"
+            .SqlOrdAlfa = "ORDER BY cadNomeExtenso ASC"
+            .Ativa()
+        End With
+    End Sub
+
+    Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
+        If Status Then
+            txCodAdv.Text = PL1.Retorno1
+            lblAdvogado.Caption = PL1.Retorno2
+        Else
+            txCodAdv.Text = ""
+            lblAdvogado.Caption = ""
+        End If
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+    End Sub
+
+    Private Sub PL1_TrapError(ByVal Tipo As Short, ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String) Handles PL1.TrapError
+        oErr.CR_TrataErros(CodErro, Descricao, 16, "Picklist")
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+    End Sub
+
     Private Sub txCodAdv_KeyPress(ByRef KeyAscii As Short) Handles txCodAdv.KeyPress
         ' Only Enter runs the lookup; other keys pass through unchanged.
         If KeyAscii = 13 Then

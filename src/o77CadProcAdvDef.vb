@@ -112,7 +112,7 @@ Friend Class o77CadProcAdvDef
         '### -----------------------------------------------
         vSeq = -1
 
-        vSQL = ""
+        vSQL = "SELECT MAX(codAdvDefesa) as M FROM CPJ_PROCESSO_ADV_DEFESA WHERE Processo =$[" & pProcesso & "]"
 
         With CR77Lib.oSQL
             '#Traducao

@@ -112,6 +112,7 @@ Friend Class o77CadProcAdvRec
     End If
 
     Proximo = -1
+    xSQL = "SELECT MAX(codAdvReclam) as M FROM CPJ_PROCESSO_ADV_RECLAMANTE WHERE Processo =$[" & pProcesso & "]"
     xSQLTmp = oSQL
     If xSQLTmp.CR_Traduz(xSQL, False) = False Then
       Err.Raise(1019, ctObj & "Proximo", xSQLTmp.CR_MsgErro & vbNewLine & xSQLTmp.CR_SQLGerado, ctErr)

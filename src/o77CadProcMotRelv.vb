@@ -93,6 +93,7 @@ Friend Class o77CadProcMotRelv
         End If
 
         Proximo = -1
+        wSQL = "SELECT MAX(codMotivoRelv) as M FROM CPJ_PROCESSO_MOTIVO_RELV WHERE Processo =$[" & pProcesso & "]"
 
         oSQL = CR77Lib.oSQL
         If oSQL.CR_Traduz(wSQL, False) Then
@@ -237,6 +238,8 @@ Friend Class o77CadProcMotRelv
             mCodErro = 45
             Err.Raise(mCodErro, ctObj & "Edita", , ctErr)
         End If
+        wSQL = "UPDATE CPJ_PROCESSO_MOTIVO_RELV SET codMotivoRelv = $[" & pObjeto.codMotivoRelv & "]"
+        wSQL = wSQL & " WHERE Processo =$[" & pObjeto.Processo & "] AND codMotivoRelv = $[" & pObjeto.codMotivoRelv & "]"
 
         '' Executa a criação do comando SQL
         oSQL = CR77Lib.oSQL

@@ -115,7 +115,7 @@ Class o77CadProcPrazo
 			vObjeto = New o77ProcPrazo
 			vObjeto.CodProcesso = "" & mDset.Fields.Item("CodProcesso").Value
 			vObjeto.TipoFase = 0 & mDset.Fields.Item("TipoFase").Value
-			vObjeto.DataFase = 0 & mDset.Fields.Item("DataFase").Value
+			vObjeto.DataFase = "" & mDset.Fields.Item("DataFase").Value
 			vObjeto.CodigoPrazo = "" & mDset.Fields.Item("CodigoPrazo").Value
 			vObjeto.DataPublicacao = "" & mDset.Fields.Item("DataPublicacao").Value
 			vObjeto.DataVencimento = "" & mDset.Fields.Item("DataVencimento").Value

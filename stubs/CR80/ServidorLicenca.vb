@@ -1,0 +1,27 @@
+' Stands in for the vendor's licence server (client key, crypto key, licensed stations).
+' It holds no licence and refuses every request.
+Namespace CRLicenca
+
+    Public Class ServidorLicenca
+
+        ''' <summary>The client's key and licensed version. Always refused: False, nothing filled.</summary>
+        Public Shared Function BuscaChaveCliente(ByVal pCodCliente As String, ByRef pChave As String, ByRef pVersao As String) As Boolean
+            pChave = ""
+            pVersao = ""
+            Return False
+        End Function
+
+        ''' <summary>Checks a crypto key. Always refused.</summary>
+        Public Shared Function VerificaChave(ByVal pChave As String) As Boolean
+            Return False
+        End Function
+
+        ''' <summary>The number of licensed stations. Always refused: False and 0.</summary>
+        Public Shared Function NroEstacoes(ByVal pCodCliente As String, ByRef pNroEstacoes As Short) As Boolean
+            pNroEstacoes = 0
+            Return False
+        End Function
+
+    End Class
+
+End Namespace

@@ -1,0 +1,92 @@
+' Stands in for VB6 control arrays: elements indexed by their _NNN name suffix, handlers <array>_Click(ByRef Index As Short) wired by name.
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+
+Namespace VBLibrary
+    Friend Interface IVB6ControlArray
+        Sub Wire(form As Object, arrayName As String)
+    End Interface
+
+    Public Class VB6ControlArray(Of T As Class)
+        Implements IVB6ControlArray, IEnumerable(Of T)
+
+        Private ReadOnly items As New SortedDictionary(Of Short, T)
+        Private wired As Boolean
+
+        Public Sub New(ByVal elements() As T)
+            Dim pos As Short = 0
+            For Each el In elements
+                Dim n As String = ElementName(el)
+                Dim i = n.LastIndexOf("_"c)
+                Dim idx As Short
+                If i < 0 OrElse Not Short.TryParse(n.Substring(i + 1), idx) Then idx = pos
+                items(idx) = el
+                pos += 1S
+            Next
+        End Sub
+
+        Private Shared Function ElementName(el As Object) As String
+            If TypeOf el Is Control Then Return DirectCast(el, Control).Name
+            If TypeOf el Is ToolStripItem Then Return DirectCast(el, ToolStripItem).Name
+            Return ""
+        End Function
+
+        Default Public ReadOnly Property Item(ByVal Index As Short) As T
+            Get
+                Dim v As T = Nothing
+                If Not items.TryGetValue(Index, v) Then Err.Raise(340, , "Control array element '" & Index & "' doesn't exist")
+                Return v
+            End Get
+        End Property
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return items.Count
+            End Get
+        End Property
+
+        Public Function UBound() As Short
+            Return items.Keys.Max()
+        End Function
+
+        Public Function LBound() As Short
+            Return items.Keys.Min()
+        End Function
+
+        Private Sub Wire(form As Object, arrayName As String) Implements IVB6ControlArray.Wire
+            If wired Then Return
+            wired = True
+            Dim m As MethodInfo = Nothing
+            Dim t = form.GetType()
+            Do While t IsNot Nothing AndAlso m Is Nothing
+                m = t.GetMethods(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly).
+                    FirstOrDefault(Function(x) String.Equals(x.Name, arrayName & "_Click", StringComparison.OrdinalIgnoreCase) AndAlso x.GetParameters().Length = 1)
+                t = t.BaseType
+            Loop
+            If m Is Nothing Then Return
+            For Each kv In items
+                Dim idx = kv.Key
+                Dim handler As Action = Sub() m.Invoke(form, New Object() {idx})
+                Dim el As Object = kv.Value
+                If TypeOf el Is VB6OptionButton Then
+                    AddHandler DirectCast(el, VB6OptionButton).Click, Sub() handler()
+                ElseIf TypeOf el Is VB6CheckBox Then
+                    AddHandler DirectCast(el, VB6CheckBox).Click, Sub() handler()
+                ElseIf TypeOf el Is ToolStripItem Then
+                    AddHandler DirectCast(el, ToolStripItem).Click, Sub(s, e) handler()
+                ElseIf TypeOf el Is Control Then
+                    AddHandler DirectCast(el, Control).Click, Sub(s, e) handler()
+                End If
+            Next
+        End Sub
+
+        Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
+            Return items.Values.GetEnumerator()
+        End Function
+
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
+    End Class
+End Namespace
