@@ -110,7 +110,6 @@ Public Module CR77LibLogin
         I_RestricaoHorario = CShort(CR_fConfig("RestricaoHorario", "0"))
         I_ProcGeracaoAtivo = 0
         I_ModBloqInatRestAcesso = False
-        CR_sIniciaInatividade()
         FMDI.Timer1.Interval = 1000
         FMDI.Timer1.Enabled = True
 
@@ -129,10 +128,10 @@ L_ERRO:
     ''' <summary>Fills FMDI.cbEmpresa with "code - name" of the companies (EMPRESA).</summary>
     Public Function CR_f76CarregaEmpresasUsuario() As Boolean
         On Error GoTo L_ERRO
-        Dim rs As ADODB.Recordset = CR_fAbreSQL("SELECT empCodEmpresa, empNome FROM EMPRESA ORDER BY empCodEmpresa")
+        Dim rs As ADODB.Recordset = CR_fAbreSQL("SELECT empCodEmpresa, empNomeEmpresa FROM EMPRESA ORDER BY empCodEmpresa")
         FMDI.cbEmpresa.Clear()
         Do While Not rs.EOF
-            FMDI.cbEmpresa.AddItem(Trim("" & rs.Fields("empCodEmpresa").Value) & " - " & Trim("" & rs.Fields("empNome").Value))
+            FMDI.cbEmpresa.AddItem(Trim("" & rs.Fields("empCodEmpresa").Value) & " - " & Trim("" & rs.Fields("empNomeEmpresa").Value))
             rs.MoveNext()
         Loop
         rs.Close()

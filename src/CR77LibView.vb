@@ -9,32 +9,7 @@ Public Module CR77LibView
     Public FMDI As Object
     Public FMDINroTela As Short
 
-    Private mUltimaEntrada As Integer = Environment.TickCount
     Private mFundo As String
-
-    ''' <summary>Notes the time of every key and mouse input of the program (for GetLastInputInfo).</summary>
-    Private Class FiltroEntrada
-        Implements IMessageFilter
-        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-            If (m.Msg >= &H100 And m.Msg <= &H109) Or (m.Msg >= &H200 And m.Msg <= &H20E) Then mUltimaEntrada = Environment.TickCount
-            Return False
-        End Function
-    End Class
-
-    Friend Sub CR_sIniciaInatividade()
-        mUltimaEntrada = Environment.TickCount
-        Application.AddMessageFilter(New FiltroEntrada)
-    End Sub
-
-    ''' <summary>The tick count of the last input of the user (as the Win32 call of the same name).</summary>
-    Public Function GetLastInputInfo(ByRef plii As LASTINPUTINFO) As Boolean
-        plii.dwTime = mUltimaEntrada
-        Return True
-    End Function
-
-    Public Function GetTickCount() As Integer
-        Return Environment.TickCount
-    End Function
 
     Public Sub CR_s76SetMDI(ByVal pForm As Object)
         FMDI = pForm

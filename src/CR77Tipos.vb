@@ -43,8 +43,3 @@ End Structure
 Public Structure TD_RegConexao
     Public FonteDados, UserID, UserPWD As String
 End Structure
-
-Public Structure LASTINPUTINFO
-    Public cbSize As Integer
-    Public dwTime As Integer
-End Structure

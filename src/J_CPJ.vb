@@ -163,7 +163,7 @@ L_ERRO:
         P_Rec(2).CodRecurso = "ESCRIT"
         P_Rec(3).CodRecurso = "ENDER"
         P_Rec(4).CodRecurso = "JUIZES"
-        P_Rec(5).CodRecurso = "MOTAUD"
+        P_Rec(5).CodRecurso = "MOTJUD"
         P_Rec(6).CodRecurso = "MOTDEP"
         P_Rec(7).CodRecurso = "TPFASE"
         P_Rec(8).CodRecurso = "PROCESSO"
@@ -309,7 +309,7 @@ L_ERRO:
                         End If
                     End If
 
-                Case "MOTAUD"
+                Case "MOTJUD"
                     If nBloqueio = 0 Then
                         P_Priv.CadMotAud = P_Rec(nFunc).Privilegio
                         If Not CR_f76ChecaUsrPriv(P_Priv.CadMotAud, CRSegMgr80.crEnumPrivilegios.crExecutar, 1) Then

@@ -128,16 +128,16 @@ Friend Class f77CadEndereco
 				' Val turns a blank or non-numeric code into 0.
 				sMsg = sMsg & " WHERE CodEndereco=" & CStr(Val(txCodigo.Text))
 				' An address used by any law office is never deleted. All three branches end with
-				' the same Salva click.
+				' the same Cancela click.
 				If oModObj.CR_fNaoPodeExcluir(sMsg, "Cadastro de Escritórios de Advocacia") Then
-					CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+					CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 				ElseIf oErr.CR_Msg(12, 292, "Confirmação") <> 6 Then 
-					CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+					CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 				Else
 					oEnd.Codigo = txCodigo.Text
 					oCadEnd.Exclui((oEnd))
 					oAudit.CR_Registra("Cad. Endereços./Exclui/Código: " & CStr(iCodigo))
-					CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+					CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 				End If
 				
 			Case "SALVA"
@@ -180,7 +180,7 @@ Friend Class f77CadEndereco
 					oCadEnd.Edita((oEnd))
 				End If
 				oAudit.CR_Registra("Cad. Escr. Adv/" & (If(fInclusao, "Inclui/", "Edita/")) & "Código: " & CStr(iCodigo))
-				CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+				CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 				
 			Case "CANCELA"
 				CRTBAR1.CR_SetBarra("1222221")
@@ -455,8 +455,8 @@ Trata_Erro:
 	
 	Private Sub SSTab1_Click(ByRef PreviousTab As Short) Handles SSTab1.Click
 		If PreviousTab = 1 Then
-			' Leaving the edit tab acts as a Salva click.
-			CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+			' Leaving the edit tab acts as a Cancela click.
+			CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 		End If
 	End Sub
 	

@@ -72,7 +72,7 @@ Public Class o77ModObj
     End Function
 
     Public Function CR_fBuscaEmpNome(ByVal pCodEmpresa As String) As String
-        Return CR_fValorSQL("SELECT empNome FROM EMPRESA WHERE empCodEmpresa = ?", Trim(pCodEmpresa))
+        Return CR_fValorSQL("SELECT empNomeEmpresa FROM EMPRESA WHERE empCodEmpresa = ?", Trim(pCodEmpresa))
     End Function
 
     Public Function CR_fGetNomeBanco(ByVal pCodBanco As String) As String
@@ -97,17 +97,17 @@ Public Class o77ModObj
     End Function
 
     ''' <summary>
-    ''' True when the user is now outside every time window set for him today in
-    ''' SIS_RESTRICAO_HORARIO; never while a generation runs, nor for a user with no window.
+    ''' True when the user has time windows in SIS_RESTRICAO_HORARIO and now is outside all of
+    ''' today's; never while a generation runs (pProcAtivo &gt; 0).
     ''' </summary>
     Public Function CR_f77VerificaRestrHorario(ByVal pUsuario As String, ByRef pProcAtivo As Short) As Boolean
         If pProcAtivo > 0 Then Return False
         Dim sAgora As String = Format(Now, "HH:mm")
-        Dim rs As ADODB.Recordset = CR_fAbreSQL("SELECT rhoHoraInicio, rhoHoraFim FROM SIS_RESTRICAO_HORARIO WHERE rhoCodUsuario = ? AND rhoDiaSemana = ?", pUsuario, Weekday(Today))
+        Dim rs As ADODB.Recordset = CR_fAbreSQL("SELECT rhoDiaSemana, rhoHoraInicio, rhoHoraFim FROM SIS_RESTRICAO_HORARIO WHERE rhoCodUsuario = ?", pUsuario)
         Dim fTemJanela As Boolean = Not rs.EOF
         Dim fDentro As Boolean
         Do While Not rs.EOF
-            If sAgora >= Trim("" & rs.Fields("rhoHoraInicio").Value) And sAgora <= Trim("" & rs.Fields("rhoHoraFim").Value) Then fDentro = True
+            If CInt(rs.Fields("rhoDiaSemana").Value) = Weekday(Today) And sAgora >= Trim("" & rs.Fields("rhoHoraInicio").Value) And sAgora <= Trim("" & rs.Fields("rhoHoraFim").Value) Then fDentro = True
             rs.MoveNext()
         Loop
         rs.Close()

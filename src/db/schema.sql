@@ -23,6 +23,7 @@ CREATE TABLE CPJ_FASE_BLOQUEIOBANCO (Processo VARCHAR(30) NOT NULL, CodFase SMAL
 CREATE TABLE CPJ_FASE_BLOQUEIOBENS (Processo VARCHAR(30) NOT NULL, CodFase SMALLINT NOT NULL, DataFase DATE NOT NULL, DataBloqueio DATE NOT NULL, NroBem VARCHAR(20) NOT NULL, NomeBem VARCHAR(70), NotaFiscal VARCHAR(30), ValorReal DECIMAL(15,2), ValorPenhorado DECIMAL(15,2), DataBaixa DATE, PRIMARY KEY (Processo, CodFase, DataFase, DataBloqueio, NroBem));
 CREATE TABLE CPJ_FASE_DEPJUDICIAL (Processo VARCHAR(30) NOT NULL, CodFase SMALLINT NOT NULL, DataFase DATE NOT NULL, DataDeposito DATE NOT NULL, Valor DECIMAL(15,2), CodMotivo SMALLINT NOT NULL, Pago SMALLINT, PRIMARY KEY (Processo, CodFase, DataFase, DataDeposito, CodMotivo));
 CREATE TABLE CPJ_PROCESSO_PRAZO (CodProcesso VARCHAR(30) NOT NULL, TipoFase SMALLINT NOT NULL, DataFase DATE NOT NULL, CodigoPrazo VARCHAR(10) NOT NULL, DataPublicacao DATE NOT NULL, DataVencimento DATE, DataProtocolo DATE, PRIMARY KEY (CodProcesso, TipoFase, DataFase, CodigoPrazo, DataPublicacao));
+CREATE TABLE CPJ_DOCUMENTO (Processo VARCHAR(30) NOT NULL, TipoDocumento SMALLINT, CodFase SMALLINT, DataFase DATE, Seq INT NOT NULL, NomeArquivo VARCHAR(255), Caminho VARCHAR(255), PRIMARY KEY (Processo, Seq));
 
 -- Code lists: one table per list, named by the list's code
 CREATE TABLE ESTADO (cadCodDetAssunto VARCHAR(10) NOT NULL, cadDenominacao VARCHAR(70), cadPrazo INT, PRIMARY KEY (cadCodDetAssunto));
@@ -42,10 +43,29 @@ CREATE TABLE FILIAL (filCodEmpresa VARCHAR(10) NOT NULL, filNroFilial SMALLINT N
 CREATE TABLE LOTACAO (lotCodEmpresa VARCHAR(10) NOT NULL, lotCodLotacao VARCHAR(8) NOT NULL, lotDenominacao VARCHAR(70), lotTipoLotacao SMALLINT, lotHabilitado SMALLINT, PRIMARY KEY (lotCodEmpresa, lotCodLotacao));
 CREATE TABLE CARGO (carCodEmpresa VARCHAR(10) NOT NULL, carCodCargo VARCHAR(10) NOT NULL, carDenominacao VARCHAR(70), PRIMARY KEY (carCodEmpresa, carCodCargo));
 CREATE TABLE BANCO_AGENCIA (bcoCodBancoAgencia VARCHAR(8) NOT NULL, bcoNomeBanco VARCHAR(70), bcoNroAgenciaDigito VARCHAR(10), PRIMARY KEY (bcoCodBancoAgencia));
-CREATE TABLE PESSOA_PESS (pesCodPessoa INT NOT NULL, pesMatrExterna INT, pesNomeExtenso VARCHAR(70), PRIMARY KEY (pesCodPessoa));
-CREATE TABLE PESSOA_FISICA (pfiCodPessoa INT NOT NULL, pfiCPFNumeroDigito VARCHAR(14), pfiDINumero VARCHAR(20), PRIMARY KEY (pfiCodPessoa));
+CREATE TABLE PESSOA_PESS (pesCodPessoa INT NOT NULL, pesMatrExterna INT, pesNomeExtenso VARCHAR(70), pesTipoPessoa VARCHAR(10), pesEndRua VARCHAR(70), pesEndNumero VARCHAR(10), pesEndComplem VARCHAR(20), pesEndBairro VARCHAR(30), pesEndCidade VARCHAR(30), pesEndEstado VARCHAR(2), pesEndCEP VARCHAR(8), PRIMARY KEY (pesCodPessoa));
+CREATE TABLE PESSOA_FISICA (pfiCodPessoa INT NOT NULL, pfiCPFNumeroDigito VARCHAR(14), pfiDINumero VARCHAR(20), pfiDIDataEmissao DATE, pfiDIOrgaoEmissor VARCHAR(20), pfiDIEstado VARCHAR(2), pfiNacionalidade VARCHAR(10), pfiEstadoCivil VARCHAR(10), PRIMARY KEY (pfiCodPessoa));
 CREATE TABLE PESSOA_FUNC (pfuCodPessoa INT NOT NULL, pfuDtInicioContrato DATE, pfuCodLotacao VARCHAR(8), PRIMARY KEY (pfuCodPessoa));
 CREATE TABLE PESSOA_FIS_FUNC (pffCodPessoa INT NOT NULL, pffCodCargo VARCHAR(10), pffDtRescisao DATE, PRIMARY KEY (pffCodPessoa));
-CREATE TABLE MATRICULA_EXTERNA (mteCodPessoa INT NOT NULL, mteCodEmpresa VARCHAR(10), mteNroFilial SMALLINT, mteUltSituacao VARCHAR(2), PRIMARY KEY (mteCodPessoa));
+CREATE TABLE MATRICULA_EXTERNA (mteCodPessoa INT NOT NULL, mteCodEmpresa VARCHAR(10), mteNroFilial SMALLINT, mteUltSituacao VARCHAR(2), mteCodAgrupMatr VARCHAR(10), mteCandidato SMALLINT, PRIMARY KEY (mteCodPessoa));
 CREATE TABLE SIS_CTRL_ACESSO (NroEstacao SMALLINT NOT NULL, Controle VARCHAR(14), StatusConexao SMALLINT, PRIMARY KEY (NroEstacao));
 CREATE TABLE CST_GST_ADVOCACIA (cadCodAdvocacia VARCHAR(10) NOT NULL, cadNomeExtenso VARCHAR(70), PRIMARY KEY (cadCodAdvocacia));
+
+-- Sign-in grants, restrictions, audit, options, postcodes and working hours of the session
+-- Grants per user and resource of a module (CRSegMgr80.RecursoSistema). Privilegio lists the digits of
+-- the levels granted: 1 execute/open, 2 update (include/alter/save), 3 delete, 4 read/print.
+CREATE TABLE SIS_PRIVILEGIO (CodUsuario VARCHAR(30) NOT NULL, NroModulo SMALLINT NOT NULL, CodRecurso VARCHAR(20) NOT NULL, Privilegio VARCHAR(10) NOT NULL DEFAULT '', PRIMARY KEY (CodUsuario, NroModulo, CodRecurso));
+-- Access restriction of a user per company (CRSegMgr80.CRGerenciadorSeguranca): 0 none (Global scope allowed).
+CREATE TABLE SIS_RESTRICAO (CodUsuario VARCHAR(30) NOT NULL, CodEmpresa VARCHAR(10) NOT NULL, TipoRestricao SMALLINT NOT NULL DEFAULT 0, PRIMARY KEY (CodUsuario, CodEmpresa));
+-- Audit trail (CRAudit80.CRTrilhaAuditoria.CR_Registra).
+CREATE TABLE SIS_TRILHA_AUDITORIA (Id INT NOT NULL AUTO_INCREMENT, DataHora DATETIME NOT NULL, CodUsuario VARCHAR(30) NOT NULL DEFAULT '', CodEmpresa VARCHAR(10) NOT NULL DEFAULT '', Estacao VARCHAR(64) NOT NULL DEFAULT '', Texto VARCHAR(255) NOT NULL DEFAULT '', PRIMARY KEY (Id));
+-- Module options (CROpcMgr80): edited by CRGerenciadorOpcoes.CR_Exibe, read by CROpcoesModulo.CR_fGetOpcaoModulo.
+CREATE TABLE SIS_OPCAO_MODULO (NroModulo SMALLINT NOT NULL, NroOpcao SMALLINT NOT NULL, Descricao VARCHAR(80) NOT NULL DEFAULT '', Valor VARCHAR(255) NOT NULL DEFAULT '', PRIMARY KEY (NroModulo, NroOpcao));
+-- Postcodes (CR_f77BuscaLogradouro): a CEP of a whole city has an empty cepLogradouro.
+CREATE TABLE CEP_LOGRADOURO (cepCodigo VARCHAR(8) NOT NULL, cepLogradouro VARCHAR(70), cepBairro VARCHAR(30), cepCidade VARCHAR(30), cepUF VARCHAR(2), PRIMARY KEY (cepCodigo));
+-- Hours a user may work (oModObj.CR_f77VerificaRestrHorario, with the setting RestricaoHorario=1): one row per
+-- window; rhoDiaSemana 1 = Sunday .. 7 = Saturday; times 'hh:mm'. A user with rows is restricted outside them;
+-- a user with none is not restricted.
+CREATE TABLE SIS_RESTRICAO_HORARIO (rhoCodUsuario VARCHAR(30) NOT NULL, rhoDiaSemana SMALLINT NOT NULL, rhoHoraInicio CHAR(5) NOT NULL, rhoHoraFim CHAR(5) NOT NULL, PRIMARY KEY (rhoCodUsuario, rhoDiaSemana, rhoHoraInicio));
+-- Code list of the employment situation (MATRICULA_EXTERNA.mteUltSituacao; oModObj.CR_fGetSitFuncPessoaDescr).
+CREATE TABLE SITFUNC (cadCodDetAssunto VARCHAR(10) NOT NULL, cadDenominacao VARCHAR(70), cadPrazo INT, PRIMARY KEY (cadCodDetAssunto));

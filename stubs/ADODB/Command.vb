@@ -3,7 +3,6 @@ Namespace ADODB
     Public Class Command
         Public Property ActiveConnection As Connection
         Public Property CommandText As String = ""
-        Public Property CommandType As CommandTypeEnum = CommandTypeEnum.adCmdText
         Public Property CommandTimeout As Integer = 30
         Public ReadOnly Property Parameters As New Parameters
 
@@ -13,7 +12,7 @@ Namespace ADODB
 
         Public Function Execute(Optional ByRef RecordsAffected As Object = Nothing, Optional ByVal Parameters As Object = Nothing, Optional ByVal Options As Integer = -1) As Recordset
             If ActiveConnection Is Nothing Then Err.Raise(3709, "ADODB.Command", "No connection.")
-            Return ActiveConnection.Run(CommandText, Me.Parameters.Select(Function(p) p.Value), RecordsAffected, CommandTimeout)
+            Return ActiveConnection.Run(CommandText, Me.Parameters.Select(Function(p) p.Valor()), RecordsAffected, CommandTimeout)
         End Function
     End Class
 
@@ -31,5 +30,15 @@ Namespace ADODB
         Public Property Direction As ParameterDirectionEnum
         Public Property Size As Integer
         Public Property Value As Object
+
+        ' The value as its declared type, as ADO hands it to the server.
+        Friend Function Valor() As Object
+            If Value Is Nothing OrElse IsDBNull(Value) Then Return DBNull.Value
+            Select Case Type
+                Case DataTypeEnum.adInteger : Return CInt(Value)
+                Case DataTypeEnum.adDate : Return CDate(Value)
+                Case Else : Return Value
+            End Select
+        End Function
     End Class
 End Namespace

@@ -9,12 +9,6 @@ Namespace ADODB
         Public Property CommandTimeout As Integer = 30
         Public Property CursorLocation As CursorLocationEnum = CursorLocationEnum.adUseServer
 
-        Public ReadOnly Property State As Integer
-            Get
-                Return If(mCnx IsNot Nothing AndAlso mCnx.State = System.Data.ConnectionState.Open, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
-            End Get
-        End Property
-
         Public Sub Open(Optional ByVal ConnectionString As String = "", Optional ByVal UserID As String = "", Optional ByVal Password As String = "", Optional ByVal Options As Integer = -1)
             If ConnectionString <> "" Then Me.ConnectionString = ConnectionString
             ' TINYINT(1) stays a number; zero dates are read as MySqlDateTime and become Null.

@@ -23,11 +23,8 @@ Namespace CRErro80
             {1020, "A classe do banco de dados não foi definida."}}
 
         ''' <summary>When set, answers in place of every message box of the CR*80 stand-ins (for tests).</summary>
-        Public Shared Property Responde As Func(Of String, Integer, String, Integer)
-
         Friend Shared Function Mostra(ByVal sTexto As String, ByVal nEstilo As Integer, ByVal sTitulo As String) As Integer
-            If Responde IsNot Nothing Then Return Responde(sTexto, nEstilo, sTitulo)
-            Return MsgBox(sTexto, CType(nEstilo, MsgBoxStyle), sTitulo)
+            Return VBLibrary.VB6Methods.MsgBox6(sTexto, CType(nEstilo, MsgBoxStyle), sTitulo)
         End Function
 
         Private Shared Function Texto(ByVal nNumero As Integer) As String

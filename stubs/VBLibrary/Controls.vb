@@ -151,12 +151,21 @@ Namespace VBLibrary
         Inherits MaskedTextBox
 
         Private mMask As String = ""
+        Private mFormat As MaskFormat = MaskFormat.IncludeLiterals
 
         Public Event Change()
         Public Shadows Event KeyDown(ByRef KeyCode As Short, ByRef Shift As Short)
         Public Shadows Event KeyUp(ByRef KeyCode As Short, ByRef Shift As Short)
 
         Public Property ClipMode As MSMask.ClipModeConstants
+        Public Shadows Property TextMaskFormat As MaskFormat
+            Get
+                Return mFormat
+            End Get
+            Set(value As MaskFormat)
+                mFormat = value
+            End Set
+        End Property
         Public Property Format As String
         Public Property AutoTab As Boolean
 
@@ -178,17 +187,15 @@ Namespace VBLibrary
         Public ReadOnly Property FormattedText As String
             Get
                 If mMask = "" Then Return MyBase.Text
-                Dim f = TextMaskFormat
-                TextMaskFormat = MaskFormat.IncludePromptAndLiterals
-                Dim s = MyBase.Text
-                TextMaskFormat = f
-                Return s
+                Return MaskedTextProvider.ToString(True, True)
             End Get
         End Property
 
         Public Overrides Property Text As String
             Get
-                Return MyBase.Text
+                If mMask = "" Then Return MyBase.Text
+                Dim f = mFormat
+                Return MaskedTextProvider.ToString(f = MaskFormat.IncludePrompt OrElse f = MaskFormat.IncludePromptAndLiterals, f = MaskFormat.IncludeLiterals OrElse f = MaskFormat.IncludePromptAndLiterals).TrimEnd()
             End Get
             Set(value As String)
                 If mMask <> "" AndAlso value IsNot Nothing Then value = New String(value.Where(Function(c) Char.IsLetterOrDigit(c)).ToArray())

@@ -81,8 +81,12 @@ Namespace VBLibrary
             Return VB6Form.LoadedForms.Count
         End Function
 
+        ' Set by tests only: answers the message boxes instead of the user (prompt, buttons, title).
+        Public Property MsgBoxResponde As Func(Of String, MsgBoxStyle, String, MsgBoxResult)
+
         Public Function MsgBox6(ByVal Prompt As Object, Optional ByVal Buttons As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As Object = Nothing) As MsgBoxResult
             Dim t = If(Title Is Nothing, mApp.Title, CStr(Title))
+            If MsgBoxResponde IsNot Nothing Then Return MsgBoxResponde(CStr(Prompt), Buttons, t)
             Dim b = CInt(Buttons)
             Return CType(MessageBox.Show(CStr(Prompt), t, CType(b And 7, MessageBoxButtons), CType(b And &H70, MessageBoxIcon), CType(b And &H300, MessageBoxDefaultButton)), MsgBoxResult)
         End Function
