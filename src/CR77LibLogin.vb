@@ -71,9 +71,10 @@ Public Module CR77LibLogin
         oSQL.CR_ClasseBD = HSIS.BDClasse
         Dim cs As New System.Data.Common.DbConnectionStringBuilder With {.ConnectionString = HSIS.BDCnxString}
         Dim v As Object = Nothing
-        CR_oRegConexao.FonteDados = If(cs.TryGetValue("Server", v), CStr(v), "")
+        CR_oRegConexao.FonteDados = If(cs.TryGetValue("Database", v), CStr(v), "")
         CR_oRegConexao.UserID = If(cs.TryGetValue("User ID", v), CStr(v), "")
         CR_oRegConexao.UserPWD = If(cs.TryGetValue("Password", v), CStr(v), "")
+        FMDI.stBar.Panels(1).Text = CR_oRegConexao.FonteDados
 
         With oLogin.CR_Perfil
             .CR_UserID = CR_fConfig("Usuario")

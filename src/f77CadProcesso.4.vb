@@ -185,7 +185,7 @@ Erro_:
 
     ''' <summary>
     ''' Same flow as sCarregaGrade, but the processes come from CarregaFiltros(pNro, pConteudo).
-    ''' Column 0 shows the unmasked number, and column 3 is not written.
+    ''' Column 0 shows the unmasked number.
     ''' </summary>
     Private Sub sCarregaGradeFiltro(pNro As Short, pConteudo As String)
         On Error GoTo Erro_
@@ -259,6 +259,8 @@ Erro_:
                     Else
                         .Text = "Aberto"
                     End If
+                    .Col = 3
+                    .Text = oProc.numero
                 End With
                 VBLibrary.VB6Methods.DoEvents6()
             Next

@@ -39,12 +39,12 @@ Public Class o77ModObj
         If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
     End Sub
 
-    ''' <summary>The phase types, "code - name", Codigo in ItemData.</summary>
+    ''' <summary>The phase types, "xx-yy - name" (the code as the report forms read it back), Codigo in ItemData.</summary>
     Public Sub CR_sCarregaFasesProcTtrab(ByVal pLista As VBLibrary.VB6ListBox)
         Dim rs As ADODB.Recordset = CR_fAbreSQL("SELECT Codigo, Denominacao FROM CPJ_TIPO_FASE ORDER BY Codigo")
         pLista.Clear()
         Do While Not rs.EOF
-            pLista.AddItem(rs.Fields("Codigo").Value & " - " & Trim("" & rs.Fields("Denominacao").Value))
+            pLista.AddItem(Format(CInt(rs.Fields("Codigo").Value), "00-00") & " - " & Trim("" & rs.Fields("Denominacao").Value))
             pLista.ItemData(pLista.NewIndex) = CInt(rs.Fields("Codigo").Value)
             rs.MoveNext()
         Loop
@@ -166,7 +166,9 @@ Public Class o77ModObj
                 For Each l In pLista
                     lv.Items.Add(New ListViewItem(l))
                 Next
-                f.Controls.Add(lv)
+                Dim fecha As New Button With {.Text = "Fechar", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.Cancel}
+                f.Controls.AddRange(New Control() {lv, fecha})
+                f.CancelButton = fecha
                 f.ShowDialog()
             End Using
         End If

@@ -11,6 +11,7 @@ Namespace VBLibrary
         Private mInit As Boolean
         Private mLoaded As Boolean
         Private mUnloading As Boolean
+        Private mModal As Boolean
         Private mUnloadMode As Short
         Private mBorderStyle As VBRUN.FormBorderStyleConstants = VBRUN.FormBorderStyleConstants.vbSizable
         Private mMaxButton As Boolean = True
@@ -169,7 +170,12 @@ Namespace VBLibrary
         Public Overloads Sub Show(Modal As Object, Optional OwnerForm As Object = Nothing)
             If CInt(Modal) = 1 Then
                 Load6(True)
-                ShowDialog(TryCast(OwnerForm, IWin32Window))
+                mModal = True
+                Try
+                    ShowDialog(TryCast(OwnerForm, IWin32Window))
+                Finally
+                    mModal = False
+                End Try
             Else
                 Load6()
                 If OwnerForm IsNot Nothing AndAlso MdiParent Is Nothing Then Owner = TryCast(OwnerForm, Form)
@@ -179,7 +185,7 @@ Namespace VBLibrary
         End Sub
 
         Protected Overrides Sub SetVisibleCore(value As Boolean)
-            If value AndAlso Not Modal Then AttachMdi(False)
+            If value AndAlso Not mModal Then AttachMdi(False)
             MyBase.SetVisibleCore(value)
         End Sub
 

@@ -43,7 +43,7 @@ Namespace VBLibrary
             RowHeadersVisible = False
             MultiSelect = False
             MyBase.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-            RowTemplate.Height = 16
+            RowTemplate.Height = 20
             MyBase.BackgroundColor = SystemColors.AppWorkspace
             mColWidth = New VB6Indexer(Of Integer)(Function(i) Columns(i).Width * TPP, AddressOf set_ColWidth)
             mColAlign = New VB6Indexer(Of MSFlexGridLib.AlignmentSettings)(AddressOf GetAlign, AddressOf set_ColAlignment)

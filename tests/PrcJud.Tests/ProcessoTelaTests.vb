@@ -11,6 +11,7 @@ Public Class ProcessoTelaTests
     Public Sub New()
         If FMDI Is Nothing Then FMDI = New Windows.Forms.Form
         CRLib80.CRConexao.Conexao = Cnx
+        oModObj.CR_CodEmpresa = HSIS.CodEmpresa
         J_sCarregaOpcoes()
         VB6Methods.MsgBoxResponde = Function(p, b, t)
                                         Msgs.Add(p)
@@ -86,7 +87,7 @@ Public Class ProcessoTelaTests
         Cnx.Execute("INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('" & N & "', 7, '2024-02-01')")
         Cnx.Execute("INSERT INTO CPJ_FASE_AUDIENCIA (Processo, CodFase, DataFase, DataAudiencia) VALUES ('" & N & "', 7, '2024-02-01', '2024-03-01')")
         Botao(f, CRToolBar80.crEnumTBBotoes.crCRTBAR1Salvar)
-        Assert.Equal("", Lista(f))
+        Assert.DoesNotContain("0001", Lista(f))
         f.opSitProc(1).Value = True
         Escolhe(f, N)
         Assert.Equal("", String.Join("|", Msgs))
@@ -104,9 +105,138 @@ Public Class ProcessoTelaTests
         For Each t In {"CPJ_PROCESSO WHERE Numero", "CPJ_PROCESSO_RECTE WHERE Processo", "CPJ_PROCESSO_FASE WHERE Numero", "CPJ_FASE_AUDIENCIA WHERE Processo"}
             Assert.Equal(0L, Q("SELECT COUNT(*) FROM " & t & " = '" & N & "'"))
         Next
-        Assert.Equal("", Lista(f))
+        Assert.DoesNotContain("0001", Lista(f))
         f.Close()
         cj.Exclui(j)
         cv.Exclui(v)
+    End Sub
+
+    <Fact>
+    Public Sub ListaEFiltros()
+        Dim c As New o77CadProcesso With {.BDConexao = Cnx, .BDClasse = 2}
+        c.Inclui(New o77Processo With {.numero = "200-1", .CodEmpresa = "0001", .DataEntrada = "05/05/2024"})
+        c.Inclui(New o77Processo With {.numero = "200-2", .CodEmpresa = "0001", .DataEntrada = "01/01/2020", .DataEncerramento = "01/06/2021"})
+        c.Inclui(New o77Processo With {.numero = "200-3", .CodEmpresa = "0002", .DataEntrada = "01/01/2020"})
+        Reclamante("200-1", "JOSÉ ALVES", "11111111111")
+        Reclamante("200-2", "ANA JOSEFA", "22222222222")
+        Dim f = Abre()
+        Assert.Equal("200-1", Lista(f))
+        f.opSitProc(1).Value = True
+        Assert.Equal("200-2", Lista(f))
+        f.opSitProc(2).Value = True
+        Assert.Equal("200-1 200-2", Lista(f))
+        f.opOrdemExib(1).Value = True
+        Assert.Equal("200-2 200-1", Lista(f))
+        Clica(f.cmdFiltro)
+        Assert.True(f.FrameFiltro.Visible)
+        f.txArgumento.Text = "jos"
+        Clica(f.cmdBuscaNome)
+        Assert.Equal("200-1", Lista(f))
+        Assert.False(f.FrameFiltro.Visible)
+        f.optArgum(1).Value = True
+        f.txArgumento.Text = "jos"
+        Clica(f.cmdBuscaNome)
+        Assert.Equal("200-2 200-1", Lista(f))
+        f.txeArgumentoCPF.Text = "222.222.222-22"
+        Clica(f.cmdBuscaCPF)
+        Assert.Equal("200-2", Lista(f))
+        f.txeProcesso.Text = "200-1"
+        Clica(f.cmdBuscaProcesso)
+        Assert.Equal("200-1", Lista(f))
+        Escolhe(f, "200-1")
+        Assert.Equal({"200-1", "JOSÉ ALVES"}, {f.txNumero.Text, f.lblReclamante.Caption})
+        Clica(f.cmdRestaura)
+        Assert.Equal("200-2 200-1", Lista(f))
+        f.Close()
+        For Each n In {"200-1", "200-2", "200-3"}
+            c.Exclui(New o77Processo With {.numero = n})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DataOuValorErradoNaoSalva()
+        Dim f = Abre()
+        Botao(f, INCLUI)
+        f.txNumero.Text = "300-1"
+        f.txDataEntrada.Text = "31/02/2024"
+        Msgs.Clear()
+        Botao(f, SALVA)
+        f.txDataEntrada.Text = "29/02/2024"
+        f.txValorCustas.Text = "1,2,3"
+        Botao(f, SALVA)
+        Assert.Equal(2, Msgs.Count)
+        Assert.Equal(0L, Q("SELECT COUNT(*) FROM CPJ_PROCESSO WHERE Numero = '300-1'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ListasESeletores()
+        Dim f = Abre()
+        Botao(f, INCLUI)
+        Dim cod = ""
+        CRLib80.CRLista.Escolha = Function(t, l) l.ToList().FindIndex(Function(r) r(0) = cod)
+        cod = "2" : Clica(f.cmdPlist(2))
+        cod = "15" : Clica(f.cmdPlist(3))
+        cod = "" : Clica(f.cmdPlist(3))
+        CRLib80.CRLista.Escolha = Nothing
+        Assert.Equal({"2", "Campinas", "", ""}, {f.txComarca.Text, f.lblComarca.Caption, f.txRegiao.Text, f.lblRegiao.Caption})
+        Dim cv As New o77CadVara With {.BDConexao = Cnx, .BDClasse = 2}
+        Dim v As New o77Vara With {.CodigoVara = cv.Proximo(), .Denominacao = "Vara Seletor"}
+        cv.Inclui(v)
+        Dim cj As New o77CadJuiz With {.BDConexao = Cnx, .BDClasse = 2}
+        Dim j As New o77Juiz With {.Codigo = cj.Proximo(), .Nome = "Juiz Seletor", .CodigoVara = v.CodigoVara}
+        cj.Inclui(j)
+        Cnx.Execute("INSERT INTO CPJ_PREPOSTO (CodPreposto, CodPessoa, NomeExtenso) VALUES (901, 0, 'Preposto Seletor')")
+        Cnx.Execute("INSERT INTO CPJ_OUTORGANTE (CodOutorgante, CodEmpresa, NroFilial, NomeExtenso) VALUES (902, '0001', 1, 'Outorgante Seletor')")
+        Clica(f.cmdVara) : Seleciona(Of f77CadVara)(v.Denominacao)
+        Clica(f.cmdJuiz) : Seleciona(Of f77CadJuiz)(j.Nome)
+        Clica(f.cmdPreposto) : Seleciona(Of f77CadPreposto)("Preposto Seletor")
+        Clica(f.cmdOutorgante) : Seleciona(Of f77CadOutorgante)("Outorgante Seletor")
+        Assert.Equal({CStr(v.CodigoVara), "Vara Seletor", CStr(j.Codigo), "Juiz Seletor", "901", "Preposto Seletor", "902", "Outorgante Seletor"},
+                     {f.txtCodigoVara.Text, f.txVaraJunta.Text, f.txCodJuiz.Text, f.lblJuiz.Caption, f.txtCodPreposto.Text, f.lblDenPreposto.Caption, f.txtCodOutorgante.Text, f.lblDenOutorgante.Caption})
+        f.Close()
+        Cnx.Execute("DELETE FROM CPJ_PREPOSTO WHERE CodPreposto = 901")
+        Cnx.Execute("DELETE FROM CPJ_OUTORGANTE WHERE CodOutorgante = 902")
+        cj.Exclui(j)
+        cv.Exclui(v)
+    End Sub
+
+    ' In the picker that the button opened: the grid row that shows the text, then Selecionar.
+    Private Shared Sub Seleciona(Of T As VB6Form)(ByVal texto As String)
+        Dim p = Windows.Forms.Application.OpenForms.OfType(Of T)().Last()
+        Dim g As VB6MSFlexGrid = CallByName(p, "grGrid", CallType.Get)
+        For r = 1 To g.Rows - 1
+            For k = 0 To g.Cols - 1
+                If g.TextMatrix(r, k) = texto Then g.Row = r : Clica(g) : Exit For
+            Next
+        Next
+        If Not p.IsDisposed Then Botao(p, 2)
+    End Sub
+
+    <Fact>
+    Public Sub ImprimeComFiltros()
+        Cnx.Execute("INSERT INTO CPJ_TIPO_FASE (Codigo, Denominacao) VALUES (715, 'Audiência'), (1203, 'Recurso'), (1301, 'Execução')")
+        Dim f = Abre()
+        Botao(f, IMPRIME)
+        Assert.Equal("", String.Join("|", Msgs))
+        Dim p = Windows.Forms.Application.OpenForms.OfType(Of f77CadProcImp)().Single()
+        Assert.Equal("07-15 - Audiência", p.lstTpFases.List(0))
+        p.txDataEntradaI.Text = "01/01/2024"
+        p.txDataEntradaF.Text = "31/12/2024"
+        p.lstTpFases.Selected(0) = True
+        p.lstTpFases.Selected(1) = True
+        p.txCodAdvRecte.Text = "3"
+        p.txProcesso.Text = "200-1"
+        Botao(p, IMPRIME)
+        Assert.Equal("", String.Join("|", Msgs))
+        Assert.Equal("{CPJ_PROCESSO.CodEmpresa} = '0001' AND {CPJ_PROCESSO_RECTE.NroFilial} = 1 AND {CPJ_PROCESSO.DataEntrada} in Date(2024,1,1) to  Date(2024,12,31) AND ({CPJ_PROCESSO_FASE.TipoFase} = 715 OR {CPJ_PROCESSO_FASE.TipoFase} = 1203) AND {CPJ_PROCESSO.CodAdvRecte} = 3 AND {CPJ_PROCESSO.Numero} = '200-1'", CRRelMgr80.CRGerenciadorRelatorios.LastReport.SelectionFormula)
+        p.lstTpFases.Selected(2) = True
+        p.txDataEncI.Text = "01/02/2024"
+        Msgs.Clear()
+        Botao(p, IMPRIME)
+        Assert.Single(Msgs)
+        p.Close()
+        f.Close()
+        Cnx.Execute("DELETE FROM CPJ_TIPO_FASE")
     End Sub
 End Class

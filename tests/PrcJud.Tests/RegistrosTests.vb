@@ -45,6 +45,16 @@ Public Class RegistrosTests
         m.Invoke(ctl, {If(fEnter, New KeyEventArgs(Keys.Enter), EventArgs.Empty)})
     End Sub
 
+    ' The only message shown (since the last one) starts with s.
+    Private Sub Disse(s As String)
+        Assert.True(Msgs.Count = 1 AndAlso Msgs(0).StartsWith(s), String.Join(" / ", Msgs))
+        Msgs.Clear()
+    End Sub
+
+    Private Sub Calado()
+        Assert.True(Msgs.Count = 0, String.Join(" / ", Msgs))
+    End Sub
+
     Private Shared Function Aberta(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
@@ -73,16 +83,18 @@ Public Class RegistrosTests
         Assert.Equal(CStr(c), cx.Text)
         preenche()
         Tecla(f, "SALVA")
+        Calado()
         Assert.Equal("1", V("SELECT COUNT(*) FROM " & t & " WHERE " & col & " = ?", c))
         Return c
     End Function
 
     ' A grid row clicked, EDITA, the fields typed, SALVA.
-    Private Shared Sub Edita(f As Object, g As Control, c As Integer, preenche As Action)
+    Private Sub Edita(f As Object, g As Control, c As Integer, preenche As Action)
         Clica(g, c)
         Tecla(f, "EDITA")
         preenche()
         Tecla(f, "SALVA")
+        Calado()
     End Sub
 
     ' EXCLUI of the row of code c: refused while a row (that pUso inserts) uses it; asked (12) and done once it is gone.
@@ -90,15 +102,13 @@ Public Class RegistrosTests
         If pUso <> "" Then CR_fAbreSQL(pUso, c)
         Clica(g, c)
         Tecla(f, "EXCLUI")
-        Assert.Contains(Msgs, Function(m) m.StartsWith("Exclusão não permitida"))
+        Disse("Exclusão não permitida")
         Assert.Equal("1", V("SELECT COUNT(*) FROM " & pTabela, c))
         CR_fAbreSQL(pSemUso)
-        Msgs.Clear()
         Clica(g, c)
         Tecla(f, "EXCLUI")
-        Assert.Equal({"Confirma a exclusão do registro?"}, Msgs)
+        Disse("Confirma a exclusão do registro?")
         Assert.Equal("0", V("SELECT COUNT(*) FROM " & pTabela, c))
-        Msgs.Clear()
     End Sub
 
     ' The report stand-in got the register's report, limited to the row shown.
@@ -125,7 +135,7 @@ Public Class RegistrosTests
         f.txCodigo.Text = "x"
         f.txDenominacao.Text = "3ª Vara"
         Tecla(f, "SALVA")
-        Assert.Equal({"Valor inválido ou não informado."}, Msgs)
+        Disse("Valor inválido ou não informado.")
     End Sub
 
     <Fact>
@@ -156,7 +166,7 @@ Public Class RegistrosTests
         f.txCodigo.Text = "0"
         f.txNome.Text = "Dr. Zero"
         Tecla(f, "SALVA")
-        Assert.Equal({"Valor inválido ou não informado."}, Msgs)
+        Disse("Valor inválido ou não informado.")
         CR_fAbreSQL("DELETE FROM CPJ_VARA WHERE CodigoVara = ?", vara)
     End Sub
 
@@ -171,7 +181,7 @@ Public Class RegistrosTests
                                                                   f.optDefende_001.Value = True
                                                                   f.mskDIDtEmissao.Text = "31022020"
                                                                   Tecla(f, "SALVA")
-                                                                  Assert.Equal({"Data inválida."}, Msgs)
+                                                                  Disse("Data inválida.")
                                                                   f.mskDIDtEmissao.Text = "05032010"
                                                                   Escolhe("2")
                                                                   Clica(f.cmdPlist_001)
@@ -225,7 +235,7 @@ Public Class RegistrosTests
         Dim c = Inclui(f, f.txCodigo, "CPJ_ENDERECO", "Codigo", Sub()
                                                                    f.txNumero.Text = "100"
                                                                    Tecla(f, "SALVA")
-                                                                   Assert.Equal({"Falta nome do logradouro!"}, Msgs)
+                                                                   Disse("Falta nome do logradouro!")
                                                                    f.txCEP.Text = "01001000"
                                                                    Clica(f.txCEP, , True)
                                                                    Escolhe("RJ")
@@ -261,7 +271,7 @@ Public Class RegistrosTests
         fd.txCodigo.Text = ""
         fd.txDenominacao.Text = "Sem código"
         Tecla(fd, "SALVA")
-        Assert.Equal({"Valor inválido ou não informado."}, Msgs)
+        Disse("Valor inválido ou não informado.")
     End Sub
 
     <Fact>
@@ -301,14 +311,14 @@ Public Class RegistrosTests
                                                                              f.txtNomeExtenso.Text = "Carlos Prado"
                                                                              f.mskDIDtEmissao.Text = "99999999"
                                                                              Tecla(f, "SALVA")
-                                                                             Assert.Equal({"Data inválida."}, Msgs)
+                                                                             Disse("Data inválida.")
                                                                              f.mskDIDtEmissao.Text = ""
-                                                                             f.mskEndCEP.Text = "20040002"
+                                                                             f.mskEndCEP.Text = "13010000"
                                                                              Clica(f.mskEndCEP, , True)
                                                                              Escolhe("20")
                                                                              Clica(f.cmdPlist_002)
                                                                          End Sub)
-        Assert.Equal("0|Carlos Prado|Avenida Rio Branco|RJ|20", V("SELECT CONCAT_WS('|', CodPessoa, NomeExtenso, EndRua, EndEstado, Nacionalidade) FROM CPJ_PREPOSTO WHERE CodPreposto = ?", c))
+        Assert.Equal("0|Carlos Prado|Avenida Brasil|SP|20", V("SELECT CONCAT_WS('|', CodPessoa, NomeExtenso, EndRua, EndEstado, Nacionalidade) FROM CPJ_PREPOSTO WHERE CodPreposto = ?", c))
         Assert.Equal("o77CadPreposto/Inclui/Código: " & c, Auditoria())
         Edita(f, f.grGrid, c, Sub()
                                   Assert.Equal("Estrangeira", f.lblDenNacionalidade.Caption)
@@ -326,7 +336,7 @@ Public Class RegistrosTests
         Dim c = Inclui(f, f.txtCodOutorgante, "CPJ_OUTORGANTE", "CodOutorgante", Sub()
                                                                                     f.txtNomeExtenso.Text = "Rita Alves"
                                                                                     Tecla(f, "SALVA")
-                                                                                    Assert.Equal({"A filial deve ser informada."}, Msgs)
+                                                                                    Disse("A filial deve ser informada.")
                                                                                     Escolhe("1")
                                                                                     Clica(f.cmdPlist_000)
                                                                                     Assert.Equal("Matriz", f.lblNroFilial.Caption)
