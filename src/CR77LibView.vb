@@ -33,7 +33,7 @@ Public Module CR77LibView
         Return CR_fMensagem("Deseja encerrar o módulo?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "Encerramento") <> MsgBoxResult.Yes
     End Function
 
-    ''' <summary>True when a window of another program has pTitulo in its title.</summary>
+    ''' <summary>True when a window of another program has pTitulo in its title (under X11 too, where processes tell no titles).</summary>
     Public Function CR_f76Executando(ByVal pTitulo As String) As Boolean
         For Each p As Process In Process.GetProcesses()
             Try
@@ -41,7 +41,35 @@ Public Module CR77LibView
             Catch ex As Exception
             End Try
         Next
-        Return False
+        Try
+            Dim d As IntPtr = XOpenDisplay(IntPtr.Zero)
+            If d = IntPtr.Zero Then Return False
+            CR_f76Executando = fJanelaX11(d, XDefaultRootWindow(d), pTitulo)
+            XCloseDisplay(d)
+        Catch ex As Exception
+        End Try
+    End Function
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal pNome As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11.so.6" (ByVal pDisplay As IntPtr) As IntPtr
+    Private Declare Function XQueryTree Lib "libX11.so.6" (ByVal pDisplay As IntPtr, ByVal pJanela As IntPtr, ByRef pRaiz As IntPtr, ByRef pPai As IntPtr, ByRef pFilhos As IntPtr, ByRef pQtd As Integer) As Integer
+    Private Declare Function XFetchName Lib "libX11.so.6" (ByVal pDisplay As IntPtr, ByVal pJanela As IntPtr, ByRef pNome As IntPtr) As Integer
+    Private Declare Function XFree Lib "libX11.so.6" (ByVal p As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal pDisplay As IntPtr) As Integer
+
+    ' True when window w or one below it has pTitulo in its name.
+    Private Function fJanelaX11(ByVal d As IntPtr, ByVal w As IntPtr, ByVal pTitulo As String) As Boolean
+        Dim raiz, pai, filhos, nome As IntPtr, n As Integer
+        If XFetchName(d, w, nome) <> 0 AndAlso nome <> IntPtr.Zero Then
+            Dim s As String = Runtime.InteropServices.Marshal.PtrToStringAnsi(nome)
+            XFree(nome)
+            If InStr(s, pTitulo, CompareMethod.Text) > 0 Then Return True
+        End If
+        If XQueryTree(d, w, raiz, pai, filhos, n) = 0 Then Return False
+        For i = 0 To n - 1
+            If fJanelaX11(d, Runtime.InteropServices.Marshal.ReadIntPtr(filhos, i * IntPtr.Size), pTitulo) Then fJanelaX11 = True : Exit For
+        Next
+        If filhos <> IntPtr.Zero Then XFree(filhos)
     End Function
 
     ''' <summary>Enter in a one-line box moves to the next field, as Tab does.</summary>
@@ -58,15 +86,13 @@ Public Module CR77LibView
         End If
     End Sub
 
-    ''' <summary>"Grava a tela": saves a picture of the active window in the temporary folder.</summary>
+    ''' <summary>"Grava a tela": starts the screen recorder (GravaTela.exe on the path).</summary>
     Public Sub sAbreGravador()
-        Dim frm As Form = If(CType(FMDI, Form).ActiveMdiChild, CType(FMDI, Form))
-        Dim arq As String = System.IO.Path.Combine(HSIS.DiretorioTemp, "Tela_" & Format(Now, "yyyyMMdd_HHmmss") & ".png")
-        Using bmp As New System.Drawing.Bitmap(frm.Width, frm.Height)
-            frm.DrawToBitmap(bmp, New System.Drawing.Rectangle(0, 0, frm.Width, frm.Height))
-            bmp.Save(arq, System.Drawing.Imaging.ImageFormat.Png)
-        End Using
-        CR_fMensagem("Tela gravada em " & arq, MsgBoxStyle.Information, "Grava Tela")
+        On Error GoTo L_ERRO
+        Shell("GravaTela.exe", AppWinStyle.NormalFocus)
+        Exit Sub
+L_ERRO:
+        J_sExibeMsg(Err, "Grava Tela")
     End Sub
 
 End Module

@@ -209,7 +209,7 @@ L_ERRO:
                             P_Rec(3).Privilegio = .PrivilegioIndividual
                         Case "JUIZES"
                             P_Rec(4).Privilegio = .PrivilegioIndividual
-                        Case "MOTAUD"
+                        Case "MOTJUD"
                             P_Rec(5).Privilegio = .PrivilegioIndividual
                         Case "MOTDEP"
                             P_Rec(6).Privilegio = .PrivilegioIndividual

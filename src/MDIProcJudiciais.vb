@@ -292,7 +292,7 @@ SaiErro:
 			
 			Case 0
 				' Selecting a company is refused while any child form is open.
-				If Not FMDI.ActiveForm Is Nothing Then
+				If Not FMDI.ActiveMdiChild Is Nothing Then
 					Call oErr.CR_ExibeErros(725, "", crMsgBox, "Seleção", 1)
 				Else
 					picSelEmp.Visible = True
@@ -306,7 +306,7 @@ SaiErro:
 				' A Tag of "D" marks the module as unlocked and "B" as locked. Both the lock and
 				' unlock branches must keep this in step.
 				If FMDI.mnuArqOpc(3).Tag = "D" Then
-					If Not FMDI.ActiveForm Is Nothing Then
+					If Not FMDI.ActiveMdiChild Is Nothing Then
 						Call MsgBox6("Feche todas as telas para bloquear o Módulo!", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Seleção")
 					Else
 						Call sSetStatus(0)

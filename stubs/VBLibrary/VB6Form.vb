@@ -105,6 +105,25 @@ Namespace VBLibrary
             End Set
         End Property
 
+        ' VB6 form positions are in twips.
+        Public Shadows Property Top As Integer
+            Get
+                Return MyBase.Top * 15
+            End Get
+            Set(value As Integer)
+                MyBase.Top = value \ 15
+            End Set
+        End Property
+
+        Public Shadows Property Left As Integer
+            Get
+                Return MyBase.Left * 15
+            End Get
+            Set(value As Integer)
+                MyBase.Left = value \ 15
+            End Set
+        End Property
+
         Public Property Caption As String
             Get
                 Return Text
@@ -187,6 +206,7 @@ Namespace VBLibrary
         Protected Overrides Sub SetVisibleCore(value As Boolean)
             If value AndAlso Not mModal Then AttachMdi(False)
             MyBase.SetVisibleCore(value)
+            If value AndAlso mModal Then Enabled = True
         End Sub
 
         ' Raises QueryUnload and Unload; True when a handler cancelled.

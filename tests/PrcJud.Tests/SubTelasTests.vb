@@ -7,7 +7,7 @@ Imports VBLibrary
 <Collection("db")>
 Public Class SubTelasTests
     Implements IDisposable
-    Private Const N As String = "00077712320245020001"
+    Private Const N As String = "77712202450201234"
     Private Const INCLUI As Short = 3, EDITA As Short = 4, EXCLUI As Short = 5, SALVA As Short = 6
     Private ReadOnly Msgs As New List(Of String)
     Private ReadOnly Caso As f77CadProcesso
@@ -84,26 +84,232 @@ Public Class SubTelasTests
         Msgs.Clear()
     End Sub
 
+    ' In the picker of type T that is open: the grid row showing texto, then Selecionar if still open.
+    Private Shared Sub Seleciona(Of T As VB6Form)(ByVal texto As String)
+        Dim p = Application.OpenForms.OfType(Of T)().Last()
+        Dim g = Todos(p).OfType(Of VB6MSFlexGrid)().First()
+        For r = 1 To g.Rows - 1
+            For k = 0 To g.Cols - 1
+                If g.TextMatrix(r, k) = texto Then g.Row = r : Clica(g) : GoTo Achou
+            Next
+        Next
+        Throw New Exception(texto & " not in picker")
+Achou:
+        If Not p.IsDisposed AndAlso p.Visible Then Botao(p, 2)
+    End Sub
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    ' A pick list answered with the row of code cod.
+    Private Shared Sub Lista(ByVal botao As Control, ByVal cod As String)
+        CRLib80.CRLista.Escolha = Function(t, l) l.ToList().FindIndex(Function(r) r(0) = cod)
+        Clica(botao)
+        CRLib80.CRLista.Escolha = Nothing
+    End Sub
+
+    ' One message shown (a check the screen makes), nothing written.
+    Private Sub Um()
+        Assert.True(Msgs.Count = 1, String.Join(" / ", Msgs))
+        Msgs.Clear()
+    End Sub
+
+    Private Shared Function Conta(ByVal t As String) As Long
+        Return CLng(Q("SELECT COUNT(*) FROM " & t & " = '" & N & "'"))
+    End Function
+
+    ' The phase 7 of 01/02/2024 opened on the phases screen, and the screen that its button opens.
+    Private Function DaFase(Of T As Form)(ByVal botao As Func(Of f77CadProcFase, Control)) As T
+        Cnx.Execute("INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('" & N & "', 7, '2024-02-01')")
+        Dim f = Abriu(Of f77CadProcFase)(Caso.cmdFases)
+        Assert.True(Linha(f.grGrid, 0, "01/02/2024"))
+        Dim s = Abriu(Of T)(botao(f))
+        Dim df = CallByName(s, "txDataFase", CallType.Get)
+        Assert.Equal({N, "7", "01/02/2024"}, {CallByName(s, "TxProcesso", CallType.Get).Text, CallByName(s, If(TypeOf s Is f77CadProcPrazo, "txTipoFase", "txCodFase"), CallType.Get).Text, If(TypeOf df Is VB6MaskEdBox, df.FormattedText, df.Text)})
+        Return s
+    End Function
+
     <Fact>
     Public Sub Fases()
-        Cnx.Execute("INSERT INTO CPJ_TIPO_FASE (Codigo, Denominacao) VALUES (971, 'Audiência inicial')")
+        Cnx.Execute("INSERT INTO CPJ_TIPO_FASE (Codigo, Denominacao) VALUES (971, 'Audiência inicial'), (972, 'Recurso')")
         Try
             Dim f = Abriu(Of f77CadProcFase)(Caso.cmdFases)
             Assert.Equal({N, VB6Methods.Format6(N, "#####-####-###-##-##-#")}, {f.TxProcesso.Text, f.TxProcessoEd.Text})
             Botao(f, INCLUI)
-            Botao(f, SALVA)
-            Disse("")
-            Clica(f.cmdPlst)
-            Dim p = Application.OpenForms.OfType(Of f77CadTipoFase)().Last()
-            Linha(p.grGrid, 0, "971")
-            Botao(p, 2)
             f.txDataFase.Text = "01/02/2024"
+            Botao(f, SALVA)
+            Um()
+            Clica(f.cmdPlst)
+            Seleciona(Of f77CadTipoFase)("0971")
             f.txObservacao.Text = "Primeira"
             Botao(f, SALVA)
+            Clica(f.cmdIncluProximo)
+            Clica(f.cmdPlst)
+            Seleciona(Of f77CadTipoFase)("0972")
+            f.txDataFase.Text = "01/03/2024"
+            Botao(f, SALVA)
+            Botao(f, 7)
             Calado()
-            Assert.Equal("Primeira", Q("SELECT Observacao1 FROM CPJ_PROCESSO_FASE WHERE Numero = '" & N & "' AND TipoFase = 971"))
+            Assert.Equal(2L, Conta("CPJ_PROCESSO_FASE WHERE Numero"))
+            Assert.True(Linha(f.grGrid, 1, "972"))
+            Botao(f, EDITA)
+            f.txObservacao.Text = "Segunda"
+            Botao(f, SALVA)
+            Assert.Equal("Segunda", Q("SELECT Observacao1 FROM CPJ_PROCESSO_FASE WHERE Numero = '" & N & "' AND TipoFase = 972"))
+            Cnx.Execute("INSERT INTO CPJ_FASE_AUDIENCIA (Processo, CodFase, DataFase, DataAudiencia) VALUES ('" & N & "', 971, '2024-02-01', '2024-02-10')")
+            Botao(f, 7)
+            Assert.True(Linha(f.grGrid, 1, "971"))
+            Botao(f, EXCLUI)
+            Um()
+            Calado()
+            Assert.Equal({1L, 0L}, {Conta("CPJ_PROCESSO_FASE WHERE Numero"), Conta("CPJ_FASE_AUDIENCIA WHERE Processo")})
+            Assert.False(Linha(f.grGrid, 1, "971", False))
         Finally
-            Cnx.Execute("DELETE FROM CPJ_TIPO_FASE WHERE Codigo = 971")
+            Cnx.Execute("DELETE FROM CPJ_TIPO_FASE WHERE Codigo IN (971, 972)")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Audiencias()
+        Cnx.Execute("INSERT INTO CPJ_MOTIVO_AUDIENCIA (Codigo, Denominacao) VALUES (981, 'Redesignada')")
+        Try
+            Dim a = DaFase(Of f77CadFaseAudiencia)(Function(f) f.cmdAudiencias)
+            Botao(a, INCLUI)
+            Assert.Equal("01/02/2024", a.txDataAudiencia.Text)
+            a.txDataAudiencia.Text = "05/03/2024"
+            Botao(a, SALVA)
+            Disse("Falta hora")
+            a.txHoraAudiencia.Text = "14:30"
+            Clica(a.cmdMotAud)
+            Seleciona(Of f77CadMotivoAudiencia)("0981")
+            a.txObservacao.Text = "Com testemunhas"
+            Botao(a, SALVA)
+            Calado()
+            Assert.True(Linha(a.grGrid, 0, "05/03/2024"))
+            Assert.Equal({"14:30", "981", "Redesignada"}, {a.txHoraAudiencia.FormattedText, a.txCodMotivo.Text, a.lblMotivo.Caption})
+            Botao(a, EDITA)
+            a.txHoraAudiencia.Text = "15:00"
+            Botao(a, SALVA)
+            Assert.Equal("15:00", Q("SELECT HoraAudiencia FROM CPJ_FASE_AUDIENCIA WHERE Processo = '" & N & "'"))
+            Assert.True(Linha(a.grGrid, 0, "05/03/2024"))
+            Botao(a, EXCLUI)
+            Um()
+            Assert.Equal(0L, Conta("CPJ_FASE_AUDIENCIA WHERE Processo"))
+        Finally
+            Cnx.Execute("DELETE FROM CPJ_MOTIVO_AUDIENCIA WHERE Codigo = 981")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BloqueioBancario()
+        Dim b = DaFase(Of f77CadFaseBloqueioBanco)(Function(f) f.cmdBloqBanco)
+        Botao(b, INCLUI)
+        b.txDataBloqueio.Text = "20/03/2024"
+        b.txValorBloqueado.Text = "2500,75"
+        Botao(b, SALVA)
+        Disse("Falta Código do Banco")
+        Lista(b.cmdCodBanco, "0010001")
+        b.txNumeroConta.Text = "123-4"
+        Botao(b, SALVA)
+        Calado()
+        Assert.Equal("2500.75", Q("SELECT ValorBloqueado FROM CPJ_FASE_BLOQUEIOBANCO WHERE Processo = '" & N & "' AND CodBanco = '0010001'").ToString().Replace(",", "."))
+        Assert.True(Linha(b.grGrid, 0, "20/03/2024"))
+        Botao(b, EDITA)
+        b.chkPagto.Value = VBRUN.CheckBoxConstants.vbChecked
+        Botao(b, SALVA)
+        Assert.Equal("1", CStr(Q("SELECT Pagto FROM CPJ_FASE_BLOQUEIOBANCO WHERE Processo = '" & N & "'")))
+        Assert.True(Linha(b.grGrid, 0, "20/03/2024"))
+        Botao(b, EXCLUI)
+        Um()
+        Assert.Equal(0L, Conta("CPJ_FASE_BLOQUEIOBANCO WHERE Processo"))
+    End Sub
+
+    <Fact>
+    Public Sub BloqueioDeBens()
+        Dim b = DaFase(Of f77CadFaseBloqueioBens)(Function(f) f.cmdBloqBens)
+        Botao(b, INCLUI)
+        b.txNroBem.Text = "B-1"
+        b.txNomeBem.Text = "Veículo"
+        b.txValorReal.Text = "dez mil"
+        Botao(b, SALVA)
+        Um()
+        b.txValorReal.Text = "10000"
+        b.txValorPenhorado.Text = "8000,5"
+        Botao(b, SALVA)
+        Calado()
+        Assert.Equal("8000.50", Q("SELECT ValorPenhorado FROM CPJ_FASE_BLOQUEIOBENS WHERE Processo = '" & N & "' AND NroBem = 'B-1'").ToString().Replace(",", "."))
+        Assert.True(Linha(b.grGrid, 0, "01/02/2024"))
+        Botao(b, EDITA)
+        b.txNomeBem.Text = "Caminhão"
+        Botao(b, SALVA)
+        Assert.Equal("Caminhão", Q("SELECT NomeBem FROM CPJ_FASE_BLOQUEIOBENS WHERE Processo = '" & N & "'"))
+        Assert.True(Linha(b.grGrid, 0, "01/02/2024"))
+        Botao(b, EXCLUI)
+        Um()
+        Assert.Equal(0L, Conta("CPJ_FASE_BLOQUEIOBENS WHERE Processo"))
+    End Sub
+
+    <Fact>
+    Public Sub DepositosJudiciais()
+        Cnx.Execute("INSERT INTO CPJ_MOTIVO_DEPOSITO (Codigo, Denominacao) VALUES (982, 'Recursal')")
+        Try
+            Dim d = DaFase(Of f77CadFaseDepJud)(Function(f) f.cmdDepJud)
+            For Each x In {"10/03/2024|1000,50|1", "11/03/2024|200|0"}
+                Dim v = x.Split("|"c)
+                Botao(d, INCLUI)
+                d.txDataDeposito.Text = v(0)
+                d.txValor.Text = v(1)
+                If v(2) = "0" Then d.chkPago.Value = 0
+                If Msgs.Count = 0 Then Botao(d, SALVA) : Disse("Falta Motivo")
+                Clica(d.cmdMotAud)
+                Seleciona(Of f77CadMotivoDeposito)("0982")
+                Botao(d, SALVA)
+            Next
+            Calado()
+            Assert.Equal(2L, Conta("CPJ_FASE_DEPJUDICIAL WHERE Processo"))
+            Assert.True(Linha(d.grGrid, 0, "11/03/2024"))
+            Assert.Equal({"982", "Crédito"}, {d.txCodMotivo.Text, d.lblCredDeb.Caption})
+            Botao(d, EDITA)
+            d.txValor.Text = "300"
+            d.chkPago.Value = 1
+            Botao(d, SALVA)
+            Assert.True(Linha(d.grGrid, 0, "10/03/2024"))
+            Botao(d, EXCLUI)
+            Um()
+            Assert.Equal("300.00", Q("SELECT SUM(Valor) FROM CPJ_FASE_DEPJUDICIAL WHERE Pago = 1 AND Processo = '" & N & "'").ToString().Replace(",", "."))
+            HSIS.CustomID = "DMS0000"
+            Botao(d, 1)
+            Assert.Equal("300,00", Caso.txValorDepRecursais.Text)
+            Assert.Equal("300.00", Q("SELECT ValorDepRecursais FROM CPJ_PROCESSO WHERE Numero = '" & N & "'").ToString().Replace(",", "."))
+        Finally
+            HSIS.CustomID = ""
+            Cnx.Execute("DELETE FROM CPJ_MOTIVO_DEPOSITO WHERE Codigo = 982")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Prazos()
+        Dim p = DaFase(Of f77CadProcPrazo)(Function(f) f.cmdPrazos)
+        Botao(p, INCLUI)
+        Botao(p, SALVA)
+        Disse("Data Inválida")
+        p.txDataPublicacao.Text = "01/04/2024"
+        Lista(p.cmdPLst, "1")
+        Assert.Equal({"1", "Contestação", "16/04/2024"}, {p.txCodigoPrazo.Text, p.lblPrazo.Caption, p.txDataVencimento.FormattedText})
+        Botao(p, SALVA)
+        Calado()
+        Assert.Equal(New Date(2024, 4, 16), Q("SELECT DataVencimento FROM CPJ_PROCESSO_PRAZO WHERE CodProcesso = '" & N & "' AND CodigoPrazo = '1'"))
+        Assert.True(Linha(p.grGrid, 0, "1"))
+        Assert.Equal("15", p.grGrid.TextMatrix(p.grGrid.Row, 2))
+        Botao(p, EDITA)
+        p.txDataProtocolo.Text = "10/04/2024"
+        Botao(p, SALVA)
+        Assert.Equal(New Date(2024, 4, 10), Q("SELECT DataProtocolo FROM CPJ_PROCESSO_PRAZO WHERE CodProcesso = '" & N & "'"))
+        Assert.True(Linha(p.grGrid, 0, "1"))
+        Botao(p, EXCLUI)
+        Um()
+        Calado()
+        Assert.Equal(0L, Conta("CPJ_PROCESSO_PRAZO WHERE CodProcesso"))
     End Sub
 End Class
