@@ -175,7 +175,11 @@ TrataErro:
         Try
             Process.Start(sCaminho)
         Catch
-            Process.Start("xdg-open", """" & sCaminho & """")
+            Try
+                Process.Start("xdg-open", """" & sCaminho & """")
+            Catch ex As Exception
+                VBLibrary.VB6Methods.MsgBox6("Não foi possível abrir o arquivo: " & ex.Message, MsgBoxStyle.Critical, "Documentos")
+            End Try
         End Try
     End Sub
 

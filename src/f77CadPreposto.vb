@@ -89,6 +89,7 @@ Partial Friend Class f77CadPreposto
         sLimpaTela()
 
         txtCodPreposto.Text = lCodPreposto
+        lCodPessoa = 0
 
         ' Checked means the data comes from the employee selector and the frame is read-only.
         ' Unchecked locks and resets the selector for manual entry.

@@ -180,6 +180,7 @@ Partial Friend Class f77CadProcFase
         Me.cmdDocumentos.Enabled = False
     End Sub
     Private Sub cmdPLst_Click() Handles cmdPlst.Click
+        fCadTF = New f77CadTipoFase
         Call fCadTF.Exibe(True, Val(txTipoFase.Text))
     End Sub
     Private Sub cmdPrazos_Click() Handles cmdPrazos.Click

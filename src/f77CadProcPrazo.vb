@@ -65,6 +65,7 @@ Friend Class f77CadProcPrazo
         CRTBAR1.CR_SetBarra("1222200")
         fModoExibe = ModoSelecao
         iCodigo = pCodigo
+        TxProcesso.Text = mNumero : txTipoFase.Text = mTipoFase : txDataFase.Text = mDataFase
         ' Types 1 and 2 pick one of two number layouts. Any other value shows the number
         ' unformatted.
         If mTipoCnjTst = 1 Then
@@ -327,6 +328,7 @@ Err_sLimpaTela:
             .BDConexao = BDConexao
         End With
         CR_s77SetRPreviewDim(Report1, lblTitulo.Caption)
+        sUsrPrivInd = J_CPJ.I_sPrivilegiosCustom
         SSTab1.Tab = 0 : SSTab1.TabCaption(1) = "..." : SSTab1.TabEnabled(1) = False
         TxProcesso.Text = mNumero
         txTipoFase.Text = mTipoFase

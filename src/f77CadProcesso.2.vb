@@ -317,6 +317,7 @@ Partial Friend Class f77CadProcesso
             VB6Methods.Load6(fCadHistPedidos)
             ' Set the item NumeroProcesso with the value txNumero.Text
             fCadHistPedidos.NumeroProcesso = txNumero.Text
+            fCadHistPedidos.QuandidadeMeses = nQtdMeses
 
             ' Se marcado o CheckBox de Conjeto de Teste
             If chkCnjTst(0).Value = VBRUN.CheckBoxConstants.vbChecked Then

@@ -355,7 +355,6 @@ Processa_Erro:
     End Sub
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
-        My.Forms.f77ProcOcorrImp = Nothing
     End Sub
 
     ''' <summary>

@@ -145,7 +145,7 @@ Partial Friend Class f77ProcPrazosImp
             ' Each date becomes a report Date(y,m,d) literal taken from CDate of the typed text. A
             ' value with year 2024, month 2 and day 1 gives Date(2024,2,1), so the text must parse
             ' under the current culture.
-            sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_PRAZO.DataPublicacao} in Date(" & Year(CDate(sDtIni)) & "," & Month(CDate(sDtIni)) & "," & Day(CDate(sDtIni)) & ") to  Date(" & Year(CDate(sDtFin)) & "," & Month(CDate(sDtFin)) & "," & Day(CDate(sDtFin)) & ")"
+            sSelFormula = sSelFormula & " AND {CPJ_PROCESSO.DataEntrada} in Date(" & Year(CDate(sDtIni)) & "," & Month(CDate(sDtIni)) & "," & Day(CDate(sDtIni)) & ") to  Date(" & Year(CDate(sDtFin)) & "," & Month(CDate(sDtFin)) & "," & Day(CDate(sDtFin)) & ")"
         End If
         ' ARMAZENA DATA DE Publicação ---------------------------------------------------------------
         If sPubIni <> "" Then
@@ -172,7 +172,7 @@ Partial Friend Class f77ProcPrazosImp
         End If
 
         'Somente RECLAMANTES PREPONDERANTES
-        sSelFormula = sSelFormula & "AND (isNull({CPJ_PROCESSO_RECTE.PREPONDERANTE}) = False AND {CPJ_PROCESSO_RECTE.PREPONDERANTE} <> 0) "
+        sSelFormula = sSelFormula & " AND (isNull({CPJ_PROCESSO_RECTE.PREPONDERANTE}) = False AND {CPJ_PROCESSO_RECTE.PREPONDERANTE} <> 0) "
 
         Report1.SelectionFormula = sSelFormula
 
@@ -319,7 +319,6 @@ TrataErro:
     End Sub
 
     Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
-        f77BloqueioImp = Nothing
     End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change

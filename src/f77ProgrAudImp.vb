@@ -196,7 +196,6 @@ TratarErro:
 	End Sub
 	
 	Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
-		My.Forms.f77BloqueioImp = Nothing
 	End Sub
 	
 	

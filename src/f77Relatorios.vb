@@ -48,14 +48,14 @@ Friend Class f77Relatorios
                 If CRLib80.CRBiblioteca.GetTextBoxValue(mskDtIni) <> "" Then
                     ' A blank date box skips this check, so either end of the hearing range may be
                     ' left empty; only non-blank text must parse as a date.
-                    If VB6Methods.IsDate6(CRLib80.CRBiblioteca.GetTextBoxValue(mskDtIni)) = False Then
+                    If VB6Methods.IsDate6(mskDtIni.FormattedText) = False Then
                         oErr.CR_ExibeErros(22, "", 16, "Crítica", 1)
                         mskDtIni.SetFocus()
                         Exit Sub
                     End If
                 End If
                 If CRLib80.CRBiblioteca.GetTextBoxValue(mskDtFim) <> "" Then
-                    If VB6Methods.IsDate6(CRLib80.CRBiblioteca.GetTextBoxValue(mskDtFim)) = False Then
+                    If VB6Methods.IsDate6(mskDtFim.FormattedText) = False Then
                         oErr.CR_ExibeErros(22, "", 16, "Crítica", 1)
                         mskDtFim.SetFocus()
                         Exit Sub

@@ -251,6 +251,7 @@ Friend Class o77CadProcImpetr
       mvObj.ValorFGTS = 0 & CR77Lib.oLib.CR_fFormataValor(mDset.Fields("ValorFGTS").Value)
       mvObj.ValorCustas = 0 & CR77Lib.oLib.CR_fFormataValor(mDset.Fields("ValorCustas").Value)
       mvObj.CodAdvRecte = 0 & mDset.Fields("CodAdvRecte").Value
+      mvObj.UltSituacao = "" & mDset.Fields("mteUltSituacao").Value
       mvObj.DataDeposito = "" & mDset.Fields("DataDeposito").Value
       mvObj.Valor = 0 & mDset.Fields("Valor").Value
       mvObj.Pago = 0 & mDset.Fields("Pago").Value

@@ -45,10 +45,10 @@ Namespace CROpcMgr80
                 f.Controls.AddRange(New Control() {grade, rodape})
                 f.AcceptButton = ok : f.CancelButton = cancela
                 If f.ShowDialog() <> DialogResult.OK Then Return False
+                For Each r As DataGridViewRow In grade.Rows
+                    CRLib80.CRConexao.Executa(CR_Conexao, "UPDATE SIS_OPCAO_MODULO SET Valor = ? WHERE NroModulo = ? AND NroOpcao = ?", "" & r.Cells(2).Value, CR_NroModulo, r.Cells(0).Value).Close()
+                Next
             End Using
-            For Each r As DataGridViewRow In grade.Rows
-                CRLib80.CRConexao.Executa(CR_Conexao, "UPDATE SIS_OPCAO_MODULO SET Valor = ? WHERE NroModulo = ? AND NroOpcao = ?", "" & r.Cells(2).Value, CR_NroModulo, r.Cells(0).Value).Close()
-            Next
             If CR_AuditAtiva Then Call New CRAudit80.CRTrilhaAuditoria().CR_Registra("Opções do Módulo/Altera")
             Return True
         End Function

@@ -25,7 +25,6 @@ Namespace VBLibrary
         Private ReadOnly mItem As ToolStripItem
         Private mKey As String = ""
         Private mEnabled As Boolean = True
-        Private mVisible As Boolean = True
 
         Public Sub New()
         End Sub
@@ -55,16 +54,6 @@ Namespace VBLibrary
             Set(value As Boolean)
                 mEnabled = value
                 If mItem IsNot Nothing Then mItem.Enabled = value
-            End Set
-        End Property
-
-        Public Property Visible As Boolean
-            Get
-                Return If(mItem Is Nothing, mVisible, mItem.Available)
-            End Get
-            Set(value As Boolean)
-                mVisible = value
-                If mItem IsNot Nothing Then mItem.Available = value
             End Set
         End Property
     End Class
@@ -261,25 +250,32 @@ Namespace VBLibrary
         Public Property FileName As String = ""
         Public Property InitDir As String = ""
 
+        ''' <summary>When set, answers Action in place of the window: the file name chosen, Nothing to cancel (for tests).</summary>
+        Public Shared Property Responde As Func(Of VB6CommonDialog, String)
+
         ' Action 1 shows Open, 2 shows Save; a cancel raises 32755 when CancelError is set.
         Public Property Action As Short
             Get
                 Return 0
             End Get
             Set(value As Short)
-                Dim dlg As FileDialog = If(value = 2, CType(New SaveFileDialog(), FileDialog), New OpenFileDialog())
-                Using dlg
-                    dlg.Title = DialogTitle
-                    dlg.Filter = Filter
-                    dlg.FileName = FileName
-                    dlg.InitialDirectory = InitDir
-                    If dlg.ShowDialog(TryCast(ParentForm, IWin32Window)) = DialogResult.OK Then
-                        FileName = dlg.FileName
-                    ElseIf CancelError Then
-                        Err.Raise(32755, , "Cancel was selected.")
-                    End If
-                End Using
+                Dim sNome As String = If(Responde Is Nothing, Mostra(value), Responde(Me))
+                If sNome IsNot Nothing Then
+                    FileName = sNome
+                ElseIf CancelError Then
+                    Err.Raise(32755, , "Cancel was selected.")
+                End If
             End Set
         End Property
+
+        Private Function Mostra(ByVal value As Short) As String
+            Using dlg As FileDialog = If(value = 2, CType(New SaveFileDialog(), FileDialog), New OpenFileDialog())
+                dlg.Title = DialogTitle
+                dlg.Filter = Filter
+                dlg.FileName = FileName
+                dlg.InitialDirectory = InitDir
+                Return If(dlg.ShowDialog(TryCast(ParentForm, IWin32Window)) = DialogResult.OK, dlg.FileName, Nothing)
+            End Using
+        End Function
     End Class
 End Namespace

@@ -399,14 +399,10 @@ Namespace VBLibrary
             End Get
         End Property
 
-        Public Property List(i As Integer) As String
+        Public ReadOnly Property List(i As Integer) As String
             Get
                 Return ItemOf(Items, i).Text
             End Get
-            Set(value As String)
-                ItemOf(Items, i).Text = value
-                Items(i) = Items(i)
-            End Set
         End Property
 
         Public Property ItemData(i As Integer) As Integer
@@ -422,10 +418,6 @@ Namespace VBLibrary
             mNewIndex = ListAdd(Items, item, If(index Is Nothing, -1, CInt(index)))
         End Sub
 
-        Public Sub RemoveItem(index As Integer)
-            Items.RemoveAt(index)
-        End Sub
-
         Public Sub Clear()
             Items.Clear()
             mNewIndex = -1
@@ -435,22 +427,7 @@ Namespace VBLibrary
     Public Class VB6ListBox
         Inherits ListBox
 
-        Public Shadows Event Click()
         Private mNewIndex As Integer = -1
-
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            If Not VB6Form.Initializing Then RaiseEvent Click()
-        End Sub
-
-        Public Property ListIndex As Integer
-            Get
-                Return SelectedIndex
-            End Get
-            Set(value As Integer)
-                SelectedIndex = value
-            End Set
-        End Property
 
         Public ReadOnly Property ListCount As Integer
             Get
@@ -464,14 +441,10 @@ Namespace VBLibrary
             End Get
         End Property
 
-        Public Property List(i As Integer) As String
+        Public ReadOnly Property List(i As Integer) As String
             Get
                 Return ItemOf(Items, i).Text
             End Get
-            Set(value As String)
-                ItemOf(Items, i).Text = value
-                Items(i) = Items(i)
-            End Set
         End Property
 
         Public Property ItemData(i As Integer) As Integer
@@ -494,10 +467,6 @@ Namespace VBLibrary
 
         Public Sub AddItem(item As String, Optional index As Object = Nothing)
             mNewIndex = ListAdd(Items, item, If(index Is Nothing, -1, CInt(index)))
-        End Sub
-
-        Public Sub RemoveItem(index As Integer)
-            Items.RemoveAt(index)
         End Sub
 
         Public Sub Clear()

@@ -9,7 +9,7 @@ Namespace VBLibrary
     End Interface
 
     Public Class VB6ControlArray(Of T As Class)
-        Implements IVB6ControlArray, IEnumerable(Of T)
+        Implements IVB6ControlArray
 
         Private ReadOnly items As New SortedDictionary(Of Short, T)
         Private wired As Boolean
@@ -40,20 +40,6 @@ Namespace VBLibrary
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return items.Count
-            End Get
-        End Property
-
-        Public Function UBound() As Short
-            Return items.Keys.Max()
-        End Function
-
-        Public Function LBound() As Short
-            Return items.Keys.Min()
-        End Function
-
         Private Sub Wire(form As Object, arrayName As String) Implements IVB6ControlArray.Wire
             If wired Then Return
             wired = True
@@ -67,7 +53,13 @@ Namespace VBLibrary
             If m Is Nothing Then Return
             For Each kv In items
                 Dim idx = kv.Key
-                Dim handler As Action = Sub() m.Invoke(form, New Object() {idx})
+                Dim handler As Action = Sub()
+                                            Try
+                                                m.Invoke(form, New Object() {idx})
+                                            Catch ex As TargetInvocationException
+                                                Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+                                            End Try
+                                        End Sub
                 Dim el As Object = kv.Value
                 If TypeOf el Is VB6OptionButton Then
                     AddHandler DirectCast(el, VB6OptionButton).Click, Sub() handler()
@@ -80,13 +72,5 @@ Namespace VBLibrary
                 End If
             Next
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
-            Return items.Values.GetEnumerator()
-        End Function
-
-        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return GetEnumerator()
-        End Function
     End Class
 End Namespace

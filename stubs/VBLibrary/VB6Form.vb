@@ -12,10 +12,8 @@ Namespace VBLibrary
         Private mLoaded As Boolean
         Private mUnloading As Boolean
         Private mModal As Boolean
-        Private mUnloadMode As Short
-        Private mBorderStyle As VBRUN.FormBorderStyleConstants = VBRUN.FormBorderStyleConstants.vbSizable
-        Private mMaxButton As Boolean = True
-        Private mMinButton As Boolean = True
+        Private mBorderStyle As VBRUN.FormBorderStyleConstants?
+        Private mMaxButton, mMinButton As Boolean?
         Private mMousePointer As VBRUN.MousePointerConstants
         Private mToolTip As ToolTip
 
@@ -53,15 +51,17 @@ Namespace VBLibrary
             End Set
         End Property
 
+        ' Applies only what the designer set through the VB6 properties.
         Private Sub ApplyVB6Style()
-            Select Case mBorderStyle
+            If mMaxButton.HasValue Then MaximizeBox = mMaxButton.Value
+            If mMinButton.HasValue Then MinimizeBox = mMinButton.Value
+            If Not mBorderStyle.HasValue Then Return
+            Select Case mBorderStyle.Value
                 Case VBRUN.FormBorderStyleConstants.vbBSNone : FormBorderStyle = Windows.Forms.FormBorderStyle.None
                 Case VBRUN.FormBorderStyleConstants.vbFixedSingle : FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
                 Case VBRUN.FormBorderStyleConstants.vbFixedDialog : FormBorderStyle = Windows.Forms.FormBorderStyle.FixedDialog
                 Case Else : FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
             End Select
-            MaximizeBox = mMaxButton
-            MinimizeBox = mMinButton
         End Sub
 
         Private Sub WireControlArrays()
@@ -69,7 +69,7 @@ Namespace VBLibrary
             Do While t IsNot Nothing AndAlso t IsNot GetType(VB6Form)
                 For Each f As FieldInfo In t.GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
                     Dim arr = TryCast(f.GetValue(Me), IVB6ControlArray)
-                    If arr IsNot Nothing Then arr.Wire(Me, f.Name)
+                    If arr IsNot Nothing Then arr.Wire(Me, f.Name.TrimStart("_"c))
                 Next
                 t = t.BaseType
             Loop
@@ -77,7 +77,7 @@ Namespace VBLibrary
 
         Public Property BorderStyle As VBRUN.FormBorderStyleConstants
             Get
-                Return mBorderStyle
+                Return If(mBorderStyle, VBRUN.FormBorderStyleConstants.vbSizable)
             End Get
             Set(value As VBRUN.FormBorderStyleConstants)
                 mBorderStyle = value
@@ -87,7 +87,7 @@ Namespace VBLibrary
 
         Public Property MaxButton As Boolean
             Get
-                Return mMaxButton
+                Return MaximizeBox
             End Get
             Set(value As Boolean)
                 mMaxButton = value
@@ -97,7 +97,7 @@ Namespace VBLibrary
 
         Public Property MinButton As Boolean
             Get
-                Return mMinButton
+                Return MinimizeBox
             End Get
             Set(value As Boolean)
                 mMinButton = value
@@ -153,16 +153,8 @@ Namespace VBLibrary
 
         Public Function Controls6(name As String) As Object
             Dim found = Controls.Find(name, True)
-            If found.Length > 0 Then Return found(0)
-            Dim f = Me.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase Or BindingFlags.FlattenHierarchy)
-            Return If(f Is Nothing, Nothing, f.GetValue(Me))
+            Return If(found.Length > 0, found(0), Nothing)
         End Function
-
-        Friend ReadOnly Property IsLoaded As Boolean
-            Get
-                Return mLoaded
-            End Get
-        End Property
 
         Private Sub AttachMdi(modal As Boolean)
             If modal Then
@@ -239,6 +231,13 @@ Namespace VBLibrary
                 mLoaded = True
                 LoadedForms.Add(Me)
             End If
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If mInit Then initDepth -= 1
+            mInit = False
+            LoadedForms.Remove(Me)
+            MyBase.Dispose(disposing)
         End Sub
 
         Protected Overrides Sub OnFormClosed(e As FormClosedEventArgs)

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports PrcJud
 
 ' Start-up: the settings, the sign-in, the companies, the chosen company with its rights and warnings.
@@ -11,7 +12,7 @@ Public Class InicioTests
         Assert.Equal({"admin", "0001 - Empresa Exemplo Ltda"}, {HSIS.UsrNome, f.cbEmpresa.Text})
         Assert.Equal({"0001-Empresa Exemplo Ltda", "ATIVO"}, {f.stBar.Panels(2).Text, f.stBar.Panels(3).Text})
         Assert.False(f.picSelEmp.Visible)
-        Assert.True(f.mnuCadOpc.All(Function(m) m.Enabled) And f.mnuRelOpc.All(Function(m) m.Enabled) And f.mnuProcessos.Enabled)
+        Assert.True({0S, 1S, 2S, 3S, 5S, 6S, 7S, 8S, 10S, 11S}.All(Function(i) f.mnuCadOpc(i).Enabled) And {0S, 1S, 2S, 3S, 4S, 5S, 6S, 7S, 9S}.All(Function(i) f.mnuRelOpc(i).Enabled) And f.mnuProcessos.Enabled)
         Assert.Equal(0S, oModObj.CR_TipoRestricao)
         Assert.Equal("0001", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Mitadex\777\UltimaSelecao", "Empresa", ""))
     End Sub

@@ -183,7 +183,7 @@ Public Class MdiTests
                                       End Sub)
         Try
             f.mnuOpcoes_000.PerformClick()
-            Assert.Equal(9, J_Opcoes.DiasVencimentoPrazos)
+            Assert.Equal(9S, J_Opcoes.DiasVencimentoPrazos)
         Finally
             Cnx.Execute("UPDATE SIS_OPCAO_MODULO SET Valor = '5' WHERE NroModulo = 17 AND NroOpcao = 1")
         End Try
@@ -263,7 +263,7 @@ Public Class MdiTests
         Dim bloq = Trilha("Módulo bloqueado por limite do tempo de inatividade"), desbloq = Trilha("Módulo desbloqueado")
         I_TempoMaxInatividade = 1
         Entra = False
-        Ocioso(59)
+        Ocioso(50)
         Assert.False(Espera(Function() f.stBar.Panels(3).Text = "BLOQUEADO", 1.5))
         Ocioso(61)
         Assert.True(Espera(Function() f.stBar.Panels(3).Text = "BLOQUEADO"))

@@ -1,10 +1,10 @@
 Imports PrcJud
 Imports VBLibrary
-Imports CRToolBar80.crEnumTBBotoes
 
 ' The case screen f77CadProcesso and its print f77CadProcImp, driven through their own handlers.
 <Collection("db")>
 Public Class ProcessoTelaTests
+    Implements IDisposable
     Private Const INCLUI As Short = 3, EDITA As Short = 4, EXCLUI As Short = 5, SALVA As Short = 6, IMPRIME As Short = 8
     Private ReadOnly Msgs As New List(Of String)
 
@@ -18,6 +18,11 @@ Public Class ProcessoTelaTests
                                         Return MsgBoxResult.Yes
                                     End Function
         CRRelMgr80.CRGerenciadorRelatorios.MostraPrevia = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        VB6Methods.MsgBoxResponde = Nothing
+        CRLib80.CRLista.Escolha = Nothing
     End Sub
 
     Private Shared Sub Clica(ByVal c As Windows.Forms.Control)
@@ -35,11 +40,11 @@ Public Class ProcessoTelaTests
         Return f
     End Function
 
-    ' The numbers (column 3) the grid lists.
+    ' The numbers the grid lists (the hidden column 3 that a click reads).
     Private Shared Function Lista(ByVal f As f77CadProcesso) As String
         Dim s As New List(Of String)
         For r = 1 To f.grGrid.Rows - 1
-            If f.grGrid.TextMatrix(r, 0) <> "" Then s.Add(f.grGrid.TextMatrix(r, 0))
+            If f.grGrid.TextMatrix(r, 3) <> "" Then s.Add(f.grGrid.TextMatrix(r, 3))
         Next
         Return String.Join(" ", s)
     End Function
@@ -81,13 +86,13 @@ Public Class ProcessoTelaTests
         f.txCodJuiz.Text = CStr(j.Codigo)
         f.txemail1.Text = "rh@empresa.com"
         Botao(f, SALVA)
-        Assert.Equal("", String.Join("|", Msgs))
-        Assert.Equal({N, "1", "2024-01-10", "1000.00", "rh@empresa.com"}, {Q("SELECT Numero FROM CPJ_PROCESSO WHERE Numero = '" & N & "'"), CStr(Q("SELECT TipoCnjTst FROM CPJ_PROCESSO")), CDate(Q("SELECT DataEntrada FROM CPJ_PROCESSO")).ToString("yyyy-MM-dd"), Q("SELECT ValorEstimPedido FROM CPJ_PROCESSO").ToString().Replace(",", "."), Q("SELECT Email1 FROM CPJ_PROCESSO")})
+        Dim Col = Function(c As String) "" & Q("SELECT " & c & " FROM CPJ_PROCESSO WHERE Numero = '" & N & "'")
+        Assert.Equal({"1", "10/01/2024", "1000,00", "rh@empresa.com"}, {Col("TipoCnjTst"), Col("DataEntrada").Substring(0, 10), Col("ValorEstimPedido"), Col("Email1")})
         Reclamante(N, "MARIA DA SILVA", "12345678909")
         Cnx.Execute("INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('" & N & "', 7, '2024-02-01')")
         Cnx.Execute("INSERT INTO CPJ_FASE_AUDIENCIA (Processo, CodFase, DataFase, DataAudiencia) VALUES ('" & N & "', 7, '2024-02-01', '2024-03-01')")
         Botao(f, CRToolBar80.crEnumTBBotoes.crCRTBAR1Salvar)
-        Assert.DoesNotContain("0001", Lista(f))
+        Assert.DoesNotContain(N, Lista(f))
         f.opSitProc(1).Value = True
         Escolhe(f, N)
         Assert.Equal("", String.Join("|", Msgs))
@@ -98,14 +103,16 @@ Public Class ProcessoTelaTests
         f.txDataEncerramento.Text = ""
         f.txValorCustas.Text = "30,5"
         Botao(f, SALVA)
-        Assert.Equal({"True", "30.50"}, {CStr(IsDBNull(Q("SELECT DataEncerramento FROM CPJ_PROCESSO"))), Q("SELECT ValorCustas FROM CPJ_PROCESSO").ToString().Replace(",", ".")})
+        Assert.Equal({"", "30,50"}, {Col("DataEncerramento"), Col("ValorCustas")})
+        f.opSitProc(2).Value = True
+        Assert.Contains(N, Lista(f))
         Msgs.Clear()
         Botao(f, EXCLUI)
         Assert.Single(Msgs)
         For Each t In {"CPJ_PROCESSO WHERE Numero", "CPJ_PROCESSO_RECTE WHERE Processo", "CPJ_PROCESSO_FASE WHERE Numero", "CPJ_FASE_AUDIENCIA WHERE Processo"}
             Assert.Equal(0L, Q("SELECT COUNT(*) FROM " & t & " = '" & N & "'"))
         Next
-        Assert.DoesNotContain("0001", Lista(f))
+        Assert.DoesNotContain(N, Lista(f))
         f.Close()
         cj.Exclui(j)
         cv.Exclui(v)

@@ -12,7 +12,7 @@ Public Class RegistrosTests
 
     Public Sub New()
         CRLib80.CRConexao.Conexao = Cnx
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New Form
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New VB6Form
         CRRelMgr80.CRGerenciadorRelatorios.MostraPrevia = False
         VB6Methods.MsgBoxResponde = Function(p, b, t)
                                         Msgs.Add(p)
@@ -117,7 +117,7 @@ Public Class RegistrosTests
         Tecla(f, "IMPRIME")
         Dim r = CRRelMgr80.CRGerenciadorRelatorios.LastReport
         Assert.EndsWith(rpt & ".rpt", r.ReportFileName)
-        Assert.Equal("{" & campo & "} = " & c, r.SelectionFormula.Trim())
+        Assert.Equal("{" & campo & "}=" & c, Replace(r.SelectionFormula, " ", ""))
         Tecla(f, "CANCELA")
     End Sub
 
