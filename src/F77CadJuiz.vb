@@ -285,7 +285,7 @@ CRTBAR1Err:
                 ' A typed vara code is looked up through the vara screen, which fills the name
                 ' back in through fCadVara_Selecao.
                 If fCadVara Is Nothing OrElse fCadVara.IsDisposed Then fCadVara = New f77CadVara
-                fCadVara.Exibe(True, CShort(txtCodigoVara.Text))
+                fCadVara.Exibe(True, CShort(Val(txtCodigoVara.Text)))
             End If
         End If
     End Sub

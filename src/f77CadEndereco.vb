@@ -179,7 +179,7 @@ Friend Class f77CadEndereco
 				Else
 					oCadEnd.Edita((oEnd))
 				End If
-				oAudit.CR_Registra("Cad. Escr. Adv/" & (If(fInclusao, "Inclui/", "Edita/")) & "Código: " & CStr(iCodigo))
+				oAudit.CR_Registra("Cad. Endereços/" & (If(fInclusao, "Inclui/", "Edita/")) & "Código: " & CStr(iCodigo))
 				CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 				
 			Case "CANCELA"

@@ -221,6 +221,11 @@ Namespace VBLibrary
             MyBase.OnKeyUp(e)
         End Sub
 
+        ' Mono refuses the last free place of a mask whose Text keeps the literals; the mask itself checks each character.
+        Protected Overrides Function IsInputChar(charCode As Char) As Boolean
+            Return Not Char.IsControl(charCode) OrElse MyBase.IsInputChar(charCode)
+        End Function
+
         Public Sub SetFocus()
             VB6ControlHelper.SetFocus(Me)
         End Sub

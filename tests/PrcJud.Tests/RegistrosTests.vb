@@ -12,12 +12,12 @@ Public Class RegistrosTests
 
     Public Sub New()
         CRLib80.CRConexao.Conexao = Cnx
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New VB6Form
+        If Not TypeOf CR77LibView.FMDI Is VB6Form Then CR77LibView.FMDI = New VB6Form
         CRRelMgr80.CRGerenciadorRelatorios.MostraPrevia = False
         VB6Methods.MsgBoxResponde = Function(p, b, t)
-                                        Msgs.Add(p)
-                                        Return MsgBoxResult.Yes
-                                    End Function
+            Msgs.Add(p)
+            Return MsgBoxResult.Yes
+        End Function
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -145,20 +145,24 @@ Public Class RegistrosTests
         Dim f As New f77CadJuiz
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txCodigo, "CPJ_JUIZ", "Codigo", Sub()
-                                                             f.txNome.Text = "Dra. D'Ávila"
-                                                             Clica(f.cmdLetVara)
-                                                             Clica(Aberta(Of f77CadVara)().grGrid, vara)
-                                                             Assert.Equal({CStr(vara), "5ª Vara"}, {f.txtCodigoVara.Text, f.lblCodigoVara.Caption})
-                                                         End Sub)
+            f.txNome.Text = "Dra. D'Ávila"
+            Clica(f.cmdLetVara)
+            Clica(Aberta(Of f77CadVara)().grGrid, vara)
+            Assert.Equal({CStr(vara), "5ª Vara"}, {f.txtCodigoVara.Text, f.lblCodigoVara.Caption})
+        End Sub)
         Assert.Equal("Dra. D'Ávila|" & vara, V("SELECT CONCAT(Nome, '|', CodigoVara) FROM CPJ_JUIZ WHERE Codigo = ?", c))
         Assert.Equal("Cad. Juiz/Inclui/Código: " & c, Auditoria())
         Edita(f, f.grGrid, c, Sub()
-                                  Assert.Equal("5ª Vara", f.lblCodigoVara.Caption)
-                                  f.txtCodigoVara.Text = ""
-                                  f.txtCodigoVara.Text = CStr(vara)
-                                  Assert.Equal("5ª Vara", f.lblCodigoVara.Caption)
-                                  f.txObservacao.Text = "obs"
-                              End Sub)
+            Assert.Equal("5ª Vara", f.lblCodigoVara.Caption)
+            f.txtCodigoVara.Text = ""
+            f.txtCodigoVara.Text = "x"
+            Clica(Aberta(Of f77CadVara)().grGrid, vara)
+            Assert.Equal({CStr(vara), "5ª Vara"}, {f.txtCodigoVara.Text, f.lblCodigoVara.Caption})
+            f.txtCodigoVara.Text = ""
+            f.txtCodigoVara.Text = CStr(vara)
+            Assert.Equal("5ª Vara", f.lblCodigoVara.Caption)
+            f.txObservacao.Text = "obs"
+        End Sub)
         Assert.Equal("obs", V("SELECT Observacao1 FROM CPJ_JUIZ WHERE Codigo = ?", c))
         Imprime(f, f.grGrid, c, "cpjjuizes", "CPJ_JUIZ.Codigo")
         Exclui(f, f.grGrid, c, "CPJ_JUIZ WHERE Codigo = ?", "INSERT INTO CPJ_PROCESSO (Numero, CodJuiz) VALUES ('USO-CAD', ?)")
@@ -177,25 +181,25 @@ Public Class RegistrosTests
         Dim f As New f77CadAdvogado
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txCodigo, "CPJ_ADVOGADO", "Codigo", Sub()
-                                                                  f.txNome.Text = "Ana O'Neil"
-                                                                  f.optDefende_001.Value = True
-                                                                  f.mskDIDtEmissao.Text = "31022020"
-                                                                  Tecla(f, "SALVA")
-                                                                  Disse("Data inválida.")
-                                                                  f.mskDIDtEmissao.Text = "05032010"
-                                                                  Escolhe("2")
-                                                                  Clica(f.cmdPlist_001)
-                                                                  Assert.Equal({"2", "Casado"}, {f.txtEstadoCivil.Text, f.lblDenEstadoCivil.Caption})
-                                                                  Clica(f.cmdBuscaEscritorio)
-                                                                  Clica(Aberta(Of f77CadEscritAdvocacia)().grEscritAdvocacia, esc)
-                                                                  Assert.Equal({CStr(esc), "Silva & Souza Ltda"}, {f.txCodEscritorio.Text, f.lblDenEscritorio.Caption})
-                                                              End Sub)
+            f.txNome.Text = "Ana O'Neil"
+            f.optDefende_001.Value = True
+            f.mskDIDtEmissao.Text = "31022020"
+            Tecla(f, "SALVA")
+            Disse("Data inválida.")
+            f.mskDIDtEmissao.Text = "05032010"
+            Escolhe("2")
+            Clica(f.cmdPlist_001)
+            Assert.Equal({"2", "Casado"}, {f.txtEstadoCivil.Text, f.lblDenEstadoCivil.Caption})
+            Clica(f.cmdBuscaEscritorio)
+            Clica(Aberta(Of f77CadEscritAdvocacia)().grEscritAdvocacia, esc)
+            Assert.Equal({CStr(esc), "Silva & Souza Ltda"}, {f.txCodEscritorio.Text, f.lblDenEscritorio.Caption})
+        End Sub)
         Assert.Equal("Ana O'Neil|1|2010-03-05|2|" & esc, V("SELECT CONCAT_WS('|', Nome, Defende, DIDtEmissao, EstadoCivil, CodEscritorio) FROM CPJ_ADVOGADO WHERE Codigo = ?", c))
         Assert.Equal("Cad. Adv./Inclui/Código: " & c, Auditoria())
         Edita(f, f.grGrid, c, Sub()
-                                  Assert.Equal({"Casado", "05/03/2010"}, {f.lblDenEstadoCivil.Caption, f.mskDIDtEmissao.FormattedText})
-                                  f.optDefende_002.Value = True
-                              End Sub)
+            Assert.Equal({"Casado", "05/03/2010"}, {f.lblDenEstadoCivil.Caption, f.mskDIDtEmissao.FormattedText})
+            f.optDefende_002.Value = True
+        End Sub)
         Assert.Equal("2", V("SELECT Defende FROM CPJ_ADVOGADO WHERE Codigo = ?", c))
         Imprime(f, f.grGrid, c, "cpjadvogados", "CPJ_ADVOGADO.Codigo")
         Exclui(f, f.grGrid, c, "CPJ_ADVOGADO WHERE Codigo = ?", "INSERT INTO CPJ_PROCESSO (Numero, CodAdvDefesa) VALUES ('USO-CAD', ?)")
@@ -209,22 +213,27 @@ Public Class RegistrosTests
         Dim f As New f77CadEscritAdvocacia
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txCodigo, "CPJ_ESCR_ADVOCACIA", "CodEscritorio", Sub()
-                                                                                f.txNomeFantasia.Text = "Lima Adv."
-                                                                                f.txRazaoSocial.Text = "Lima Advogados S/S"
-                                                                                Clica(f.cmdEndereco)
-                                                                                Clica(Aberta(Of f77CadEndereco)().grGrid, ende)
-                                                                                Assert.Equal({CStr(ende), "Rua Direita"}, {f.txCodEndereco.Text, f.lblEndereco.Caption})
-                                                                            End Sub)
+            f.txNomeFantasia.Text = "Lima Adv."
+            f.txRazaoSocial.Text = "Lima Advogados S/S"
+            Clica(f.cmdEndereco)
+            Clica(Aberta(Of f77CadEndereco)().grGrid, ende)
+            Assert.Equal({CStr(ende), "Rua Direita"}, {f.txCodEndereco.Text, f.lblEndereco.Caption})
+        End Sub)
         Assert.Equal("Lima Adv.|" & ende, V("SELECT CONCAT(NomeFantasia, '|', CodEndereco) FROM CPJ_ESCR_ADVOCACIA WHERE CodEscritorio = ?", c))
         Assert.Equal("Cad. Escr. Adv/Inclui/Código: " & c, Auditoria())
         CR_fAbreSQL("INSERT INTO CPJ_ADVOGADO (Codigo, Nome, CodEscritorio) VALUES (9999, 'Beto', ?)", c)
         Edita(f, f.grEscritAdvocacia, c, Sub()
-                                             Assert.Equal({"Rua Direita", "Beto"}, {f.lblEndereco.Caption, f.grAdvogados.TextMatrix(1, 1)})
-                                             f.txEmail.Text = "lima@adv.com"
-                                         End Sub)
+            Assert.Equal({"Rua Direita", "Beto"}, {f.lblEndereco.Caption, f.grAdvogados.TextMatrix(1, 1)})
+            f.txEmail.Text = "lima@adv.com"
+        End Sub)
         Assert.Equal("lima@adv.com", V("SELECT Email FROM CPJ_ESCR_ADVOCACIA WHERE CodEscritorio = ?", c))
         Imprime(f, f.grEscritAdvocacia, c, "cpjescritorios", "CPJ_ESCR_ADVOCACIA.CodEscritorio")
         Exclui(f, f.grEscritAdvocacia, c, "CPJ_ESCR_ADVOCACIA WHERE CodEscritorio = ?", "", "DELETE FROM CPJ_ADVOGADO WHERE Codigo = 9999")
+        Tecla(f, "INCLUI")
+        f.txCodigo.Text = ""
+        f.txNomeFantasia.Text = "Sem código"
+        Tecla(f, "SALVA")
+        Disse("Valor inválido ou não informado.")
         CR_fAbreSQL("DELETE FROM CPJ_ENDERECO WHERE Codigo = ?", ende)
     End Sub
 
@@ -233,19 +242,19 @@ Public Class RegistrosTests
         Dim f As New f77CadEndereco
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txCodigo, "CPJ_ENDERECO", "Codigo", Sub()
-                                                                   f.txNumero.Text = "100"
-                                                                   Tecla(f, "SALVA")
-                                                                   Disse("Falta nome do logradouro!")
-                                                                   f.txCEP.Text = "01001000"
-                                                                   Clica(f.txCEP, , True)
-                                                                   Escolhe("RJ")
-                                                                   Clica(f.cmdPLst)
-                                                                   Assert.Equal({"Praça da Sé", "Sé", "São Paulo", "RJ"}, {f.txLogradouro.Text, f.txBairro.Text, f.txMunicipio.Text, f.txEstado.Text})
-                                                               End Sub)
+            f.txNumero.Text = "100"
+            Tecla(f, "SALVA")
+            Disse("Falta nome do logradouro!")
+            f.txCEP.Text = "01001000"
+            Clica(f.txCEP, , True)
+            Escolhe("RJ")
+            Clica(f.cmdPLst)
+            Assert.Equal({"Praça da Sé", "Sé", "São Paulo", "RJ"}, {f.txLogradouro.Text, f.txBairro.Text, f.txMunicipio.Text, f.txEstado.Text})
+        End Sub)
         Assert.Equal("Praça da Sé|100|RJ|01001000", V("SELECT CONCAT_WS('|', Logradouro, Numero, Estado, CEP) FROM CPJ_ENDERECO WHERE Codigo = ?", c))
         Edita(f, f.grGrid, c, Sub() f.txDDD.Text = "11")
         Assert.Equal("11", V("SELECT DDD FROM CPJ_ENDERECO WHERE Codigo = ?", c))
-        Assert.Equal("Cad. Escr. Adv/Edita/Código: " & c, Auditoria())
+        Assert.Equal("Cad. Endereços/Edita/Código: " & c, Auditoria())
         Imprime(f, f.grGrid, c, "cpjenderecos", "CPJ_ENDERECO.Codigo")
         Exclui(f, f.grGrid, c, "CPJ_ENDERECO WHERE Codigo = ?", "INSERT INTO CPJ_ESCR_ADVOCACIA (CodEscritorio, CodEndereco) VALUES (9999, ?)", "DELETE FROM CPJ_ESCR_ADVOCACIA WHERE CodEscritorio = 9999")
     End Sub
@@ -279,19 +288,24 @@ Public Class RegistrosTests
         Dim f As New f77CadTipoFase
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txCodigo, "CPJ_TIPO_FASE", "Codigo", Sub()
-                                                                    f.txDenominacao.Text = "Recurso ordinário"
-                                                                    Escolhe("2")
-                                                                    Clica(f.cmdPLst)
-                                                                    Assert.Equal({"2", "2ª Instância"}, {f.txCodInstancia.Text, f.lblDenInstancia.Caption})
-                                                                End Sub)
+            f.txDenominacao.Text = "Recurso ordinário"
+            Escolhe("2")
+            Clica(f.cmdPLst)
+            Assert.Equal({"2", "2ª Instância"}, {f.txCodInstancia.Text, f.lblDenInstancia.Caption})
+        End Sub)
         Assert.Equal("Recurso ordinário|2", V("SELECT CONCAT(Denominacao, '|', CodInstancia) FROM CPJ_TIPO_FASE WHERE Codigo = ?", c))
         Edita(f, f.grGrid, c, Sub()
-                                  Assert.Equal("2ª Instância", f.lblDenInstancia.Caption)
-                                  f.txObservacao.Text = "prazo de 8 dias"
-                              End Sub)
+            Assert.Equal("2ª Instância", f.lblDenInstancia.Caption)
+            f.txObservacao.Text = "prazo de 8 dias"
+        End Sub)
         Assert.Equal("Cad. Tipos de Fase/Edita/Código: " & c, Auditoria())
         Imprime(f, f.grGrid, c, "cpjtipofase", "CPJ_TIPO_FASE.Codigo")
         Exclui(f, f.grGrid, c, "CPJ_TIPO_FASE WHERE Codigo = ?", "INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('USO-CAD', ?, '2024-01-01')", "DELETE FROM CPJ_PROCESSO_FASE WHERE Numero = 'USO-CAD'")
+        Tecla(f, "INCLUI")
+        f.txCodigo.Text = "0"
+        f.txDenominacao.Text = "Fase zero"
+        Tecla(f, "SALVA")
+        Disse("Valor inválido ou não informado.")
     End Sub
 
     <Fact>
@@ -299,31 +313,31 @@ Public Class RegistrosTests
         Dim f As New f77CadPreposto
         f.Exibe(False, 0)
         Dim ligado = Inclui(f, f.txtCodPreposto, "CPJ_PREPOSTO", "CodPreposto", Sub()
-                                                                                  Dim mat = f.CRMATR1.Controls.OfType(Of TextBox)().First()
-                                                                                  mat.Text = "1001"
-                                                                                  Clica(mat, , True)
-                                                                                  Assert.Equal({"Maria da Silva", "10/05/2001", "Casado", "01001-000"}, {f.txtNomeExtenso.Text, f.mskDIDtEmissao.FormattedText, f.lblDenEstadoCivil.Caption, f.mskEndCEP.FormattedText})
-                                                                              End Sub)
+            Dim mat = f.CRMATR1.Controls.OfType(Of TextBox)().First()
+            mat.Text = "1001"
+            Clica(mat, , True)
+            Assert.Equal({"Maria da Silva", "10/05/2001", "Casado", "01001-000"}, {f.txtNomeExtenso.Text, f.mskDIDtEmissao.FormattedText, f.lblDenEstadoCivil.Caption, f.mskEndCEP.FormattedText})
+        End Sub)
         Assert.Equal("1|", V("SELECT CONCAT(CodPessoa, '|', COALESCE(NomeExtenso, '')) FROM CPJ_PREPOSTO WHERE CodPreposto = ?", ligado))
         Assert.Equal("Maria da Silva", f.grGrid.TextMatrix(1, 1))
         Dim c = Inclui(f, f.txtCodPreposto, "CPJ_PREPOSTO", "CodPreposto", Sub()
-                                                                             Clica(f.chkUtilizaColaboradorCadastro)
-                                                                             f.txtNomeExtenso.Text = "Carlos Prado"
-                                                                             f.mskDIDtEmissao.Text = "99999999"
-                                                                             Tecla(f, "SALVA")
-                                                                             Disse("Data inválida.")
-                                                                             f.mskDIDtEmissao.Text = ""
-                                                                             f.mskEndCEP.Text = "13010000"
-                                                                             Clica(f.mskEndCEP, , True)
-                                                                             Escolhe("20")
-                                                                             Clica(f.cmdPlist_002)
-                                                                         End Sub)
+            Clica(f.chkUtilizaColaboradorCadastro)
+            f.txtNomeExtenso.Text = "Carlos Prado"
+            f.mskDIDtEmissao.Text = "99999999"
+            Tecla(f, "SALVA")
+            Disse("Data inválida.")
+            f.mskDIDtEmissao.Text = ""
+            f.mskEndCEP.Text = "13010000"
+            Clica(f.mskEndCEP, , True)
+            Escolhe("20")
+            Clica(f.cmdPlist_002)
+        End Sub)
         Assert.Equal("0|Carlos Prado|Avenida Brasil|SP|20", V("SELECT CONCAT_WS('|', CodPessoa, NomeExtenso, EndRua, EndEstado, Nacionalidade) FROM CPJ_PREPOSTO WHERE CodPreposto = ?", c))
         Assert.Equal("o77CadPreposto/Inclui/Código: " & c, Auditoria())
         Edita(f, f.grGrid, c, Sub()
-                                  Assert.Equal("Estrangeira", f.lblDenNacionalidade.Caption)
-                                  f.txtEndNumero.Text = "7"
-                              End Sub)
+            Assert.Equal("Estrangeira", f.lblDenNacionalidade.Caption)
+            f.txtEndNumero.Text = "7"
+        End Sub)
         Assert.Equal("7", V("SELECT EndNumero FROM CPJ_PREPOSTO WHERE CodPreposto = ?", c))
         Exclui(f, f.grGrid, c, "CPJ_PREPOSTO WHERE CodPreposto = ?", "INSERT INTO CPJ_PROCESSO (Numero, CodPreposto) VALUES ('USO-CAD', ?)")
         CR_fAbreSQL("DELETE FROM CPJ_PREPOSTO WHERE CodPreposto = ?", ligado)
@@ -334,16 +348,16 @@ Public Class RegistrosTests
         Dim f As New f77CadOutorgante
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txtCodOutorgante, "CPJ_OUTORGANTE", "CodOutorgante", Sub()
-                                                                                    f.txtNomeExtenso.Text = "Rita Alves"
-                                                                                    Tecla(f, "SALVA")
-                                                                                    Disse("A filial deve ser informada.")
-                                                                                    Escolhe("1")
-                                                                                    Clica(f.cmdPlist_000)
-                                                                                    Assert.Equal("Matriz", f.lblNroFilial.Caption)
-                                                                                    Escolhe("MG")
-                                                                                    Clica(f.cmdPlist_001)
-                                                                                    f.txtDenCargo.Text = "Diretora"
-                                                                                End Sub)
+            f.txtNomeExtenso.Text = "Rita Alves"
+            Tecla(f, "SALVA")
+            Disse("A filial deve ser informada.")
+            Escolhe("1")
+            Clica(f.cmdPlist_000)
+            Assert.Equal("Matriz", f.lblNroFilial.Caption)
+            Escolhe("MG")
+            Clica(f.cmdPlist_001)
+            f.txtDenCargo.Text = "Diretora"
+        End Sub)
         Assert.Equal("Rita Alves|0001|1|MG|Diretora", V("SELECT CONCAT_WS('|', NomeExtenso, CodEmpresa, NroFilial, DIEstado, DenCargo) FROM CPJ_OUTORGANTE WHERE CodOutorgante = ?", c))
         Edita(f, f.grGrid, c, Sub() f.txtNroRegProfis.Text = "OAB 123")
         Assert.Equal("OAB 123", V("SELECT NroRegProfis FROM CPJ_OUTORGANTE WHERE CodOutorgante = ?", c))
