@@ -194,6 +194,8 @@ Namespace VBLibrary
         Public Overrides Property Text As String
             Get
                 If mMask = "" Then Return MyBase.Text
+                ' While Mono redraws a changed mask it reads the text shown, and draws the new one only if they differ.
+                If MyBase.Text <> MaskedTextProvider.ToString() Then Return MyBase.Text
                 Dim f = mFormat
                 Return MaskedTextProvider.ToString(f = MaskFormat.IncludePrompt OrElse f = MaskFormat.IncludePromptAndLiterals, f = MaskFormat.IncludeLiterals OrElse f = MaskFormat.IncludePromptAndLiterals).TrimEnd()
             End Get
@@ -220,11 +222,6 @@ Namespace VBLibrary
             RaiseEvent KeyUp(kc, sh)
             MyBase.OnKeyUp(e)
         End Sub
-
-        ' Mono refuses the last free place of a mask whose Text keeps the literals; the mask itself checks each character.
-        Protected Overrides Function IsInputChar(charCode As Char) As Boolean
-            Return Not Char.IsControl(charCode) OrElse MyBase.IsInputChar(charCode)
-        End Function
 
         Public Sub SetFocus()
             VB6ControlHelper.SetFocus(Me)
