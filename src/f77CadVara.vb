@@ -64,8 +64,6 @@ Friend Class f77CadVara
 
     Private Sub CRTBAR1_Clicado(ByVal button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
         On Error GoTo TrataErro
-        Dim sSQL As String = ""
-
         Select Case button.Key
             Case "SAI"
                 VBLibrary.VB6Methods.Unload6(Me)
@@ -92,9 +90,8 @@ Friend Class f77CadVara
             Case "EXCLUI"
                 If Not CR_f76ChecaUsrPriv(sUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crePrivPodeExcluir, 0) Then Exit Sub
                 ' Vara em uso por juízes ou processos não pode ser excluída.
-                sSQL = " WHERE CodigoVara=" & CStr(Val(txCodigo.Text))
-                If oModObj.CR_fNaoPodeExcluir("SELECT Codigo FROM CPJ_JUIZ" & sSQL, "Cadastro de Juízes") _
-                    OrElse oModObj.CR_fNaoPodeExcluir("SELECT Numero FROM CPJ_PROCESSO" & sSQL, "Cadastro de Processos") Then
+                If oModObj.CR_fNaoPodeExcluir("SELECT Codigo FROM CPJ_JUIZ WHERE CodigoVara = ?", "Cadastro de Juízes", CInt(Val(txCodigo.Text))) _
+                    OrElse oModObj.CR_fNaoPodeExcluir("SELECT Numero FROM CPJ_PROCESSO WHERE CodigoVara = ?", "Cadastro de Processos", CInt(Val(txCodigo.Text))) Then
                     CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela) : Exit Select
                 End If
                 If oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela) : Exit Select

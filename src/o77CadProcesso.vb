@@ -252,7 +252,7 @@ Friend Class o77CadProcesso
 
         ' pTipoFiltro is a string compared with numbers. 0 matches names starting with the filter,
         ' 1 matches names containing it, 2 matches CPF exactly and 3 matches the case number
-        ' exactly. Any other value adds no filter beyond company and Preponderante.
+        ' exactly. Any other value adds no filter beyond company, Preponderante and situation.
         Select Case pTipoFiltro
             Case Is = 0
                 ' mTipoBanco 0 gets UCASE and any other set value gets UPPER. The filter text is
@@ -279,6 +279,8 @@ Friend Class o77CadProcesso
         ' Only claimant rows with Preponderante nonzero take part in the join, so a case is listed
         ' once for each such claimant.
         mSQL = mSQL & " AND Preponderante <> 0"
+        If mSitProcesso = 1 Then mSQL = mSQL & " AND DataEncerramento Is Null"
+        If mSitProcesso = 2 Then mSQL = mSQL & " AND DataEncerramento Is Not Null"
 
         If mOrdemSet = 1 Then
             mSQL = mSQL & " Order By" & " Numero" & " ASC"

@@ -16,9 +16,9 @@ Public Class o77ModObj
         Return CR_fValorSQL("SELECT cadDenominacao FROM " & pTabela & " WHERE cadCodDetAssunto = ?", Trim("" & pCodigo))
     End Function
 
-    ''' <summary>True (with a message) when pSql finds a row that still uses the record.</summary>
-    Public Function CR_fNaoPodeExcluir(ByVal pSql As String, ByVal pOnde As String) As Boolean
-        Dim rs As ADODB.Recordset = HSIS.BDConexao.Execute(pSql)
+    ''' <summary>True (with a message) when pSql (? marks taking pValores) finds a row that still uses the record.</summary>
+    Public Function CR_fNaoPodeExcluir(ByVal pSql As String, ByVal pOnde As String, ParamArray pValores() As Object) As Boolean
+        Dim rs As ADODB.Recordset = CR_fAbreSQL(pSql, pValores)
         CR_fNaoPodeExcluir = Not rs.EOF
         rs.Close()
         If CR_fNaoPodeExcluir Then

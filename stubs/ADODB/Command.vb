@@ -7,7 +7,7 @@ Namespace ADODB
         Public ReadOnly Property Parameters As New Parameters
 
         Public Function CreateParameter(Optional ByVal Name As String = "", Optional ByVal Type As DataTypeEnum = DataTypeEnum.adVarChar, Optional ByVal Direction As ParameterDirectionEnum = ParameterDirectionEnum.adParamInput, Optional ByVal Size As Integer = 0, Optional ByVal Value As Object = Nothing) As Parameter
-            Return New Parameter With {.Name = Name, .Type = Type, .Direction = Direction, .Size = Size, .Value = Value}
+            Return New Parameter With {.Type = Type, .Value = Value}
         End Function
 
         Public Function Execute(Optional ByRef RecordsAffected As Object = Nothing, Optional ByVal Parameters As Object = Nothing, Optional ByVal Options As Integer = -1) As Recordset
@@ -25,10 +25,7 @@ Namespace ADODB
     End Class
 
     Public Class Parameter
-        Public Property Name As String = ""
         Public Property Type As DataTypeEnum
-        Public Property Direction As ParameterDirectionEnum
-        Public Property Size As Integer
         Public Property Value As Object
 
         ' The value as its declared type, as ADO hands it to the server.

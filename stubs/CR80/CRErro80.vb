@@ -22,7 +22,7 @@ Namespace CRErro80
             {1019, "Erro na tradução da instrução SQL."},
             {1020, "A classe do banco de dados não foi definida."}}
 
-        ''' <summary>When set, answers in place of every message box of the CR*80 stand-ins (for tests).</summary>
+        ''' <summary>Every message box of the CR*80 stand-ins (VB6Methods.MsgBoxResponde answers it in tests).</summary>
         Friend Shared Function Mostra(ByVal sTexto As String, ByVal nEstilo As Integer, ByVal sTitulo As String) As Integer
             Return VBLibrary.VB6Methods.MsgBox6(sTexto, CType(nEstilo, MsgBoxStyle), sTitulo)
         End Function

@@ -27,7 +27,7 @@ Namespace VBLibrary
 
         Private Const TPP As Integer = 15
         Private mRow, mCol, mRowSel, mColSel As Integer
-        Private mFixedRows As Integer = 1
+        Private Const mFixedRows As Integer = 1
         Private mSyncing As Boolean
         Private ReadOnly mColWidth As VB6Indexer(Of Integer)
         Private ReadOnly mColAlign As VB6Indexer(Of MSFlexGridLib.AlignmentSettings)
@@ -86,16 +86,6 @@ Namespace VBLibrary
                 mSyncing = False
                 If mCol >= value Then mCol = Math.Max(value - 1, 0)
                 If mColSel >= value Then mColSel = mCol
-            End Set
-        End Property
-
-        Public Property FixedRows As Integer
-            Get
-                Return mFixedRows
-            End Get
-            Set(value As Integer)
-                mFixedRows = value
-                StyleFixedRows()
             End Set
         End Property
 

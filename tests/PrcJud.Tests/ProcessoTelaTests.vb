@@ -144,6 +144,10 @@ Public Class ProcessoTelaTests
         f.txArgumento.Text = "jos"
         Clica(f.cmdBuscaNome)
         Assert.Equal("200-2 200-1", Lista(f))
+        f.opSitProc(0).Value = True
+        Clica(f.cmdBuscaNome)
+        Assert.Equal("200-1", Lista(f))
+        f.opSitProc(2).Value = True
         f.txeArgumentoCPF.Text = "222.222.222-22"
         Clica(f.cmdBuscaCPF)
         Assert.Equal("200-2", Lista(f))
