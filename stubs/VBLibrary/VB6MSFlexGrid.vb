@@ -170,6 +170,15 @@ Namespace VBLibrary
             mColSel = mCol
         End Sub
 
+        ' Mono draws grid text with "&" as a mnemonic prefix; doubling it shows the text as it is.
+        Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso TypeOf e.Value Is String AndAlso CStr(e.Value).Contains("&") Then
+                e.Value = CStr(e.Value).Replace("&", "&&")
+                e.FormattingApplied = True
+            End If
+        End Sub
+
         Protected Overrides Sub OnDoubleClick(e As EventArgs)
             MyBase.OnDoubleClick(e)
             RaiseEvent DblClick()
