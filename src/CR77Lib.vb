@@ -130,16 +130,35 @@ Public Module CR77Lib
     End Function
 
     ''' <summary>The customizations configured for the module: none are kept, so the menu keeps its "&lt;lista vazia&gt;" item.</summary>
+    ''' <summary>
+    ''' The module's customizations (table SIS_CUSTOMIZACAO) as items of the Customizações menu: the
+    ''' title as caption, the command as Tag. Returns how many were loaded.
+    ''' </summary>
     Public Function CR_f77CarregaCustomizacoes() As Short
-        Return 0
+        Dim rs As ADODB.Recordset = CR_fAbreSQL("SELECT Titulo, Comando FROM SIS_CUSTOMIZACAO WHERE NroModulo = ? ORDER BY NroItem", HSIS.NroModulo)
+        Dim n As Short = 0
+        Do While Not rs.EOF
+            If n > 0 Then FMDI.mnuCustomOpc.Load(n)
+            FMDI.mnuCustomOpc(n).Caption = "" & rs.Fields("Titulo").Value
+            FMDI.mnuCustomOpc(n).Tag = "" & rs.Fields("Comando").Value
+            n = n + 1S
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        Return n
     End Function
 
+    ''' <summary>Runs a customization: its Tag is the command line of the program it starts.</summary>
     Public Sub CR_s77ExecutaCustomizacao(ByVal pNroModulo As Short, ByVal pTag As String)
         If Trim(pTag) = "" Then Exit Sub
-        CR_fMensagem("Customização não disponível: " & pTag, MsgBoxStyle.Exclamation, "Customizações")
+        Try
+            Shell(pTag, AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            CR_fMensagem("Customização não executada: " & pTag & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Customizações")
+        End Try
     End Sub
 
-    ''' <summary>No customization makes temporary files, so there is nothing to remove.</summary>
+    ''' <summary>The customizations are outside programs and leave no temporary files here.</summary>
     Public Sub CR_s77FechaCustomizacoes()
     End Sub
 

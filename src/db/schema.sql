@@ -69,3 +69,5 @@ CREATE TABLE CEP_LOGRADOURO (cepCodigo VARCHAR(8) NOT NULL, cepLogradouro VARCHA
 CREATE TABLE SIS_RESTRICAO_HORARIO (rhoCodUsuario VARCHAR(30) NOT NULL, rhoDiaSemana SMALLINT NOT NULL, rhoHoraInicio CHAR(5) NOT NULL, rhoHoraFim CHAR(5) NOT NULL, PRIMARY KEY (rhoCodUsuario, rhoDiaSemana, rhoHoraInicio));
 -- Code list of the employment situation (MATRICULA_EXTERNA.mteUltSituacao; oModObj.CR_fGetSitFuncPessoaDescr).
 CREATE TABLE SITFUNC (cadCodDetAssunto VARCHAR(10) NOT NULL, cadDenominacao VARCHAR(70), cadPrazo INT, PRIMARY KEY (cadCodDetAssunto));
+-- Items of the Customizações menu per module (CR_f77CarregaCustomizacoes): Comando is the command line it runs.
+CREATE TABLE SIS_CUSTOMIZACAO (NroModulo SMALLINT NOT NULL, NroItem SMALLINT NOT NULL, Titulo VARCHAR(60) NOT NULL, Comando VARCHAR(255) NOT NULL, PRIMARY KEY (NroModulo, NroItem));

@@ -40,6 +40,17 @@ Namespace VBLibrary
             End Get
         End Property
 
+        ' VB6 "Load array(Index)" of a menu: a new item after the last one, wired like the others.
+        Public Sub Load(ByVal Index As Short)
+            Dim last = DirectCast(CObj(items.Values.Last()), ToolStripMenuItem)
+            Dim nova As New VB6Menu With {.Font = last.Font, .Name = Left(last.Name, last.Name.LastIndexOf("_"c) + 1) & Index.ToString("000")}
+            last.Owner.Items.Insert(last.Owner.Items.IndexOf(last) + 1, nova)
+            items(Index) = DirectCast(CObj(nova), T)
+            If mHandler IsNot Nothing Then AddHandler nova.Click, Sub(s, e) mHandler(Index)
+        End Sub
+
+        Private mHandler As Action(Of Short)
+
         Private Sub Wire(form As Object, arrayName As String) Implements IVB6ControlArray.Wire
             If wired Then Return
             wired = True
@@ -51,15 +62,16 @@ Namespace VBLibrary
                 t = t.BaseType
             Loop
             If m Is Nothing Then Return
+            mHandler = Sub(i)
+                           Try
+                               m.Invoke(form, New Object() {i})
+                           Catch ex As TargetInvocationException
+                               Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+                           End Try
+                       End Sub
             For Each kv In items
                 Dim idx = kv.Key
-                Dim handler As Action = Sub()
-                                            Try
-                                                m.Invoke(form, New Object() {idx})
-                                            Catch ex As TargetInvocationException
-                                                Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
-                                            End Try
-                                        End Sub
+                Dim handler As Action = Sub() mHandler(idx)
                 Dim el As Object = kv.Value
                 If TypeOf el Is VB6OptionButton Then
                     AddHandler DirectCast(el, VB6OptionButton).Click, Sub() handler()

@@ -291,4 +291,19 @@ Public Class MdiTests
             Cnx.Execute("DELETE FROM SIS_RESTRICAO_HORARIO WHERE rhoCodUsuario = 'restrito'")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Customizacoes()
+        Dim ok = IO.Path.Combine(IO.Path.GetTempPath(), "prcjud_custom.ok")
+        IO.File.Delete(ok)
+        Cnx.Execute("INSERT INTO SIS_CUSTOMIZACAO VALUES (17, 1, 'Primeira', 'true'), (17, 2, 'Segunda', 'touch " & ok & "')")
+        Try
+            Abre()
+            Assert.Equal({"Primeira", "Segunda"}, {f.mnuCustomOpc(0).Caption, f.mnuCustomOpc(1).Caption})
+            f.mnuCustomOpc(1).PerformClick()
+            Assert.True(Espera(Function() IO.File.Exists(ok)))
+        Finally
+            Cnx.Execute("DELETE FROM SIS_CUSTOMIZACAO")
+        End Try
+    End Sub
 End Class
