@@ -129,7 +129,6 @@ Public Module CR77Lib
         rs.Close()
     End Function
 
-    ''' <summary>The customizations configured for the module: none are kept, so the menu keeps its "&lt;lista vazia&gt;" item.</summary>
     ''' <summary>
     ''' The module's customizations (table SIS_CUSTOMIZACAO) as items of the Customizações menu: the
     ''' title as caption, the command as Tag. Returns how many were loaded.

@@ -69,7 +69,8 @@ Public Module CR77LibLogin
         CRLib80.CRConexao.Conexao = HSIS.BDConexao
         CRLib80.CRConexao.Classe = HSIS.BDClasse
         oSQL.CR_ClasseBD = HSIS.BDClasse
-        Dim cs As New System.Data.Common.DbConnectionStringBuilder With {.ConnectionString = HSIS.BDCnxString}
+        Dim cs As New System.Data.Common.DbConnectionStringBuilder
+        cs.ConnectionString = HSIS.BDCnxString
         Dim v As Object = Nothing
         CR_oRegConexao.FonteDados = If(cs.TryGetValue("Database", v), CStr(v), "")
         CR_oRegConexao.UserID = If(cs.TryGetValue("User ID", v), CStr(v), "")
@@ -100,13 +101,6 @@ Public Module CR77LibLogin
         oSegMgr.CR_UserID = HSIS.UsrNome
         oAudit.CR_aUserID = UCase(HSIS.UsrNome)
 
-        ' Licensed stations: only a count given by the licence server is enforced (304 at the limit).
-        Dim nEstacoes As Short
-        If CRLicenca.ServidorLicenca.NroEstacoes(HSIS.CustomID, nEstacoes) Then
-            Dim oConcorrencia As New o77Concorrencia With {.BDConectStr = HSIS.BDCnxString, .NroEstacoes = nEstacoes}
-            oConcorrencia.LogInEstacao(HSIS.NroEstacao)
-        End If
-
         I_TempoMaxInatividade = CShort(CR_fConfig("TempoMaxInatividade", "0"))
         I_RestricaoHorario = CShort(CR_fConfig("RestricaoHorario", "0"))
         I_ProcGeracaoAtivo = 0
@@ -121,9 +115,9 @@ L_ERRO:
         Return False
     End Function
 
-    ''' <summary>The update check: no update source is kept, so the module is current (0).</summary>
+    ''' <summary>The update check: the answer of the update service for this module and version.</summary>
     Public Function CR_f77VerificaAtualizacao() As Short
-        Return 0
+        Return CRAtualizacao.ServidorAtualizacao.VerificaAtualizacao(HSIS.NroModulo, HSIS.VERSAO)
     End Function
 
     ''' <summary>Fills FMDI.cbEmpresa with "code - name" of the companies (EMPRESA).</summary>

@@ -8,9 +8,10 @@ Public Module CR77LibRelats
         pRelat.WindowTitle = pTitulo
     End Sub
 
-    ''' <summary>Opens the progress window (oProgresso) with the text pTexto at pValor percent.</summary>
+    ''' <summary>Opens the progress window (oProgresso), titled pTitulo, with the text pTexto at pValor percent.</summary>
     Public Function CR_fSetProgresso(ByVal pTitulo As String, ByVal pTipo As Short, ByVal pTexto As String, ByVal pTexto2 As String, ByVal pValor As Short) As Boolean
         oProgresso = New CRLib80.CRProgresso
+        oProgresso.CR_Titulo = pTitulo
         oProgresso.CR_SetProgresso(pTexto, pValor)
         Return True
     End Function

@@ -426,6 +426,9 @@ sCarregaGradeErr:
                         oVara = New o77Vara
                         oVara = oCVara(1)
                         lblCodigoVara.Caption = oVara.Denominacao
+                    Else
+                        txtCodigoVara.Text = ""
+                        lblCodigoVara.Caption = ""
                     End If
                 End With
             End If

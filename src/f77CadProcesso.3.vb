@@ -379,7 +379,7 @@ Partial Class f77CadProcesso
                 End If
 
                 '-----------------------------------------------------------------
-                oAudit.CR_Registra("Cad. Processos/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & sNumero)
+                oAudit.CR_Registra("Cad. Processos/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & oProc.numero)
 
                 'Mostra o valor total do processo
                 '-----------------------------------------------------------------

@@ -97,7 +97,7 @@ Partial Friend Class f77CadProcesso
         opIntegracao(0).Value = True
         ' For opChance, index 0 is opChance_000.
         opChance(0).Value = True
-        opChance(0).Value = True
+        opProbabilidade(0).Value = True
 
         Me.txJuros.Text = ""
         nQtdMeses = 0

@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
@@ -65,6 +65,23 @@ Friend Class f77Relatorios
                 ' report is configured and run.
                 Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
                 Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 0)
+                ' Hearing dates and lawyer, each only when filled, joined with AND.
+                Dim sSelecao As String = ""
+                Dim dData As Date
+                If CRLib80.CRBiblioteca.GetTextBoxValue(mskDtIni) <> "" Then
+                    dData = CDate(mskDtIni.FormattedText)
+                    sSelecao = "{CPJ_FASE_AUDIENCIA.DataAudiencia} >= Date(" & Year(dData) & "," & Month(dData) & "," & Day(dData) & ")"
+                End If
+                If CRLib80.CRBiblioteca.GetTextBoxValue(mskDtFim) <> "" Then
+                    dData = CDate(mskDtFim.FormattedText)
+                    If sSelecao <> "" Then sSelecao = sSelecao & " AND "
+                    sSelecao = sSelecao & "{CPJ_FASE_AUDIENCIA.DataAudiencia} <= Date(" & Year(dData) & "," & Month(dData) & "," & Day(dData) & ")"
+                End If
+                If txCodAdv.Text <> "" Then
+                    If sSelecao <> "" Then sSelecao = sSelecao & " AND "
+                    sSelecao = sSelecao & "{CST_GST_ADVOCACIA.cadCodAdvocacia} = '" & txCodAdv.Text & "'"
+                End If
+                Report1.SelectionFormula = sSelecao
                 '** Nome externo a concatenar com o nome do cliente
                 Report1.ReportFileName = CR_f76MontaNomeExterno("cpjadvogados", False, 2) 'nome externo a concatenar
 

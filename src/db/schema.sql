@@ -48,7 +48,6 @@ CREATE TABLE PESSOA_FISICA (pfiCodPessoa INT NOT NULL, pfiCPFNumeroDigito VARCHA
 CREATE TABLE PESSOA_FUNC (pfuCodPessoa INT NOT NULL, pfuDtInicioContrato DATE, pfuCodLotacao VARCHAR(8), PRIMARY KEY (pfuCodPessoa));
 CREATE TABLE PESSOA_FIS_FUNC (pffCodPessoa INT NOT NULL, pffCodCargo VARCHAR(10), pffDtRescisao DATE, PRIMARY KEY (pffCodPessoa));
 CREATE TABLE MATRICULA_EXTERNA (mteCodPessoa INT NOT NULL, mteCodEmpresa VARCHAR(10), mteNroFilial SMALLINT, mteUltSituacao VARCHAR(2), mteCodAgrupMatr VARCHAR(10), mteCandidato SMALLINT, PRIMARY KEY (mteCodPessoa));
-CREATE TABLE SIS_CTRL_ACESSO (NroEstacao SMALLINT NOT NULL, Controle VARCHAR(14), StatusConexao SMALLINT, PRIMARY KEY (NroEstacao));
 CREATE TABLE CST_GST_ADVOCACIA (cadCodAdvocacia VARCHAR(10) NOT NULL, cadNomeExtenso VARCHAR(70), PRIMARY KEY (cadCodAdvocacia));
 
 -- Sign-in grants, restrictions, audit, options, postcodes and working hours of the session

@@ -7,10 +7,11 @@ Namespace CRLib80
         Private mJanela As Form
         Private mTexto As Label
         Private mBarra As ProgressBar
+        Public Property CR_Titulo As String = "Processando"
 
         Public Sub CR_SetProgresso(ByVal sTexto As String, ByVal nPercentual As Integer)
             If mJanela Is Nothing OrElse mJanela.IsDisposed Then
-                mJanela = New Form With {.Text = "Processando", .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.CenterScreen, .ClientSize = New Drawing.Size(320, 70), .ControlBox = False, .ShowInTaskbar = False}
+                mJanela = New Form With {.Text = CR_Titulo, .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.CenterScreen, .ClientSize = New Drawing.Size(320, 70), .ControlBox = False, .ShowInTaskbar = False}
                 mTexto = New Label With {.Location = New Drawing.Point(10, 8), .Size = New Drawing.Size(300, 20)}
                 mBarra = New ProgressBar With {.Location = New Drawing.Point(10, 35), .Size = New Drawing.Size(300, 22)}
                 mJanela.Controls.AddRange(New Control() {mTexto, mBarra})

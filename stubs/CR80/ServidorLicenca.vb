@@ -1,4 +1,4 @@
-' Stands in for the vendor's licence server (client key, crypto key, licensed stations).
+' Stands in for the vendor's licence server (client key, crypto key).
 ' It holds no licence and refuses every request.
 Namespace CRLicenca
 
@@ -13,12 +13,6 @@ Namespace CRLicenca
 
         ''' <summary>Checks a crypto key. Always refused.</summary>
         Public Shared Function VerificaChave(ByVal pChave As String) As Boolean
-            Return False
-        End Function
-
-        ''' <summary>The number of licensed stations. Always refused: False and 0.</summary>
-        Public Shared Function NroEstacoes(ByVal pCodCliente As String, ByRef pNroEstacoes As Short) As Boolean
-            pNroEstacoes = 0
             Return False
         End Function
 

@@ -88,6 +88,7 @@ Public Class ProcessoTelaTests
         Botao(f, SALVA)
         Dim Col = Function(c As String) "" & Q("SELECT " & c & " FROM CPJ_PROCESSO WHERE Numero = '" & N & "'")
         Assert.Equal({"1", "10/01/2024", "1000,00", "rh@empresa.com"}, {Col("TipoCnjTst"), Col("DataEntrada").Substring(0, 10), Col("ValorEstimPedido"), Col("Email1")})
+        Assert.Equal("Cad. Processos/Inclui/Processo: " & N, Q("SELECT Texto FROM SIS_TRILHA_AUDITORIA ORDER BY Id DESC LIMIT 1"))
         Reclamante(N, "MARIA DA SILVA", "12345678909")
         Cnx.Execute("INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('" & N & "', 7, '2024-02-01')")
         Cnx.Execute("INSERT INTO CPJ_FASE_AUDIENCIA (Processo, CodFase, DataFase, DataAudiencia) VALUES ('" & N & "', 7, '2024-02-01', '2024-03-01')")
@@ -102,10 +103,16 @@ Public Class ProcessoTelaTests
         Botao(f, EDITA)
         f.txDataEncerramento.Text = ""
         f.txValorCustas.Text = "30,5"
+        f.opProbabilidade(2).Value = True
         Botao(f, SALVA)
-        Assert.Equal({"", "30,50"}, {Col("DataEncerramento"), Col("ValorCustas")})
+        Assert.Equal({"", "30,50", "3"}, {Col("DataEncerramento"), Col("ValorCustas"), Col("TipoProbabilidade")})
+        ' A new case starts at "Provável", whatever the case shown before.
+        Botao(f, INCLUI)
+        Assert.True(f.opProbabilidade(0).Value)
+        Botao(f, CRToolBar80.crEnumTBBotoes.CRTBCANCELA)
         f.opSitProc(2).Value = True
         Assert.Contains(N, Lista(f))
+        Escolhe(f, N)
         Msgs.Clear()
         Botao(f, EXCLUI)
         Assert.Single(Msgs)

@@ -142,6 +142,8 @@ Public Class RegistrosTests
     Public Sub JuizesComVara()
         Dim vara = Prox("CPJ_VARA", "CodigoVara")
         CR_fAbreSQL("INSERT INTO CPJ_VARA (CodigoVara, Denominacao) VALUES (?, '5ª Vara')", vara)
+        Dim semVara = Prox("CPJ_JUIZ", "Codigo")
+        CR_fAbreSQL("INSERT INTO CPJ_JUIZ (Codigo, Nome) VALUES (?, 'Dr. Sem Vara')", semVara)
         Dim f As New f77CadJuiz
         f.Exibe(False, 0)
         Dim c = Inclui(f, f.txCodigo, "CPJ_JUIZ", "Codigo", Sub()
@@ -164,6 +166,11 @@ Public Class RegistrosTests
             f.txObservacao.Text = "obs"
         End Sub)
         Assert.Equal("obs", V("SELECT Observacao1 FROM CPJ_JUIZ WHERE Codigo = ?", c))
+        ' A judge with no vara, shown after one with, shows none.
+        Clica(f.grGrid, c)
+        Clica(f.grGrid, semVara)
+        Assert.Equal({"", ""}, {f.txtCodigoVara.Text, f.lblCodigoVara.Caption})
+        CR_fAbreSQL("DELETE FROM CPJ_JUIZ WHERE Codigo = ?", semVara)
         Imprime(f, f.grGrid, c, "cpjjuizes", "CPJ_JUIZ.Codigo")
         Exclui(f, f.grGrid, c, "CPJ_JUIZ WHERE Codigo = ?", "INSERT INTO CPJ_PROCESSO (Numero, CodJuiz) VALUES ('USO-CAD', ?)")
         Tecla(f, "INCLUI")

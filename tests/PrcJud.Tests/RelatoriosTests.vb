@@ -287,7 +287,12 @@ Public Class RelatoriosTests
         Dim r = Emite(f)
         Assert.EndsWith("RPrgAudT.rpt", r.ReportFileName)
         Assert.Equal("NomEmpr= 'Empresa Rel'", Formulas(r))
+        Assert.Equal("{CPJ_FASE_AUDIENCIA.DataAudiencia} >= Date(2024,4,1) AND {CPJ_FASE_AUDIENCIA.DataAudiencia} <= Date(2024,4,30)" &
+                     " AND {CST_GST_ADVOCACIA.cadCodAdvocacia} = 'REL01'", r.SelectionFormula)
         f.opRelat(1).Value = True
-        Assert.EndsWith("RCompVlrT.rpt", Emite(f).ReportFileName)
+        f.mskDtIni.Text = "__/__/____" : f.txCodAdv.Text = ""
+        r = Emite(f)
+        Assert.EndsWith("RCompVlrT.rpt", r.ReportFileName)
+        Assert.Equal("{CPJ_FASE_AUDIENCIA.DataAudiencia} <= Date(2024,4,30)", r.SelectionFormula)
     End Sub
 End Class
