@@ -50,7 +50,9 @@ Public Module CR77Lib
 
     ''' <summary>Runs pSql on the session's connection, the ? marks taking pValores in order.</summary>
     Friend Function CR_fAbreSQL(ByVal pSql As String, ParamArray pValores() As Object) As ADODB.Recordset
-        Dim cmd As New ADODB.Command With {.ActiveConnection = HSIS.BDConexao, .CommandText = pSql}
+        Dim cmd As New ADODB.Command
+        cmd.ActiveConnection = HSIS.BDConexao
+        cmd.CommandText = pSql
         For Each v In pValores
             cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, v))
         Next
@@ -91,7 +93,8 @@ Public Module CR77Lib
 
     ''' <summary>F1 on the form opens the module's help at the form's topic (its name).</summary>
     Public Sub setaHelpContextID(ByVal pForm As System.Windows.Forms.Form)
-        Dim hp As New System.Windows.Forms.HelpProvider With {.HelpNamespace = VBLibrary.App6.HelpFile}
+        Dim hp As New System.Windows.Forms.HelpProvider
+        hp.HelpNamespace = VBLibrary.App6.HelpFile
         hp.SetHelpKeyword(pForm, pForm.Name)
         hp.SetHelpNavigator(pForm, System.Windows.Forms.HelpNavigator.KeywordIndex)
         hp.SetShowHelp(pForm, True)

@@ -6,9 +6,34 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class o77ModObj
 
-    Public Property CR_CodEmpresa As String = ""
-    Public Property CR_NroWSAtual As Short
-    Public Property CR_TipoRestricao As Short
+    Private mCR_CodEmpresa As String = ""
+    Private mCR_NroWSAtual As Short
+    Private mCR_TipoRestricao As Short
+
+    Public Property CR_CodEmpresa() As String
+        Get
+            CR_CodEmpresa = mCR_CodEmpresa
+        End Get
+        Set(ByVal Value As String)
+            mCR_CodEmpresa = Value
+        End Set
+    End Property
+    Public Property CR_NroWSAtual() As Short
+        Get
+            CR_NroWSAtual = mCR_NroWSAtual
+        End Get
+        Set(ByVal Value As Short)
+            mCR_NroWSAtual = Value
+        End Set
+    End Property
+    Public Property CR_TipoRestricao() As Short
+        Get
+            CR_TipoRestricao = mCR_TipoRestricao
+        End Get
+        Set(ByVal Value As Short)
+            mCR_TipoRestricao = Value
+        End Set
+    End Property
 
     ''' <summary>The description of a code of a code-list table (cadCodDetAssunto/cadDenominacao).</summary>
     Public Function CR_fGetDescrCarac(ByVal pTabela As String, ByVal pCodigo As Object) As String
@@ -158,19 +183,36 @@ Public Class o77ModObj
     Private Function fVerifica(ByVal pLista As List(Of String()), ByVal pModo As Short, ByVal pTitulo As String, ByVal pColunas() As String) As Short
         If pLista.Count = 0 Then Return 0
         If pModo = 2 Then
-            Using f As New Form With {.Text = pTitulo, .Size = New System.Drawing.Size(600, 400), .StartPosition = FormStartPosition.CenterScreen, .MinimizeBox = False, .ShowInTaskbar = False}
-                Dim lv As New ListView With {.View = View.Details, .FullRowSelect = True, .Dock = DockStyle.Fill}
+            Dim f As New Form
+            With f
+                .Text = pTitulo
+                .Size = New System.Drawing.Size(600, 400)
+                .StartPosition = FormStartPosition.CenterScreen
+                .MinimizeBox = False
+                .ShowInTaskbar = False
+            End With
+            Dim lv As New ListView
+            With lv
+                .View = View.Details
+                .FullRowSelect = True
+                .Dock = DockStyle.Fill
                 For Each c In pColunas
-                    lv.Columns.Add(c, If(lv.Columns.Count = 0, 150, 130))
+                    .Columns.Add(c, If(.Columns.Count = 0, 150, 130))
                 Next
                 For Each l In pLista
-                    lv.Items.Add(New ListViewItem(l))
+                    .Items.Add(New ListViewItem(l))
                 Next
-                Dim fecha As New Button With {.Text = "Fechar", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.Cancel}
-                f.Controls.AddRange(New Control() {lv, fecha})
-                f.CancelButton = fecha
-                f.ShowDialog()
-            End Using
+            End With
+            Dim fecha As New Button
+            With fecha
+                .Text = "Fechar"
+                .Dock = DockStyle.Bottom
+                .DialogResult = DialogResult.Cancel
+            End With
+            f.Controls.AddRange(New Control() {lv, fecha})
+            f.CancelButton = fecha
+            f.ShowDialog()
+            f.Dispose()
         End If
         Return 1
     End Function

@@ -3,19 +3,50 @@
 ''' </summary>
 Public Class oMatrExterna
 
-    Public Property BD As ADODB.Connection
-    Public Property TipoBanco As Short
-    Public Property CodPessoa As Integer
-    Public Property Retorno As Short = 1
-    Public Property NomeExtenso As String = ""
+    Private mBD As ADODB.Connection
+    Private mTipoBanco As Short
+    Private mCodPessoa As Integer
+    Private mRetorno As Short = 1
+    Private mNomeExtenso As String = ""
+
+    Public Property BD() As ADODB.Connection
+        Get
+            BD = mBD
+        End Get
+        Set(ByVal Value As ADODB.Connection)
+            mBD = Value
+        End Set
+    End Property
+    Public Property TipoBanco() As Short
+        Get
+            TipoBanco = mTipoBanco
+        End Get
+        Set(ByVal Value As Short)
+            mTipoBanco = Value
+        End Set
+    End Property
+    Public Property CodPessoa() As Integer
+        Get
+            CodPessoa = mCodPessoa
+        End Get
+        Set(ByVal Value As Integer)
+            mCodPessoa = Value
+        End Set
+    End Property
+    Public ReadOnly Property Retorno() As Short
+        Get
+            Retorno = mRetorno
+        End Get
+    End Property
+    Public ReadOnly Property NomeExtenso() As String
+        Get
+            NomeExtenso = mNomeExtenso
+        End Get
+    End Property
 
     Public Sub BuscaPessoa()
-        Dim cmd As New ADODB.Command With {.ActiveConnection = BD, .CommandText = "SELECT pesNomeExtenso FROM PESSOA_PESS WHERE pesCodPessoa = ?"}
-        cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, 4, CodPessoa))
-        Dim rs As ADODB.Recordset = cmd.Execute()
-        Retorno = If(rs.EOF, 1, 0)
-        NomeExtenso = If(rs.EOF, "", Trim("" & rs.Fields("pesNomeExtenso").Value))
-        rs.Close()
+        mNomeExtenso = oModObj.CR_fGetNomePessoa(mCodPessoa)
+        mRetorno = If(mNomeExtenso = "", 1, 0)
     End Sub
 
 End Class

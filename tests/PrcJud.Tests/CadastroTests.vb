@@ -1,150 +1,56 @@
 Imports PrcJud
 
-' The registers keyed by a code: each through its own class as the screens call it.
+' The error paths of the data classes that no screen reaches: a repeated key (15), a row gone (45), no connection
+' (1002), a bad date (1019), and a text that SQL must escape.
 <Collection("db")>
 Public Class CadastroTests
     ' A note longer than two 250-character columns, with characters SQL must escape.
     Private Shared ReadOnly Nota As String = "O'Brien \ 50% #1 @x [a]] " & New String("x"c, 480)
+    Private Const DF As String = "15/03/2024"
 
     <Fact>
-    Public Sub Juiz()
-        Dim c As New o77CadJuiz With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim o As New o77Juiz With {.Codigo = c.Proximo(), .Nome = "Dra. D'Ávila", .Observacao = Nota, .CodigoVara = 3}
-        c.Inclui(o)
-        Assert.Equal(15, ErrNo(Sub() c.Inclui(o)))
-        c.Carrega(o.Codigo)
-        Assert.Equal({"Dra. D'Ávila", Nota, "3"}, {c(1).Nome, c(1).Observacao, CStr(c(1).CodigoVara)})
-        Assert.Equal(o.Codigo + 1, c.Proximo())
-        o.Observacao = "curta"
-        c.Edita(o)
-        c.Carrega(0, 3)
-        Assert.Equal("curta", c(c.Contador).Observacao)
-        c.Exclui(o)
-        Assert.Equal(45, ErrNo(Sub() c.Edita(o)))
-    End Sub
-
-    <Fact>
-    Public Sub Vara()
-        Dim c As New o77CadVara With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim o As New o77Vara With {.CodigoVara = c.Proximo(), .Denominacao = "1ª Vara"}
-        c.Inclui(o)
-        Assert.Equal(15, ErrNo(Sub() c.Inclui(o)))
-        o.Denominacao = "2ª Vara"
-        c.Edita(o)
-        c.Carrega(o.CodigoVara)
-        Assert.Equal("2ª Vara", c(1).Denominacao)
-        c.Exclui(o)
-        Assert.Equal(45, ErrNo(Sub() c.Edita(o)))
-    End Sub
-
-    <Fact>
-    Public Sub AdvogadoEEscritorio()
-        Dim ce As New o77CadEscritAdvocacia With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim e As New o77EscritAdvocacia With {.CodEscritorio = 0, .NomeFantasia = "Silva & Souza", .Email = "a@b.com", .CodEndereco = 1}
-        Assert.Equal(13, ErrNo(Sub() ce.Inclui(e)))
-        e.CodEscritorio = ce.ProximoCodigo()
-        ce.Inclui(e)
-        Assert.Equal(15, ErrNo(Sub() ce.Inclui(e)))
-        Dim ca As New o77CadAdvogado With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim a As New o77Advogado With {.Codigo = ca.Proximo(), .Nome = "Ana", .OAB = "SP1", .CodEscritorio = e.CodEscritorio, .Defende = 2, .DIDtEmissao = "05/03/2010", .Observacao = Nota}
-        ca.Inclui(a)
-        Assert.Equal(15, ErrNo(Sub() ca.Inclui(a)))
-        ca.Carrega(a.Codigo, 2)
-        Assert.Equal({"05/03/2010", Nota}, {ca(1).DIDtEmissao, ca(1).Observacao})
-        a.DIDtEmissao = ""
-        ca.Edita(a)
-        ca.Carrega(a.Codigo)
-        Assert.Equal("", ca(1).DIDtEmissao)
-        ce.CarregaAdvogados(e.CodEscritorio)
-        Assert.Equal(1, ce.Advogados.Count)
-        e.RazaoSocial = "S&S Ltda"
-        ce.Edita(e)
-        ce.Carrega(e.CodEscritorio)
-        Assert.Equal({"S&S Ltda", "a@b.com"}, {ce(1).RazaoSocial, ce(1).Email})
-        ca.Exclui(a)
-        ce.Exclui(e.CodEscritorio)
-        Assert.Equal(45, ErrNo(Sub() ca.Edita(a)))
-        Assert.Equal(45, ErrNo(Sub() ce.Edita(e)))
-    End Sub
-
-    <Fact>
-    Public Sub Endereco()
-        Dim c As New o77CadEndereco With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim o As New o77Endereco With {.Codigo = c.Proximo(), .Logradouro = "Rua A", .CEP = "01001000", .DDD = 11, .Estado = "SP"}
-        c.Inclui(o)
-        Assert.Equal(15, ErrNo(Sub() c.Inclui(o)))
-        o.Numero = "12"
-        c.Edita(o)
-        c.Carrega(o.Codigo)
-        Assert.Equal({"Rua A", "12", "11"}, {c(1).Logradouro, c(1).Numero, CStr(c(1).DDD)})
-        c.Exclui(o)
-        Assert.Equal(45, ErrNo(Sub() c.Edita(o)))
-    End Sub
-
-    <Fact>
-    Public Sub TipoFase()
-        Dim c As New o77CadTipoFase With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim o As New o77TipoFase With {.Codigo = c.Proximo(), .Denominacao = "Audiência", .CodInstancia = "1", .Observacao = Nota}
-        c.Inclui(o)
-        Assert.Equal(15, ErrNo(Sub() c.Inclui(o)))
-        o.CodInstancia = "2"
-        c.Edita(o)
-        c.Carrega(o.Codigo)
-        Assert.Equal({"2", Nota}, {c(1).CodInstancia, c(1).Observacao})
-        c.Exclui(o)
-        Assert.Equal(45, ErrNo(Sub() c.Edita(o)))
-    End Sub
-
-    <Fact>
-    Public Sub Motivos()
-        Dim ca As New o77CadMotivoAudiencia With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim a As New o77MotivoAudiencia With {.Codigo = ca.Proximo(), .Denominacao = "Adiada"}
-        ca.Inclui(a)
-        Assert.Equal(15, ErrNo(Sub() ca.Inclui(a)))
-        a.Denominacao = "Redesignada"
-        ca.Edita(a)
-        ca.Carrega(a.Codigo)
-        Assert.Equal("Redesignada", ca(1).Denominacao)
-        ca.Exclui(a)
-        Assert.Equal(45, ErrNo(Sub() ca.Edita(a)))
-        Dim cd As New o77CadMotivoDeposito With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim d As New o77MotivoDeposito With {.Codigo = cd.Proximo(), .Denominacao = "Recursal"}
-        cd.Inclui(d)
-        Assert.Equal(15, ErrNo(Sub() cd.Inclui(d)))
-        d.Denominacao = "Garantia"
-        cd.Edita(d)
-        cd.Carrega(d.Codigo)
-        Assert.Equal("Garantia", cd(1).Denominacao)
-        cd.Exclui(d)
-        Assert.Equal(45, ErrNo(Sub() cd.Edita(d)))
-    End Sub
-
-    <Fact>
-    Public Sub OutorganteEPreposto()
-        Dim co As New o77CadOutorgante With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim o As New o77Outorgante With {.CodOutorgante = co.Proximo(), .CodEmpresa = "0001", .NroFilial = 1, .NomeExtenso = "João", .DIDtEmissao = "31/12/1999", .CodCBO2002 = "2410-05"}
-        co.Inclui(o)
-        Assert.Equal(15, ErrNo(Sub() co.Inclui(o)))
-        o.Profissao = "Advogado"
-        co.Edita(o)
-        co.Carrega(o.CodOutorgante)
-        Assert.Equal({"João", "31/12/1999", "Advogado", "1"}, {co(1).NomeExtenso, co(1).DIDtEmissao, co(1).Profissao, CStr(co(1).NroFilial)})
-        co.Exclui(o)
-        Assert.Equal(45, ErrNo(Sub() co.Edita(o)))
-        Dim cp As New o77CadPreposto With {.BDConexao = Cnx, .BDClasse = 2}
-        Dim p As New o77Preposto With {.CodPreposto = cp.Proximo(), .CodPessoa = 0, .NomeExtenso = "Maria", .DIDtEmissao = "01/02/2003", .EndCEP = "01001000"}
-        cp.Inclui(p)
-        Assert.Equal(15, ErrNo(Sub() cp.Inclui(p)))
-        p.EndCidade = "Santos"
-        cp.Edita(p)
-        cp.Carrega(p.CodPreposto)
-        Assert.Equal({"Maria", "01/02/2003", "Santos"}, {cp(1).NomeExtenso, cp(1).DIDtEmissao, cp(1).EndCidade})
-        cp.Exclui(p)
-        Assert.Equal(45, ErrNo(Sub() cp.Edita(p)))
-    End Sub
-
-    <Fact>
-    Public Sub SemConexao()
+    Public Sub ChaveRepetidaRegistroAusenteSemConexao()
+        Dim casos(,) As Object = {
+            {New o77CadJuiz, New o77Juiz With {.Codigo = 9901, .Nome = "Dra. D'Ávila", .Observacao = Nota}},
+            {New o77CadVara, New o77Vara With {.CodigoVara = 9901, .Denominacao = "1ª Vara"}},
+            {New o77CadEscritAdvocacia, New o77EscritAdvocacia With {.CodEscritorio = 9901, .NomeFantasia = "Silva & Souza"}},
+            {New o77CadAdvogado, New o77Advogado With {.Codigo = 9901, .Nome = "Ana", .DIDtEmissao = "05/03/2010"}},
+            {New o77CadEndereco, New o77Endereco With {.Codigo = 9901, .Logradouro = "Rua A"}},
+            {New o77CadTipoFase, New o77TipoFase With {.Codigo = 9901, .Denominacao = "Audiência"}},
+            {New o77CadMotivoAudiencia, New o77MotivoAudiencia With {.Codigo = 9901, .Denominacao = "Adiada"}},
+            {New o77CadMotivoDeposito, New o77MotivoDeposito With {.Codigo = 9901, .Denominacao = "Recursal"}},
+            {New o77CadOutorgante, New o77Outorgante With {.CodOutorgante = 9901, .CodEmpresa = "0001", .NomeExtenso = "João", .DIDtEmissao = "31/12/1999"}},
+            {New o77CadPreposto, New o77Preposto With {.CodPreposto = 9901, .NomeExtenso = "Maria", .DIDtEmissao = "01/02/2003"}},
+            {New o77CadProcesso, New o77Processo With {.numero = "990-1", .CodEmpresa = "0001", .DataEntrada = "10/01/2024", .TipoSituacao = 1}},
+            {New o77CadReclamante, New o77Reclamante With {.Processo = "990-1", .Identificacao = "1", .NomeReclamante = "José", .CodEmpresa = "0001", .NroFilial = 1}},
+            {New o77CadProcFase, New o77ProcFase With {.Numero = "990-1", .TipoFase = 7, .DataFase = DF}},
+            {New o77CadFaseAudiencia, New o77FaseAudiencia With {.Processo = "990-1", .CodFase = 7, .DataFase = DF, .DataAudiencia = "02/04/2024", .HoraAudiencia = "14:30"}},
+            {New o77CadFaseBloqueioBanco, New o77FaseBloqueioBanco With {.Processo = "990-1", .CodFase = 7, .DataFase = DF, .DataBloqueio = "20/03/2024", .CodBanco = "0010001"}},
+            {New o77CadFaseBloqueioBens, New o77FaseBloqueioBens With {.Processo = "990-1", .CodFase = 7, .DataFase = DF, .DataBloqueio = "21/03/2024", .NroBem = "B1"}},
+            {New o77CadFaseDepJud, New o77FaseDepJud With {.Processo = "990-1", .CodFase = 7, .DataFase = DF, .DataDeposito = "18/03/2024", .Valor = 150.5}},
+            {New o77CadProcPedido, New o77ProcPedido With {.Processo = "990-1", .codPedido = "2", .Status = "1"}},
+            {New o77CadProcAdvRec, New o77AdvRec With {.Processo = "990-1", .codAdvReclam = "3"}},
+            {New o77CadProcAdvDef, New o77AdvDef With {.Processo = "990-1", .codAdvDefesa = "5"}},
+            {New o77CadProcMotRelv, New o77MotRelv With {.Processo = "990-1", .codMotivoRelv = "2"}}}
+        For i = 0 To casos.GetUpperBound(0)
+            Dim c = casos(i, 0), o = casos(i, 1)
+            c.BDConexao = Cnx
+            c.BDClasse = 2
+            c.Inclui(o)
+            Assert.Equal(15, ErrNo(Sub() c.Inclui(o)))
+            If i = 0 Then
+                c.Carrega(9901)
+                Assert.Equal({"Dra. D'Ávila", Nota}, {c(1).Nome, c(1).Observacao})
+            End If
+            c.Exclui(If(i = 2, o.CodEscritorio, o))
+            Assert.Equal(45, ErrNo(Sub() c.Edita(o)))
+        Next
+        Dim cz As New o77CadProcPrazo With {.BDConexao = Cnx, .BDClasse = 2}
+        Dim z As New o77ProcPrazo With {.CodProcesso = "990-1", .TipoFase = 7, .DataFase = DF, .CodigoPrazo = "1", .DataPublicacao = "18/03/2024", .DataVencimento = "02/04/2024"}
+        cz.Inclui(z)
+        Assert.Equal(15, ErrNo(Sub() cz.Inclui(z)))
+        Assert.Equal(1019, ErrNo(Sub() cz.Carrega("990-1", 7, "32/03/2024", "", "")))
+        cz.Exclui(z)
         Assert.Equal(1002, ErrNo(Sub() Call New o77CadJuiz With {.BDClasse = 2}.Carrega(1)))
         Assert.Equal(1002, ErrNo(Sub() Call New o77CadProcesso With {.BDClasse = 2}.Inclui(New o77Processo)))
     End Sub

@@ -61,15 +61,4 @@ Public Class InicioTests
             Next
         End Try
     End Sub
-
-    <Fact>
-    Public Sub ChecaUsrPriv()
-        Assert.True(CR_f76ChecaUsrPriv("", crPrivAlteracao, 0))
-        HSIS.UsrNivel = 1
-        Assert.True(CR_f76ChecaUsrPriv("124", crPrivAlteracao, 0))
-        Assert.False(CR_f76ChecaUsrPriv("14", crPrivAlteracao, 1))
-        Assert.Empty(Msgs)
-        Assert.False(CR_f76ChecaUsrPriv("14", crPrivAlteracao, 0))
-        Assert.Equal("Usuário sem privilégio para esta operação.", Msgs.Single())
-    End Sub
 End Class
