@@ -170,6 +170,15 @@ Namespace VBLibrary
             mColSel = mCol
         End Sub
 
+        ' As in VB6, the clicked cell becomes Row and Col before Click, even when it was already the current cell.
+        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseDown(e)
+            If e.RowIndex < mFixedRows OrElse e.ColumnIndex < 0 Then Return
+            mCol = e.ColumnIndex
+            mColSel = mCol
+            Row = e.RowIndex
+        End Sub
+
         ' Mono draws grid text with "&" as a mnemonic prefix; doubling it shows the text as it is.
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
             MyBase.OnCellFormatting(e)

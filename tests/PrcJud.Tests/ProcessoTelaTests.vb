@@ -57,6 +57,16 @@ Public Class ProcessoTelaTests
         Throw New Exception(n & " not in grid")
     End Sub
 
+    ' A mouse click on the grid cell (r, c) as the grid gets it: button down and up, then Click.
+    Private Shared Sub ClicaCelula(ByVal g As VB6MSFlexGrid, ByVal r As Integer, ByVal c As Integer)
+        Dim rc = g.GetCellDisplayRectangle(c, r, False)
+        Dim m As New Windows.Forms.MouseEventArgs(Windows.Forms.MouseButtons.Left, 1, rc.X + 2, rc.Y + 2, 0)
+        For Each n In {"OnMouseDown", "OnMouseUp"}
+            GetType(Windows.Forms.Control).GetMethod(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {m})
+        Next
+        Clica(g)
+    End Sub
+
     Private Shared Sub Reclamante(ByVal n As String, ByVal nome As String, ByVal cpf As String)
         Dim cr As New o77CadReclamante With {.BDConexao = Cnx, .BDClasse = 2}
         cr.Inclui(New o77Reclamante With {.Processo = n, .Identificacao = CStr(cr.Proximo(n)), .NomeReclamante = nome, .CPF = cpf, .CodEmpresa = "0001", .NroFilial = 1, .Preponderante = 1})
@@ -116,6 +126,34 @@ Public Class ProcessoTelaTests
         f.Close()
         cj.Exclui(j)
         cv.Exclui(v)
+    End Sub
+
+    ' Excluir answered No reloads the list on the last case; a click on the first case then picks it.
+    <Fact>
+    Public Sub CliqueAposRecargaPegaOCasoClicado()
+        Dim c As New o77CadProcesso With {.BDConexao = Cnx, .BDClasse = 2}
+        For Each n In {"T14-1", "T14-2"}
+            c.Inclui(New o77Processo With {.numero = n, .CodEmpresa = "T14", .DataEntrada = "01/01/2024"})
+        Next
+        HSIS.CodEmpresa = "T14"
+        Try
+            Dim f = Abre()
+            Dim resposta = MsgBoxResult.No
+            VB6Methods.MsgBoxResponde = Function(p, b, t) resposta
+            ClicaCelula(f.grGrid, 2, 0)
+            Botao(f, EXCLUI)
+            resposta = MsgBoxResult.Yes
+            ClicaCelula(f.grGrid, 1, 0)
+            Assert.Equal("T14-1", f.txNumero.Text)
+            Botao(f, EXCLUI)
+            Assert.Equal("T14-2", Lista(f))
+            f.Close()
+        Finally
+            HSIS.CodEmpresa = "0001"
+            For Each n In {"T14-1", "T14-2"}
+                c.Exclui(New o77Processo With {.numero = n})
+            Next
+        End Try
     End Sub
 
     <Fact>
