@@ -197,7 +197,12 @@ Namespace VBLibrary
 
         Protected Overrides Sub SetVisibleCore(value As Boolean)
             If value AndAlso Not mModal Then AttachMdi(False)
-            MyBase.SetVisibleCore(value)
+            Try
+                MyBase.SetVisibleCore(value)
+            Catch ex As ObjectDisposedException When IsDisposed
+                ' Unloaded in its own Load: as in VB6, nothing is shown (a start form so ends the program quietly).
+                Return
+            End Try
             If value AndAlso mModal Then Enabled = True
         End Sub
 

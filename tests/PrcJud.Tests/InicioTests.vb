@@ -17,6 +17,16 @@ Public Class InicioTests
         Assert.Equal("0001", Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Mitadex\777\UltimaSelecao", "Empresa", ""))
     End Sub
 
+    ' Cancelar at sign-in: the message, then the program ends with no window left.
+    <Fact>
+    Public Sub CancelarNoLoginEncerra()
+        Entra = False
+        f = New MDIProcJudiciais
+        Windows.Forms.Application.Run(f)
+        Assert.True(f.IsDisposed)
+        Assert.StartsWith("Usuário não identificado", Msgs.Single())
+    End Sub
+
     <Fact>
     Public Sub UsuarioComPermissoesParciais()
         Perfil = New CRLgnMgr80.CRPerfil With {.CR_UserID = "usuario", .CR_UserNivel = 1}
