@@ -39,11 +39,12 @@ Namespace CRErro80
 
         ''' <summary>
         ''' Shows an error. With nHelp 1 the text is the catalogue's (plus the description, unless it
-        ''' is the generic one); with 0 the description is shown as given.
+        ''' is the generic one); with 0 the description is shown as given, or the catalogue's text when
+        ''' it is empty or generic.
         ''' </summary>
         Public Function CR_ExibeErros(ByVal nErro As Integer, ByVal sDescricao As String, ByVal nEstilo As Integer, ByVal sTitulo As String, ByVal nHelp As Short) As Short
             Dim s As String = If(sDescricao, "").Trim()
-            If nHelp = 1 OrElse s = "" Then
+            If nHelp = 1 OrElse s = "" OrElse s = ErrorToString(nErro) Then
                 If s = ErrorToString(nErro) OrElse Catalogo.ContainsKey(nErro) AndAlso s = Catalogo(nErro) Then s = ""
                 s = Texto(nErro) & If(s = "", "", vbCrLf & vbCrLf & s)
             End If

@@ -274,13 +274,17 @@ Public Class RegistrosTests
         Dim d = Inclui(fd, fd.txCodigo, "CPJ_MOTIVO_DEPOSITO", "Codigo", Sub() fd.txDenominacao.Text = "Recurso")
         Edita(fd, fd.grGrid, d, Sub() fd.txDenominacao.Text = "Garantia")
         Assert.Equal("Garantia", V("SELECT Denominacao FROM CPJ_MOTIVO_DEPOSITO WHERE Codigo = ?", d))
-        Imprime(fd, fd.grGrid, d, "cpjmotdep", "CPJ_MOTIVO_DEPOSITO.Codigo")
-        Exclui(fd, fd.grGrid, d, "CPJ_MOTIVO_DEPOSITO WHERE Codigo = ?", "INSERT INTO CPJ_FASE_DEPJUDICIAL (Processo, CodFase, DataFase, DataDeposito, CodMotivo) VALUES ('USO-CAD', 1, '2024-01-01', '2024-02-01', ?)", "DELETE FROM CPJ_FASE_DEPJUDICIAL WHERE Processo = 'USO-CAD'")
         Tecla(fd, "INCLUI")
         fd.txCodigo.Text = ""
         fd.txDenominacao.Text = "Sem código"
         Tecla(fd, "SALVA")
         Disse("Valor inválido ou não informado.")
+        fd.txCodigo.Text = CStr(d)
+        Tecla(fd, "SALVA")
+        Disse("Registro já cadastrado.")
+        Tecla(fd, "CANCELA")
+        Imprime(fd, fd.grGrid, d, "cpjmotdep", "CPJ_MOTIVO_DEPOSITO.Codigo")
+        Exclui(fd, fd.grGrid, d, "CPJ_MOTIVO_DEPOSITO WHERE Codigo = ?", "INSERT INTO CPJ_FASE_DEPJUDICIAL (Processo, CodFase, DataFase, DataDeposito, CodMotivo) VALUES ('USO-CAD', 1, '2024-01-01', '2024-02-01', ?)", "DELETE FROM CPJ_FASE_DEPJUDICIAL WHERE Processo = 'USO-CAD'")
     End Sub
 
     <Fact>
