@@ -84,6 +84,12 @@ Namespace CRToolBar80
             mBarra.Items.Add(b)
         End Sub
 
+        ' The strip takes the screen's font (8 pt in the designers), so all buttons fit on the narrowest screen.
+        Protected Overrides Sub OnFontChanged(ByVal e As EventArgs)
+            MyBase.OnFontChanged(e)
+            mBarra.Font = Font
+        End Sub
+
         Private Sub Dispara(ByVal sChave As String)
             RaiseEvent Clicado(New VBLibrary.VB6Button With {.Key = sChave})
         End Sub
