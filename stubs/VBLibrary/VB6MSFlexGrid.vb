@@ -174,8 +174,7 @@ Namespace VBLibrary
         Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
             MyBase.OnCellMouseDown(e)
             If e.RowIndex < mFixedRows OrElse e.ColumnIndex < 0 Then Return
-            mCol = e.ColumnIndex
-            mColSel = mCol
+            Col = e.ColumnIndex
             Row = e.RowIndex
         End Sub
 
