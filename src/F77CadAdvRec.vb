@@ -48,9 +48,9 @@ Friend Class F77CadAdvRec
         TxProcesso.Text = mNumero
         ' Types 1 and 2 pick a display mask. Any other value shows the number as stored.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If
@@ -432,6 +432,7 @@ L1:
             f77CadProcesso.txCodAdvRecte.Text = "" & tRst.Fields("codAdvReclam").Value
             f77CadProcesso.lblAdvRecte.Caption = J_fNomeAdvogado(tRst.Fields("codAdvReclam").Value)
         End If
+        tRst.Close()
 
     End Sub
 
