@@ -176,8 +176,8 @@ Partial Friend Class f77CadTipoFase
                Exit Sub
             End If
 
-            ' Rejects non-numeric text and the literal "0" before anything is written.
-            If Not VB6Methods.IsNumeric6(txCodigo.Text) Or Trim(txCodigo.Text) = "0" Then
+            ' Rejects non-numeric text and a code of zero or below before anything is written.
+            If Not VB6Methods.IsNumeric6(txCodigo.Text) OrElse Val(txCodigo.Text) <= 0 Then
                oErr.CR_ExibeErros(24, "", MsgBoxStyle.Critical, "Critica", 1)
                txCodigo.SetFocus()
                Exit Sub
