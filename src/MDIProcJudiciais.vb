@@ -497,7 +497,7 @@ SaiErro:
 
         ' Idle seconds are the milliseconds since the last input, rounded to whole seconds, e.g.
         ' (130400 - 5000) / 1000 = 125.
-        iTempo = CShort(FormatNumber(((GetTickCount - l.dwTime) / 1000), 0))
+        iTempo = CShort(Math.Min(CDbl(FormatNumber(((GetTickCount - l.dwTime) / 1000), 0)), Short.MaxValue))
 
         ' Tratamento de Bloqueio por inatividade
         '====================================================================
@@ -523,6 +523,8 @@ SaiErro:
                         Else
                             GoTo SaiModLib
                         End If
+                    Else
+                        GoTo SaiModLib
                     End If
                 Else
                     ' Loga registro  de Restricao de acesso por horario
@@ -614,6 +616,9 @@ SaiErro:
                 FMDI.mnuArqOpc(2).Enabled = True ' Alterar Senha...
                 FMDI.mnuArqOpc(4).Enabled = True ' Mostra titulos Toolbar
                 FMDI.mnuArqOpc(6).Enabled = True ' Sair
+                FMDI.mnuArqOpc(3).Caption = "&Bloqueia Módulo..."
+                FMDI.mnuArqOpc(3).Tag = "D"
+                fModuloBloqueado = False
 
                 stBar.Panels(3).Text = "ATIVO"
 
