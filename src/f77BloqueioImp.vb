@@ -153,7 +153,7 @@ Friend Class f77BloqueioImp
         End If
         '
         If Me.txCodAdvRecte.Text <> "" Then
-            Report1.SetFormula("Advogado= '" & Me.lblAdvRecte.Caption & "'", 4)
+            Report1.SetFormula("Advogado= '" & Replace(Me.lblAdvRecte.Caption, "'", "''") & "'", 4)
         End If
 
         '
