@@ -287,11 +287,11 @@ Trata_Erro:
             ' the code of the last lead seen, which QueryUnload then saves.
             For Each oADVD In .AdvDefesa
 
-                i = i + 1
-
                 oADVDef.Carrega(oADVD.codAdvDefesa, 0)
 
                 For Each Advogado In oADVDef.Advogados
+
+                    i = i + 1
 
                     With grGrid
 
