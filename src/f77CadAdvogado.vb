@@ -32,6 +32,7 @@ Friend Class f77CadAdvogado
     Private iDefende As Short
 
     Private Sub cmdBuscaEscritorio_Click() Handles cmdBuscaEscritorio.Click
+        If Not IsNothing(fCadEA) Then VB6Methods.Unload6(fCadEA)
         fCadEA = New PrcJud.f77CadEscritAdvocacia
         fCadEA.Exibe(True, 0)
     End Sub
@@ -255,7 +256,7 @@ Friend Class f77CadAdvogado
                     ' With a code on screen only that lawyer is printed. Without one the whole
                     ' register is printed.
                     If txCodigo.Text <> "" Then
-                        .SelectionFormula = "{CPJ_ADVOGADO.Codigo} = " & txCodigo.Text
+                        .SelectionFormula = "{CPJ_ADVOGADO.Codigo} = " & Format(Val(txCodigo.Text), "0")
                     Else
                         .SelectionFormula = ""
                     End If
@@ -297,13 +298,13 @@ Erro_Clicado:
         '---------------------------------------------------------
         ' Seta Titulo dos Relatórios e instancia classes
         '---------------------------------------------------------
-        CR77LibRelats.CR_s77SetRPreviewDim(Report1, "Cadastro de Advogados")
         fCadEA = New PrcJud.f77CadEscritAdvocacia
 
         '---------------------------------------------------------
         ' Instancia classes daa UN
         '---------------------------------------------------------
         Report1 = New CRRelMgr80.CRGerenciadorRelatorios()
+        CR77LibRelats.CR_s77SetRPreviewDim(Report1, "Cadastro de Advogados")
 
         '--------------------------------------------
         ' Setando controles determinísticos
