@@ -204,6 +204,7 @@ Friend Class f77CadEscritAdvocacia
                     txCodigo.SetFocus()
                     Exit Sub
                 End If
+                If fInclusao Then iCodEscritorio = CShort(txCodigo.Text)
 
                 ' A non-numeric address code is saved as 0, which fBuscaEndereco treats as no
                 ' address.
@@ -393,6 +394,7 @@ ErrorHandler:
 		
 		Dim iLinha As Short
 		Dim bScr As Short
+		Dim oItem As o77EscritAdvocacia
 		
 		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 		fLoading = True
@@ -409,9 +411,9 @@ ErrorHandler:
         With oCadEA
             .Carrega(0)
 
-            ' The loop variable is the form field oEA, so after the list loads it refers to the
-            ' last firm read, and that object is what SELECT raises.
-            For Each oEA In .Escritorios
+            ' The loop variable is local, so the form field oEA, which SELECT raises, keeps the
+            ' firm loaded by sCarregaEscritorio.
+            For Each oItem In .Escritorios
                 iLinha = iLinha + 1
                 With grEscritAdvocacia
                     ' Rows are added only when the firms outnumber the padding rows.
@@ -423,14 +425,14 @@ ErrorHandler:
                     .Col = 0
                     ' The "000#" format pads codes to four digits, so 7 shows as "0007". CShort
                     ' turns the cell text back into 7 on click.
-                    .Text = VBLibrary.VB6Methods.Format6(oEA.CodEscritorio, "000#", 0, 0)
+                    .Text = VBLibrary.VB6Methods.Format6(oItem.CodEscritorio, "000#", 0, 0)
 
                     ' bScr keeps the grid row of the firm passed in and stays 0 if that firm is
                     ' not in the list.
-                    If iCodEscritorio = oEA.CodEscritorio Then bScr = iLinha
+                    If iCodEscritorio = oItem.CodEscritorio Then bScr = iLinha
 
                     .Col = 1
-                    .Text = oEA.NomeFantasia
+                    .Text = oItem.NomeFantasia
                 End With
                 VBLibrary.VB6Methods.DoEvents6()
             Next
