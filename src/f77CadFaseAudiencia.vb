@@ -179,9 +179,9 @@ Friend Class f77CadFaseAudiencia
                 Else
                     oCadFA.Edita((oFA))
                 End If
-                ' sData is the grid date last clicked, not txDataAudiencia, so on an inclusion the
-                ' audit entry carries whatever row was clicked before, or an empty string.
-                Call oAudit.CR_Registra("Proc/Fase/Aud" & If(fInclusao, "Inclui/", "Edita/") + mNumero + "/" + txCodFase.Text + "/" + sData)
+                ' sData is the grid date last clicked, so on an inclusion the audit entry takes
+                ' the date from txDataAudiencia instead.
+                Call oAudit.CR_Registra("Proc/Fase/Aud" & If(fInclusao, "Inclui/", "Edita/") + mNumero + "/" + txCodFase.Text + "/" + If(fInclusao, txDataAudiencia.FormattedText, sData))
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBLimpa)
             Case "CANCELA"
                 CRTBAR1.CR_SetBarra("1222200")
