@@ -229,9 +229,8 @@ Partial Friend Class f77CadFaseBloqueioBanco
                 Else
                     oCadBB.Edita(oBB)
                 End If
-                ' sData is the date taken from grid column 0 on the last row click, not the value
-                ' in txDataBloqueio.
-                oAudit.CR_Registra("Proc/Fase/BloqBanco/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & mNumero & "/" & txCodFase.Text & "/" & sData)
+                ' The logged date is the freeze date just saved, taken from txDataBloqueio.
+                oAudit.CR_Registra("Proc/Fase/BloqBanco/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & mNumero & "/" & txCodFase.Text & "/" & txDataBloqueio.FormattedText)
                 ' Cancel returns to the list tab and reloads the grid, so the saved entry shows at
                 ' once.
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.tbCancela)
