@@ -230,8 +230,8 @@ Friend Class f77CadFaseBloqueioBens
                     Call oCadBB.Edita(oBB)
                 End If
                 ' The audit entry records the operation, case number, phase code and the freeze
-                ' date taken from the grid.
-                Call oAudit.CR_Registra("Proc/Fase/BloqBanco/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & mNumero & "/" & txCodFase.Text & "/" & sData)
+                ' date of the saved record.
+                Call oAudit.CR_Registra("Proc/Fase/BloqBanco/" & If(fInclusao, "Inclui/", "Edita/") & "Processo: " & mNumero & "/" & txCodFase.Text & "/" & txDataBloqueio.FormattedText)
                 ' Cancel reloads the grid and leaves edit mode, which also resets fInclusao.
                 Call CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
 
@@ -301,6 +301,7 @@ L_sCarregaObjeto:
     Private Sub sCarregaGrade()
         On Error GoTo L_sCarregaGrade
         Dim z As Short
+        Dim oAnterior As o77FaseBloqueioBens = oBB
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         fLoading = True
         With grGrid
@@ -347,6 +348,7 @@ L_sCarregaObjeto:
                 ' Keeps the window responsive while a long list loads.
                 VBLibrary.VB6Methods.DoEvents6()
             Next oBB
+            oBB = oAnterior
         End With
 		
 		' The tab control starts disabled, and only a non-empty list or INCLUI enables it.
