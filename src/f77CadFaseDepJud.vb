@@ -533,6 +533,7 @@ L1:
             Else
                 fAtualizaDepRecursais = 0
             End If
+            .Close()
         End With
 
         sSQL = "Update CPJ_PROCESSO set ValorDepRecursais = " & CR77Lib.oLib.CR_fDesformatVlr(fAtualizaDepRecursais)
