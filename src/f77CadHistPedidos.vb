@@ -61,9 +61,9 @@ Partial Friend Class f77CadHistPedidos
         If mTipoCnjTst = 1 Then
             ' The case number mask depends on mTipoCnjTst. Values other than 1 or 2 show the
             ' number unformatted.
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#######,##,####,#,##,####")
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@")
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#####-####-###-##-##-#")
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@")
         Else
             TxProcessoEd.Text = mNumero
         End If
@@ -270,6 +270,7 @@ BuscaErro:
         fLoading = True
 
         Dim iLinha As Short
+        Dim oPed As o77ProcPedido
 
         With grGrid
             .Rows = 1
@@ -281,8 +282,8 @@ BuscaErro:
 
         With oCadPed
             .Carrega(mNumero, "")
-            ' The loop variable is the form field oPed, so after loading the grid oPed holds the
-            ' last claim listed, not the one selected. sCarregaObjeto sets it again on a grid
+            ' The loop variable is a local oPed that hides the form field, so loading the grid
+            ' leaves the form field as it was. sCarregaObjeto sets it again on a grid
             ' click.
             For Each oPed In .Pedidos
 
@@ -510,13 +511,14 @@ LimpaErro:
     End Sub
 
     Private Sub sSomaValores()
+        Dim oPed As o77ProcPedido
         dTotal = 0
         With oCadPed
             ' The total is re-read from stored claims with an empty claim code, so this must run
             ' after Inclui, Edita or Exclui to include the change.
             .Carrega(mNumero, "")
-            ' This loop also reuses oPed. After a save or delete, oPed is the last claim loaded,
-            ' and that is what "SELECT" raises.
+            ' This loop also uses a local oPed, so after a save or delete the form field still
+            ' holds the claim that was saved or deleted.
             For Each oPed In .Pedidos
                 ' Prefixing "0" makes an empty value count as zero. For example, 1500 becomes
                 ' "01500" and converts back to 1500.

@@ -141,6 +141,7 @@ Namespace VBLibrary
         Public Function Format6(ByVal Expression As Object, Optional ByVal Style As String = "", Optional ByVal DayOfWeek As Integer = 0, Optional ByVal WeekOfYear As Integer = 0) As String
             If Expression Is Nothing OrElse TypeOf Expression Is DBNull Then Return ""
             If Style = "" Then Return CStr(Expression)
+            If Style.Contains("@") Then Return TextStyle(CStr(Expression), Style)
             If Style.IndexOfAny("dmyhnsDMYHNS".ToCharArray()) >= 0 Then
                 Dim d As Date
                 If Not ToDate(Expression, d) Then
@@ -154,6 +155,24 @@ Namespace VBLibrary
             If ToDecimal(Expression, n) Then Return n.ToString(Style, CultureInfo.CurrentCulture)
             If TypeOf Expression Is Double OrElse TypeOf Expression Is Single Then Return CDbl(Expression).ToString(Style, CultureInfo.CurrentCulture)
             Return CStr(Expression)
+        End Function
+
+        ' Each @ takes one character of the text, filled from the right; a short text leaves spaces
+        ' on the left and a long one keeps its extra characters in front.
+        Private Function TextStyle(ByVal s As String, ByVal style As String) As String
+            Dim n = style.Length - style.Replace("@", "").Length
+            s = s.PadLeft(n)
+            Dim k = s.Length - n
+            Dim sb As New StringBuilder(s.Substring(0, k))
+            For Each c In style
+                If c = "@"c Then
+                    sb.Append(s(k))
+                    k += 1
+                Else
+                    sb.Append(c)
+                End If
+            Next
+            Return sb.ToString()
         End Function
 
         Private Function DateStyle(ByVal s As String) As String
