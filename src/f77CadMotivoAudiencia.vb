@@ -175,8 +175,8 @@ TrataErro:
         iLn = 0
         With oCadMA
             .Carrega(0)
-            ' The loop variable is the field oMA, so after the loop it holds the last reason
-            ' listed until sCarregaMotivo loads another one. SELECT passes oMA on as it stands.
+            ' The loop variable is the field oMA, so it is reset after the loop and holds a
+            ' reason only once sCarregaMotivo loads one. SELECT passes oMA on as it stands.
             For Each oMA In .MotivosAudiencia
                 iLn = iLn + 1
                 With grMotAudiencia
@@ -193,6 +193,7 @@ TrataErro:
                 ' Lets the screen repaint while a long list loads.
                 VBLibrary.VB6Methods.DoEvents6()
             Next
+            oMA = New o77MotivoAudiencia
         End With
         If iLn > 0 Then
             Me.SSTab1.Enabled = True
