@@ -61,9 +61,9 @@ Partial Class f77CadMotivoRelv
         ' Type 1 and type 2 get their own digit masks. Any other value shows the number
         ' unformatted.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If
