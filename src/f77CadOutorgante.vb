@@ -488,12 +488,14 @@ Erro_CRTBAR1_Click:
         ' In selection mode with a preset code, the record is loaded and chosen once. The flag is
         ' then cleared so later reloads don't select again.
         If fModoExibe And lCodOutorgante > 0 Then
-          sCarregaObjeto()
-          ' If the code is not in the list, nRegAtual stays 0 and the header row is selected.
-          grGrid.Row = nRegAtual
-          grGrid.Col = 0
-          grGrid.ColSel = grGrid.Cols - 1
-          CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.tbSELECT)
+          ' If the code is not in the list, nRegAtual stays 0 and nothing is selected.
+          If nRegAtual > 0 Then
+            sCarregaObjeto()
+            grGrid.Row = nRegAtual
+            grGrid.Col = 0
+            grGrid.ColSel = grGrid.Cols - 1
+            CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.tbSELECT)
+          End If
           fModoExibe = False
         End If
       End If
