@@ -162,6 +162,7 @@ Partial Friend Class f77CadProcFase
     End Sub
     Private Sub cmdIncluProximo_Click() Handles cmdIncluProximo.Click
         Call sLimpaTela()
+        Me.txDataFase.Enabled = True
         fInclusao = True
         CRTBAR1.CR_SetBarra("2221120")
         Me.SSTab1.Enabled = True
@@ -272,7 +273,7 @@ Partial Friend Class f77CadProcFase
                     Call Me.oCadPF.Exclui(oPF)
                     oAudit.CR_Registra("Cad. Processos/Exclui/Fases/Processo/Identificação: " & Me.TxProcesso.Text & "-" & _
                                        Me.txDataFase.FormattedText & "-" & Me.txTipoFase.Text)
-                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CRTBSalvar)
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CRTBCANCELA)
                 End If
 
             Case "SALVA"
@@ -409,6 +410,7 @@ Partial Friend Class f77CadProcFase
             ' phase listed, or keeps its old value if there are none.
             For Each Me.oPF In .Fases
                 lCont = lCont + 1
+                If (indice = 0) And (CStr(Me.oPF.TipoFase) = txTipoFase.Text) Then indice = lCont
                 With Me.grGrid
                     ' This adds rows once the phases outnumber the padded rows.
                     If lCont > .Rows - 1 Then
@@ -507,6 +509,7 @@ Partial Friend Class f77CadProcFase
         VB6Methods.Unload6(My.Forms.f77CadFaseDepJud)
         VB6Methods.Unload6(My.Forms.f77CadFaseBloqueioBanco)
         VB6Methods.Unload6(My.Forms.f77CadFaseBloqueioBens)
+        VB6Methods.Unload6(My.Forms.f77CadProcPrazo)
         Call J_CPJ.J_SetLeftPos(Me, 1)
         oCadPF = Nothing
         oPF = Nothing
