@@ -281,10 +281,10 @@ Err_sCarregaObjeto:
                 ' is clicked, which raises Selecao and closes the form. fModoExibe is reset so
                 ' this happens only on the first load.
                 If fModoExibe And iCodigo > 0 Then
-                    sCarregaObjeto()
                     grGrid.Row = iChave
                     grGrid.Col = 0
                     grGrid.ColSel = grGrid.Cols - 1
+                    sCarregaObjeto()
                     CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSeleciona)
                     fModoExibe = False
                 End If
