@@ -190,9 +190,12 @@ Partial Friend Class f77CadProcesso
         ' closing.
         On Error Resume Next
         'descarrega forumlários de modo que fique agilidade
-        VB6Methods.Unload6(f77CadProcFase)
-        VB6Methods.Unload6(f77CadReclamante)
-        VB6Methods.Unload6(f77CadHistPedidos)
+        VB6Methods.Unload6(fCadProcFase)
+        VB6Methods.Unload6(fCadReclamante)
+        VB6Methods.Unload6(fCadHistPedidos)
+        VB6Methods.Unload6(fCadMotivoRelv)
+        VB6Methods.Unload6(fCadAdvRec)
+        VB6Methods.Unload6(fCadAdvDef)
 
 
         ' Counterpart of the J_SetLeftPos(Me, 0) call made at load.
