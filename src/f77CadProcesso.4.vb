@@ -563,6 +563,7 @@ Erro_:
                             txCodAdvRecte.Text = "" & oDados.Fields("codAdvReclam").Value
                             lblAdvRecte.Caption = J_fNomeAdvogado(oDados.Fields("codAdvReclam").Value)
                         End If
+                        oDados.Close()
                         ' Only the first row is used. It replaces the defence lawyer set from
                         ' codAdvDefesa above.
                         sSql = "SELECT codAdvDefesa FROM CPJ_PROCESSO_ADV_DEFESA"
@@ -579,6 +580,7 @@ Erro_:
                             txCodAdvDefesa.Text = "" & oDados.Fields("codAdvDefesa").Value
                             lblAdvDefesa.Caption = J_fNomeAdvogado(oDados.Fields("codAdvDefesa").Value)
                         End If
+                        oDados.Close()
                         ' Only the first returned row fills the claimant, branch and company
                         ' fields.
                         sSql = "SELECT CodPessoa, NomeReclamante, NroFilial, CodEmpresa FROM CPJ_PROCESSO_RECTE"
@@ -599,6 +601,7 @@ Erro_:
                             txEmpresa.Text = "" & oDados.Fields("CodEmpresa").Value
                             lblEmpresa.Caption = oModObj.CR_fBuscaEmpNome(txEmpresa.Text)
                         End If
+                        oDados.Close()
                     End With
                 End If
             End If
@@ -612,6 +615,10 @@ Erro_:
 Sair:
         fLoading = False
         MousePointer = 0
+        If Not oDados Is Nothing Then
+            If oDados.State = ADODB.ObjectStateEnum.adStateOpen Then oDados.Close()
+            oDados = Nothing
+        End If
         Exit Sub
 Erro_:
         J_sExibeMsg(Err, "Busca Dados")

@@ -15,6 +15,11 @@ Namespace ADODB
         adVarChar = 200
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Enum ParameterDirectionEnum
         adParamInput = 1
     End Enum

@@ -6,6 +6,7 @@ Namespace ADODB
         Private ReadOnly mRows As New List(Of Object())
         Private mPos As Integer
         Private mFields As Fields
+        Private mAberto As Boolean
 
         Public Sub New()
             mFields = New Fields(Me, New String() {})
@@ -24,6 +25,7 @@ Namespace ADODB
                 Next
                 mRows.Add(row)
             Loop
+            mAberto = True
         End Sub
 
         Private Shared Function ToAdo(ByVal v As Object) As Object
@@ -36,6 +38,7 @@ Namespace ADODB
 
         Public ReadOnly Property EOF As Boolean
             Get
+                FechadoErro()
                 Return mPos >= mRows.Count
             End Get
         End Property
@@ -44,7 +47,21 @@ Namespace ADODB
             If mPos < mRows.Count Then mPos += 1
         End Sub
 
+        ' As in ADO, a closed recordset can't be closed again or read.
         Public Sub Close()
+            FechadoErro()
+            mAberto = False
+            mRows.Clear()
+        End Sub
+
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(mAberto, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
+
+        Private Sub FechadoErro()
+            If Not mAberto Then Err.Raise(3704, "ADODB.Recordset", "Operation is not allowed when the object is closed.")
         End Sub
 
         Public ReadOnly Property Fields As Fields
