@@ -756,6 +756,7 @@ Trata_Erro:
                 sCarregaObjeto()
                 CRTBAR1.CR_SetBarra("2112100")
                 ' Extending ColSel to the last column selects the whole row.
+                .Col = 0
                 .ColSel = .Cols - 1
                 frIdColab.Enabled = False
                 ' An existing claimant's person cannot be changed from this screen.
