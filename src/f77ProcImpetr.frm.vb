@@ -109,12 +109,13 @@ Class f77ProcImpetrImp
             oCadProcImpetr.CodLotacaoInicial = sLotac
             'verifica se a lotação final foi selecionada
             If sLotacFinal = "" Then
-                ' Writes back to the form field, so the fallback is still there on later runs
-                ' until the picklist changes it.
-                sLotacFinal = sLotac
+                ' Uses the initial code as the final bound for this run only, leaving the form
+                ' field empty.
+                oCadProcImpetr.CodLotacaoFinal = sLotac
+            Else
+                'Seta a Lotação final 
+                oCadProcImpetr.CodLotacaoFinal = sLotacFinal
             End If
-            'Seta a Lotação final 
-            oCadProcImpetr.CodLotacaoFinal = sLotacFinal
         End If
         'Seleção por Data de Entrada 
         If dtEntI <> "" Then
@@ -291,6 +292,7 @@ Class f77ProcImpetrImp
             End If
 
             VB6Methods.DoEvents6()
+            j += 1
             oProgresso.CR_SetProgresso("", j * Incr)
         Next
 
@@ -533,9 +535,10 @@ Erro_Ocorrido:
                 sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} >= '" & sLotac & "'"
 
                 If sLotacFinal = "" Then
-                    sLotacFinal = sLotac
+                    sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotac & "'"
+                Else
+                    sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
                 End If
-                sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
             End If
 
             'Trata período 
