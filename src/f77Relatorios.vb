@@ -185,9 +185,9 @@ Err_CRTBAR1_Clicado:
             Else
                 ' Concatenating with "" turns a database Null into an empty string.
                 lblAdvogado.Text = "" & dCons.Fields("cadNomeExtenso").Value
-                dCons.Close()
-                dCons = Nothing
             End If
+            dCons.Close()
+            dCons = Nothing
         End If
     End Sub
 
