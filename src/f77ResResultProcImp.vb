@@ -127,10 +127,11 @@ Partial Friend Class f77ResResultProcImp
             wFormula = wFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} >= '" & sLotac & "'"
             ' If no final lotação is chosen, the range collapses to the initial one, and only that
             ' lotação is selected.
-            If sLotacFinal = "" Then
-                sLotacFinal = sLotac
+            Dim sLotacFim As String = sLotacFinal
+            If sLotacFim = "" Then
+                sLotacFim = sLotac
             End If
-            wFormula = wFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
+            wFormula = wFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFim & "'"
         End If
 
         'datas
