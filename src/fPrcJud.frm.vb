@@ -168,11 +168,12 @@ Partial Friend Class f77CadProcImp
 			' sLotac is filled here.
 			sNomeProc = sNomeProc & " AND {CPJ_PROCESSO_RECTE.CodLotacao} >= '" & sLotac & "'"
 			' With no end workplace, the range shrinks to the start workplace alone. This value is
-			' written back to the field and stays for later prints.
-			If sLotacFinal = "" Then
-				sLotacFinal = sLotac
+			' used for this print only.
+			Dim sLotacFim As String = sLotacFinal
+			If sLotacFim = "" Then
+				sLotacFim = sLotac
 			End If
-			sNomeProc = sNomeProc & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
+			sNomeProc = sNomeProc & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFim & "'"
 		End If
 		If sDataEntradaI <> "" Then
 			' The range is inclusive at both ends. Dates go in as Date(year, month, day) parts
