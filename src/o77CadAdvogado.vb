@@ -129,6 +129,7 @@ Friend Class o77CadAdvogado
 		Else
 			BuscaChave = True
 		End If
+		rx.Close()
 		
 		rx = Nothing
 		
@@ -465,6 +466,7 @@ Friend Class o77CadAdvogado
 				Proximo = rx.Fields("M").Value + 1
 			End If
 		End If
+		rx.Close()
 		
 		rx = Nothing
 	End Function
