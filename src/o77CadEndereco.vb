@@ -330,6 +330,7 @@ Friend Class o77CadEndereco
         End If
 
         ' // fechar
+        lRs.Close()
         lRs = Nothing
     End Function
 
@@ -411,6 +412,7 @@ Friend Class o77CadEndereco
         End If
 
         ' // fechar
+        lRs.Close()
         lRs = Nothing
 
     End Function
