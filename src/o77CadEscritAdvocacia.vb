@@ -402,12 +402,19 @@ Erro:
 		End If
 		'
 Out: 
-		' On the normal path the recordset reference is released here before returning.
+		' On the normal path the recordset is closed and its reference released here before returning.
+		If Not qRst Is Nothing Then
+			If qRst.State = ObjectStateEnum.adStateOpen Then qRst.Close()
+		End If
 		qRst = Nothing
 		Exit Function
 Erro: 
 		mCodErro = Err.Number
 		mDescricao = Err.Description
+		If Not qRst Is Nothing Then
+			If qRst.State = ObjectStateEnum.adStateOpen Then qRst.Close()
+		End If
+		qRst = Nothing
 		Err.Raise(mCodErro, ctObj & "BuscaChave", mDescricao)
 		Resume Out
 		' FIM...BuscaChave
