@@ -210,8 +210,16 @@ Friend Class o77CadFaseAudiencia
         vSQL = "SELECT * FROM CPJ_FASE_AUDIENCIA"
         vSQL = vSQL & " WHERE Processo =$[" & pProcesso & "]"
         vSQL = vSQL & " AND CodFase = %" & CStr(pCodFase)
-        vSQL = vSQL & " AND DataFase = @" & pDataFase
-        vSQL = vSQL & " AND DataAudiencia = @" & pDataAudiencia
+        If Trim(pDataFase) = "" Then
+            vSQL = vSQL & " AND DataFase IS NULL"
+        Else
+            vSQL = vSQL & " AND DataFase = @" & pDataFase
+        End If
+        If Trim(pDataAudiencia) = "" Then
+            vSQL = vSQL & " AND DataAudiencia IS NULL"
+        Else
+            vSQL = vSQL & " AND DataAudiencia = @" & pDataAudiencia
+        End If
 
         With CR77Lib.oSQL
             If .CR_Traduz(vSQL, False) Then
@@ -227,6 +235,7 @@ Friend Class o77CadFaseAudiencia
             BuscaChave = True
         End If
 
+        vRst.Close()
         vRst = Nothing
 
     End Function
