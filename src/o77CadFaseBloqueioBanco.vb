@@ -273,6 +273,7 @@ Class o77CadFaseBloqueioBanco
     Else
       BuscaChave = True
     End If
+    LvDsetA.Close()
     LvDsetA = Nothing
   End Function
   '------------------------------------------------------------------------------------------------------------------------------------------------------------------------------
