@@ -288,6 +288,7 @@ Friend Class o77CadFaseBloqueioBens
 			BuscaChave = True
 		End If
 		
+		vRst.Close()
 		vRst = Nothing
 		
 	End Function
