@@ -299,6 +299,7 @@ Else
     BuscaChave = True
 End If
 
+rsChave.Close()
 rsChave = Nothing
 
 End Function
