@@ -307,6 +307,7 @@ Friend Class o77CadJuiz
             BuscaChave = True
         End If
 
+        rBanco.Close()
         rBanco = Nothing
 
     End Function
@@ -380,6 +381,7 @@ Friend Class o77CadJuiz
             End If
         End If
 
+        rBanco.Close()
         rBanco = Nothing
 
     End Function
