@@ -345,6 +345,7 @@ Friend Class o77CadMotivoAudiencia
             BuscaChave = True
         End If
         '--------------------------------------------------------------------------------------------------
+        wDset.Close()
         wDset = Nothing
 
 
@@ -438,6 +439,7 @@ Friend Class o77CadMotivoAudiencia
             End If
         End If
 
+        wDset.Close()
         wDset = Nothing
         Proximo = wCodigo
 
