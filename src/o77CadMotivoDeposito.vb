@@ -346,6 +346,7 @@ Friend Class o77CadMotivoDeposito
             BuscaChave = True
         End If
         '--------------------------------------------------------------------------------------------------
+        wDset.Close()
         wDset = Nothing
 
 
@@ -439,6 +440,7 @@ Friend Class o77CadMotivoDeposito
             End If
         End If
 
+        wDset.Close()
         wDset = Nothing
         Proximo = wCodigo
 
