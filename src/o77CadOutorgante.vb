@@ -80,6 +80,7 @@ Friend Class o77CadOutorgante
         Else
             BuscaChave = True
         End If
+        aTemp.Close()
         aTemp = Nothing
     End Function
     Public Sub Carrega(ByVal pCodOutorgante As Integer)
@@ -331,6 +332,7 @@ Friend Class o77CadOutorgante
             End If
         End If
 
+        aTmp.Close()
         aTmp = Nothing
 
     End Function
