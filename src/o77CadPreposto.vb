@@ -111,6 +111,7 @@ Friend Class o77CadPreposto
             BuscaChave = True
             
         End If
+        mRds.Close()
         
         '= Apaga os objetos criados...
         mRds = Nothing
@@ -397,6 +398,7 @@ Friend Class o77CadPreposto
                     Proximo = .Fields("M").Value + 1
                 End If
             End If
+            .Close()
         End With
         
         '= Apaga os objetos criados...
