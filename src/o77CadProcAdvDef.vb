@@ -282,6 +282,7 @@ Friend Class o77CadProcAdvDef
         Else
             BuscaChave = True
         End If
+        vRs.Close()
         vRs = Nothing
     End Function
 
@@ -341,6 +342,8 @@ Friend Class o77CadProcAdvDef
         If Not vRs.EOF Then
             PesquisaID = CInt(vRs.Fields("pfiCodPessoa").Value)
         End If
+        vRs.Close()
+        vRs = Nothing
 
     End Function
     Public Function BuscaRecmte(ByVal pIUP As Integer) As o77RecmteColab
@@ -382,6 +385,7 @@ Friend Class o77CadProcAdvDef
             BuscaRecmte.CodEmpresa = "" & vRs.Fields("mteCodEmpresa").Value
 
         End If
+        vRs.Close()
         vRs = Nothing
     End Function
     '### ---------- Inicializacao -------------
