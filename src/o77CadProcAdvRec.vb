@@ -291,6 +291,7 @@ Friend Class o77CadProcAdvRec
     Else
       BuscaChave = True
     End If
+    xDSet.Close()
     xDSet = Nothing
   End Function
 
@@ -353,6 +354,8 @@ Friend Class o77CadProcAdvRec
     If xDSet.EOF = False Then
       PesquisaID = xDSet.Fields("pfiCodPessoa").Value
     End If
+    xDSet.Close()
+    xDSet = Nothing
   End Function
 
 
@@ -394,6 +397,7 @@ Friend Class o77CadProcAdvRec
       BuscaRecmte.NroFilial = 0 & xDset.Fields("mteNroFilial").Value
       BuscaRecmte.CodEmpresa = "" & xDset.Fields("mteCodEmpresa").Value
     End If
+    xDset.Close()
     xDset = Nothing
   End Function
 
