@@ -286,6 +286,7 @@ Friend Class o77CadProcFase
 			BuscaChave = True
 		End If
 		
+		lDbsAux.Close()
 		lDbsAux = Nothing
 	End Function
 	
