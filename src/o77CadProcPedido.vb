@@ -277,6 +277,7 @@ Friend Class o77CadProcPedido
 			BuscaChave = True
 		End If
 		
+		mSet.Close()
 		mSet = Nothing
 		
 	End Function
