@@ -288,6 +288,8 @@ Class o77CadProcPrazo
 			BuscaChave = True
 		End If
 		
+		wRst.Close()
+		
 		'libera o objeto recordset
 		wRst = Nothing
 	End Function
