@@ -587,6 +587,7 @@ Friend Class o77CadProcesso
         Else
             BuscaChave = True
         End If
+        mDsBusca.Close()
         mDsBusca = Nothing
 
     End Function
