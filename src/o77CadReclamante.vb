@@ -562,6 +562,7 @@ Friend Class o77CadReclamante
             BuscaChave = True
         End If
 
+        lDsetRows.Close()
         lDsetRows = Nothing
 
     End Function
@@ -659,6 +660,9 @@ Friend Class o77CadReclamante
         If lDsetRows.EOF = False Then
             PesquisaID = lDsetRows.Fields("pfiCodPessoa").Value
         End If
+
+        lDsetRows.Close()
+        lDsetRows = Nothing
 
     End Function
 
