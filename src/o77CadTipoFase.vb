@@ -332,6 +332,7 @@ Friend Class o77CadTipoFase
             BuscaChave = True
         End If
         '
+        mDs.Close()
         mDs = Nothing
         '
     End Function
@@ -404,6 +405,7 @@ Friend Class o77CadTipoFase
             End If
         End If
         '
+        mDs.Close()
         mDs = Nothing
         '
     End Function
