@@ -54,8 +54,8 @@ Friend Class o77CadVara
 	End Property
 	
     ''' <summary>
-    ''' This returns Nothing after a load that found no rows, so Item and Contador then fail instead
-    ''' of giving zero.
+    ''' This returns Nothing after a load that found no rows, so Item then fails, while Contador
+    ''' gives zero.
     ''' </summary>
     ReadOnly Property Varas() As VB.Collection
         Get
@@ -72,7 +72,7 @@ Friend Class o77CadVara
 	
 	ReadOnly Property Contador() As Short
 		Get
-			Contador = mVaras.Count
+			If mVaras Is Nothing Then Contador = 0 Else Contador = mVaras.Count
 		End Get
 	End Property
 	
@@ -265,6 +265,7 @@ Friend Class o77CadVara
 		Else
 			BuscaChave = True
 		End If
+		Dset.Close()
 		
 		Dset = Nothing
 		
@@ -341,6 +342,7 @@ Friend Class o77CadVara
 				Proximo = Dset.Fields("M").Value + 1
 			End If
 		End If
+		Dset.Close()
 		
 		Dset = Nothing
 		
