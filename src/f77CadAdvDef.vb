@@ -61,9 +61,9 @@ Friend Class f77CadAdvDef
         ' Type 1 and type 2 pick different display masks. Any other value shows the number
         ' unformatted.
         If mTipoCnjTst = 1 Then
-            Me.TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            Me.TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            Me.TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            Me.TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             Me.TxProcessoEd.Text = mNumero
         End If

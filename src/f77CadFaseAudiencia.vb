@@ -61,9 +61,9 @@ Friend Class f77CadFaseAudiencia
         lblFase.Caption = J_CPJ.J_fNomeFase(txCodFase.Text)
         ' TipoCnjTst 1 and 2 choose a display mask. Any other value shows the number as stored.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = Format6(mNumero, "#######,##,####,#,##,####")
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@")
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = Format6(mNumero, "#####-####-###-##-##-#")
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@")
         Else
             TxProcessoEd.Text = mNumero
         End If

@@ -61,9 +61,9 @@ Partial Friend Class f77CadFaseBloqueioBanco
         ' Types 1 and 2 choose a display mask for the process number. Any other value shows it
         ' unformatted, and the hidden TxProcesso keeps the unmasked number that is saved.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If

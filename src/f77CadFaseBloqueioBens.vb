@@ -79,9 +79,9 @@ Friend Class f77CadFaseBloqueioBens
         ' TipoCnjTst picks the display mask for the case number, and any other value shows it
         ' unformatted.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If

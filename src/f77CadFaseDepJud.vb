@@ -60,9 +60,9 @@ Partial Friend Class f77CadFaseDepJud
         ' TipoCnjTst and NumeroProcesso must be set before Exibe. Values other than 1 and 2 show
         ' the number unformatted.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = VBLibrary.VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If

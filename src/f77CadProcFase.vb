@@ -55,9 +55,9 @@ Partial Friend Class f77CadProcFase
         ' TxProcessoEd is display only; the hidden TxProcesso holds the raw number used for
         ' lookups and saves.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = VB6Methods.Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = VB6Methods.Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If

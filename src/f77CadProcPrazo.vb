@@ -69,9 +69,9 @@ Friend Class f77CadProcPrazo
         ' Types 1 and 2 pick one of two number layouts. Any other value shows the number
         ' unformatted.
         If mTipoCnjTst = 1 Then
-            TxProcessoEd.Text = Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            TxProcessoEd.Text = Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            TxProcessoEd.Text = Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             TxProcessoEd.Text = mNumero
         End If

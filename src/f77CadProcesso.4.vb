@@ -100,9 +100,9 @@ Partial Friend Class f77CadProcesso
                     ' TipoCnjTst selects the display mask for the number. Any other value shows
                     ' the number as stored.
                     If oProc.TipoCnjTst = 1 Then
-                        .Text = VBLibrary.VB6Methods.Format6(oProc.numero, "#######,##,####,#,##,####", 0, 0)
+                        .Text = VBLibrary.VB6Methods.Format6(oProc.numero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
                     ElseIf oProc.TipoCnjTst = 2 Then
-                        .Text = VBLibrary.VB6Methods.Format6(oProc.numero, "#####-####-###-##-##-#", 0, 0)
+                        .Text = VBLibrary.VB6Methods.Format6(oProc.numero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
                     Else
                         .Text = oProc.numero
                     End If

@@ -104,9 +104,9 @@ Friend Class f77CadReclamante
 
         ' Only 1 and 2 pick a display mask; any other value shows the stored number unchanged.
         If mTipoCnjTst = 1 Then
-            Me.TxProcessoEd.Text = VB6Methods.Format6(mNumero, "#######,##,####,#,##,####", 0, 0)
+            Me.TxProcessoEd.Text = VB6Methods.Format6(mNumero, "@@@@@@@.@@.@@@@.@.@@.@@@@", 0, 0)
         ElseIf mTipoCnjTst = 2 Then
-            Me.TxProcessoEd.Text = VB6Methods.Format6(mNumero, "#####-####-###-##-##-#", 0, 0)
+            Me.TxProcessoEd.Text = VB6Methods.Format6(mNumero, "@@@@@-@@@@-@@@-@@-@@-@", 0, 0)
         Else
             Me.TxProcessoEd.Text = mNumero
         End If
