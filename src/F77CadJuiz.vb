@@ -112,7 +112,7 @@ Friend Class f77CadJuiz
                 If Not CR_f76ChecaUsrPriv(sUsrPrivInd, CRSegMgr80.crEnumPrivilegios.CRPRIVEDICAO, 0) Then Exit Sub
 
                 'Checa se o código foi digitado
-                If Not IsNumeric6(txCodigo.Text) Or Trim(txCodigo.Text) = "0" Then
+                If Not IsNumeric6(txCodigo.Text) Or Val(txCodigo.Text) <= 0 Then
                     oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
                     txCodigo.SetFocus()
                     Exit Sub

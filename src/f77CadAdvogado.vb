@@ -174,7 +174,7 @@ Friend Class f77CadAdvogado
                 ' Verifica tipos de campos
                 '----------------------------
                 If CBool(Not VB6Methods.IsNumeric6(txCodigo.Text)) Or _
-                        (Trim(txCodigo.Text) = "0") Then
+                        (Val(txCodigo.Text) <= 0) Then
                     CR77Lib.oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
                     txCodigo.SetFocus()
                     Exit Sub

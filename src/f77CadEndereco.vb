@@ -142,9 +142,9 @@ Friend Class f77CadEndereco
 				
 			Case "SALVA"
 				If Not CR_f76ChecaUsrPriv(sUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivAlterar, 0) Then Exit Sub
-				' The code must be numeric and not "0". MaxLength 4 keeps it within Short range,
+				' The code must be numeric and above 0. MaxLength 4 keeps it within Short range,
 				' at most 9999.
-				If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Trim(txCodigo.Text) = "0" Then
+				If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Val(txCodigo.Text) <= 0 Then
 					oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
 					txCodigo.SetFocus()
 					Exit Sub

@@ -200,7 +200,7 @@ Friend Class f77CadEscritAdvocacia
                 End If
 
                 'Validar Escritório
-                If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or VB.Trim(txCodigo.Text) = "0" Then
+                If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Val(txCodigo.Text) <= 0 Then
                     CR77Lib.oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
                     txCodigo.SetFocus()
                     Exit Sub

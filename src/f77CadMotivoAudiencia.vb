@@ -93,7 +93,7 @@ Friend Class f77CadMotivoAudiencia
                 If Not CR_f76ChecaUsrPriv(sUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crePrivPodeEditar, 0) Then Exit Sub
                 ' MaxLength 4 on txCodigo keeps numeric input within Short range, for example
                 ' 9999, before CShort below.
-                If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Trim(txCodigo.Text) = "0" Then
+                If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Val(txCodigo.Text) <= 0 Then
                     oErr.CR_ExibeErros(24, "", 16, "Critica", 1) : txCodigo.SetFocus() : Exit Sub
                 Else
                     iCodMotivo = CShort(txCodigo.Text)

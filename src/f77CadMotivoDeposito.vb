@@ -121,8 +121,8 @@ Partial Friend Class f77CadMotivoDeposito
 				CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CR_TB_CANCELA)
 			Case "SALVA"
 				If Not CR77Lib.CR_f76ChecaUsrPriv((sUsrPrivInd), CRSegMgr80.crEnumPrivilegios.crPrivConsult, 0) Then Exit Sub
-				' The code must be numeric and must not be the literal "0".
-				If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Trim(txCodigo.Text) = "0" Then
+				' The code must be numeric and above 0.
+				If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Val(txCodigo.Text) <= 0 Then
 					CR77Lib.oErr.CR_ExibeErros(24, "", 16, "Critica", 1)
 					txCodigo.SetFocus()
 					Exit Sub

@@ -101,7 +101,7 @@ Friend Class f77CadVara
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
             Case "SALVA"
                 If Not CR_f76ChecaUsrPriv(sUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crePrivPodeEditar, 0) Then Exit Sub
-                If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Trim(txCodigo.Text) = "0" Then
+                If Not VBLibrary.VB6Methods.IsNumeric6(txCodigo.Text) Or Val(txCodigo.Text) <= 0 Then
                     oErr.CR_ExibeErros(24, "", 16, "Critica", 1) : txCodigo.SetFocus() : Exit Sub
                 Else
                     iCodigo = CShort(txCodigo.Text)
