@@ -158,12 +158,12 @@ Friend Class f77ProcDepJud
         ElseIf optOpc(2).Value Then
             tmpString = tmpString & " AND {CPJ_PROCESSO_RECTE.NroFilial} = " & cbFilial.ItemData(cbFilial.ListIndex)
             tmpString = tmpString & " AND {CPJ_PROCESSO_RECTE.CodLotacao} >= '" & sLotac & "'"
-            ' An empty final lotação narrows the range to the initial one. The value is stored in
-            ' the field, so later prints keep it as the upper bound until picklist 1 is cleared.
-            If sLotacFinal = "" Then
-                sLotacFinal = sLotac
+            ' An empty final lotação narrows the range to the initial one, for this print only.
+            Dim sLotacFim As String = sLotacFinal
+            If sLotacFim = "" Then
+                sLotacFim = sLotac
             End If
-            tmpString = tmpString & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
+            tmpString = tmpString & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFim & "'"
         End If
 
         If DataIni <> "" Then

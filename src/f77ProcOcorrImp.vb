@@ -158,13 +158,12 @@ Friend Class f77ProcOcorrImp
         ElseIf Me.optOpc(2).Value Then
             Report1.SelectionFormula = Report1.SelectionFormula & " AND {CPJ_PROCESSO_RECTE.NroFilial} = " & Me.cbFilial.ItemData(Me.cbFilial.ListIndex)
             Report1.SelectionFormula = Report1.SelectionFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} >= '" & sLotac & "'"
-            ' This writes to the field itself. Later prints keep this end value until the
-            ' final-workplace pick list returns or is cancelled, and the final-name box stays
-            ' blank meanwhile.
-            If sLotacFinal = "" Then
-                sLotacFinal = sLotac
+            ' Without a final workplace the range ends at the initial one, for this print only.
+            Dim sLotacFim As String = sLotacFinal
+            If sLotacFim = "" Then
+                sLotacFim = sLotac
             End If
-            Report1.SelectionFormula = Report1.SelectionFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
+            Report1.SelectionFormula = Report1.SelectionFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFim & "'"
         End If
 
         If vDataIniFT <> "" Then
