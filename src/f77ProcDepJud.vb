@@ -230,7 +230,7 @@ Friend Class f77ProcDepJud
 
         'Adv Reclamante
         If txCodAdvRecte.Text <> "" Then
-            Report1.SetFormula("Advogado= '" & lblAdvRecte.Caption & "'", 4)
+            Report1.SetFormula("Advogado= '" & Replace(lblAdvRecte.Caption, "'", "''") & "'", 4)
         End If
 
 

@@ -618,7 +618,7 @@ Erro_Ocorrido:
             End If
             'Indica o advogado
             If txCodAdvRecte.Text <> "" Then
-                Report1.SetFormula("Advogado= '" & lblAdvRecte.Caption & "'", 4)
+                Report1.SetFormula("Advogado= '" & Replace(lblAdvRecte.Caption, "'", "''") & "'", 4)
             End If
 
             Report1.ReportFileName = CR_f76MontaNomeExterno("cpjprocimpetr", False, 0)

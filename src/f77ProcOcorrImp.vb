@@ -230,7 +230,7 @@ Friend Class f77ProcOcorrImp
         End If
 
         If Not Me.txCodAdvRecte.Text = "" Then
-            Report1.SetFormula("Advogado= '" & (Me.lblAdvRecte.Caption) + "'", 4)
+            Report1.SetFormula("Advogado= '" & Replace(Me.lblAdvRecte.Caption, "'", "''") + "'", 4)
         End If
 
         Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("cpjocorrjudic", False, 0)
