@@ -449,6 +449,7 @@ Erro:
 				iRetorno = qRst.Fields("M").Value + 1
 			End If
 		End If
+		qRst.Close()
 		'
 Out: 
 		ProximoCodigo = iRetorno

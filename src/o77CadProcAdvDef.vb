@@ -131,6 +131,7 @@ Friend Class o77CadProcAdvDef
                 vSeq = vRs.Fields("M").Value + 1
             End If
         End If
+        vRs.Close()
         vRs = Nothing
         Proximo = vSeq
     End Function

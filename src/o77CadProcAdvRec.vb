@@ -127,6 +127,7 @@ Friend Class o77CadProcAdvRec
         Proximo = CShort(xDset.Fields("M").Value + 1)
       End If
     End If
+    xDset.Close()
     xDset = Nothing
   End Function
 

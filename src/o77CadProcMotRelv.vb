@@ -111,6 +111,7 @@ Friend Class o77CadProcMotRelv
             End If
         End If
 
+        wDSet.Close()
         wDSet = Nothing
 
     End Function
@@ -289,6 +290,7 @@ Friend Class o77CadProcMotRelv
             BuscaChave = True
         End If
 
+        wDSet.Close()
         wDSet = Nothing
 
     End Function
@@ -362,6 +364,8 @@ Friend Class o77CadProcMotRelv
         If Not wDSet.EOF Then
             PesquisaID = wDSet.Fields("pfiCodPessoa").Value
         End If
+        wDSet.Close()
+        wDSet = Nothing
 
     End Function
 
@@ -410,6 +414,7 @@ Friend Class o77CadProcMotRelv
             wRecmte.CodEmpresa = "" & wDSet.Fields("mteCodEmpresa").Value
         End If
 
+        wDSet.Close()
         wDSet = Nothing
 
         BuscaRecmte = wRecmte

@@ -201,6 +201,7 @@ Friend Class o77CadReclamante
             End If
         End If
 
+        lDsetProx.Close()
         lDsetProx = Nothing
 
         Return lProximo
@@ -728,6 +729,7 @@ Friend Class o77CadReclamante
         End If
 
         'FINALIZA ROTINA
+        lDsetRows.Close()
         lDsetRows = Nothing
 
         'RETORNA RECLAMANTE
