@@ -279,12 +279,15 @@ Public Class MdiTests
     <Fact>
     Public Sub HorarioRestritoBloqueia()
         Perfil = New CRLgnMgr80.CRPerfil With {.CR_UserID = "restrito", .CR_UserNivel = 1}
+        Abre()
+        Dim n = Trilha("Módulo bloqueado por entrada em horário restrito")
+        I_RestricaoHorario = 1
+        I_TempoMaxInatividade = 0
+        Entra = False
+        ' Outside the restricted hours and with no idle limit, nothing locks.
+        Assert.False(Espera(Function() f.stBar.Panels(3).Text = "BLOQUEADO", 1.5))
         Cnx.Execute("INSERT INTO SIS_RESTRICAO_HORARIO (rhoCodUsuario, rhoDiaSemana, rhoHoraInicio, rhoHoraFim) VALUES ('restrito', " & (Weekday(Today) Mod 7 + 1) & ", '00:00', '23:59')")
         Try
-            Abre()
-            Dim n = Trilha("Módulo bloqueado por entrada em horário restrito")
-            I_RestricaoHorario = 1
-            Entra = False
             Assert.True(Espera(Function() f.stBar.Panels(3).Text = "BLOQUEADO"))
             Assert.Equal(n + 1, Trilha("Módulo bloqueado por entrada em horário restrito"))
         Finally

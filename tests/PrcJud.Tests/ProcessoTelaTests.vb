@@ -122,6 +122,8 @@ Public Class ProcessoTelaTests
         Botao(f, CRToolBar80.crEnumTBBotoes.CRTBCANCELA)
         f.opSitProc(2).Value = True
         Assert.Contains(N, Lista(f))
+        Dim linha = Enumerable.Range(1, f.grGrid.Rows - 1).First(Function(r) f.grGrid.TextMatrix(r, 3) = N)
+        Assert.Equal("0001234.25.2024.5.02.0001", f.grGrid.TextMatrix(linha, 0))
         Escolhe(f, N)
         Msgs.Clear()
         Botao(f, EXCLUI)

@@ -241,6 +241,12 @@ Public Class RegistrosTests
         f.txNomeFantasia.Text = "Sem código"
         Tecla(f, "SALVA")
         Disse("Valor inválido ou não informado.")
+        ' A code typed over the one proposed is the code saved.
+        Dim outro = Prox("CPJ_ESCR_ADVOCACIA", "CodEscritorio") + 10
+        f.txCodigo.Text = CStr(outro)
+        Tecla(f, "SALVA")
+        Assert.Equal("Sem código", V("SELECT NomeFantasia FROM CPJ_ESCR_ADVOCACIA WHERE CodEscritorio = ?", outro))
+        CR_fAbreSQL("DELETE FROM CPJ_ESCR_ADVOCACIA WHERE CodEscritorio = ?", outro)
         CR_fAbreSQL("DELETE FROM CPJ_ENDERECO WHERE Codigo = ?", ende)
     End Sub
 
@@ -313,7 +319,7 @@ Public Class RegistrosTests
         Imprime(f, f.grGrid, c, "cpjtipofase", "CPJ_TIPO_FASE.Codigo")
         Exclui(f, f.grGrid, c, "CPJ_TIPO_FASE WHERE Codigo = ?", "INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('USO-CAD', ?, '2024-01-01')", "DELETE FROM CPJ_PROCESSO_FASE WHERE Numero = 'USO-CAD'")
         Tecla(f, "INCLUI")
-        f.txCodigo.Text = "0"
+        f.txCodigo.Text = "00"
         f.txDenominacao.Text = "Fase zero"
         Tecla(f, "SALVA")
         Disse("Valor inválido ou não informado.")

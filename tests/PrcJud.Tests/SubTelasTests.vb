@@ -167,6 +167,9 @@ Achou:
         f.txObservacao.Text = "Segunda"
         Botao(f, SALVA)
         Assert.Equal("Segunda", Q("SELECT Observacao1 FROM CPJ_PROCESSO_FASE WHERE Numero = '" & N & "' AND TipoFase = 972"))
+        ' After a loaded phase, the next one takes a new date.
+        Clica(f.cmdIncluProximo)
+        Assert.True(f.txDataFase.Enabled)
         Cnx.Execute("INSERT INTO CPJ_FASE_AUDIENCIA (Processo, CodFase, DataFase, DataAudiencia) VALUES ('" & N & "', 971, '2024-02-01', '2024-02-10')")
         Botao(f, 7)
         Assert.True(Linha(f.grGrid, 1, "971"))
