@@ -5,7 +5,7 @@ Partial Friend Class f77CadTipoFase
    Inherits VBLibrary.VB6Form
 	
   'Evento de saída da Tela
-	Event Selecao(ByVal MotAudiencia As o77TipoFase)   'YY BANCO
+	Event Selecao(ByVal TipoFase As o77TipoFase)   'YY BANCO
 	
   'Objeto de Acesso a Classe
   Private oCadTF As New o77CadTipoFase    'YY BANCO

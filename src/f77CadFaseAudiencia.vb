@@ -6,7 +6,7 @@ Friend Class f77CadFaseAudiencia
     ''' <summary>
     ''' Hands the chosen hearing to the calling screen just before this form unloads.
     ''' </summary>
-    Public Event Selecao(ByVal MotAudiencia As o77FaseAudiencia)
+    Public Event Selecao(ByVal FaseAudiencia As o77FaseAudiencia)
     Dim oCadFA As New o77CadFaseAudiencia
     Dim oFA As New o77FaseAudiencia
     Dim oAudit As New CRAudit80.CRTrilhaAuditoria

@@ -18,7 +18,7 @@ Partial Friend Class f77CadFaseBloqueioBanco
     Private sData As String = ""
     Private mTipoCnjTst As Short
 
-    Public Event Selecao(ByVal MotAudiencia As o77FaseBloqueioBanco)
+    Public Event Selecao(ByVal BloqueioBanco As o77FaseBloqueioBanco)
 
     Public WriteOnly Property TipoCnjTst() As Short
         Set(ByVal Value As Short)

@@ -8,7 +8,7 @@ Imports CRAudit80
 Friend Class f77CadFaseBloqueioBens
 	Inherits VBLibrary.VB6Form
 	
-    Public Event Selecao(ByVal MotAudiencia As o77FaseBloqueioBens)
+    Public Event Selecao(ByVal BloqueioBens As o77FaseBloqueioBens)
 	
 	Private oCadBB As New o77CadFaseBloqueioBens
 	Private oBB As New o77FaseBloqueioBens

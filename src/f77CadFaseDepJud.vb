@@ -1,7 +1,7 @@
 Partial Friend Class f77CadFaseDepJud
     Inherits VBLibrary.VB6Form
 
-    Public Event Selecao(ByVal MotAudiencia As o77FaseDepJud) 'MDCR 38884
+    Public Event Selecao(ByVal Deposito As o77FaseDepJud) 'MDCR 38884
     Private oCadFDJ As New o77CadFaseDepJud
     Private oFDJ As New o77FaseDepJud
 

@@ -19,7 +19,7 @@ Partial Friend Class f77CadHistPedidos
     Private mQtdMeses As Short
     Private dTotal As Double
     Private mTipoCnjTst As Short
-    Public Event Selecao(ByVal MotAudiencia As o77ProcPedido)
+    Public Event Selecao(ByVal Pedido As o77ProcPedido)
     Public cmdPLst As VBLibrary.VB6ControlArray(Of VBLibrary.VB6CommandButton)
 #End Region
 #Region "Propertys"

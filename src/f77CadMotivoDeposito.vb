@@ -3,7 +3,7 @@ Option Explicit On
 Partial Friend Class f77CadMotivoDeposito
 	Inherits VBLibrary.VB6Form
 	
-	Public Event Selecao(ByVal MotAudiencia As o77MotivoDeposito)
+	Public Event Selecao(ByVal MotDeposito As o77MotivoDeposito)
 	
 	Private oCadMD As New o77CadMotivoDeposito
 	Private oMD As New o77MotivoDeposito

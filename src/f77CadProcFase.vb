@@ -6,7 +6,7 @@ Imports CRAudit80
 Imports CRToolBar80
 Partial Friend Class f77CadProcFase
     Inherits VB6Form
-    Public Event Selecao(ByVal MotAudiencia As o77ProcFase)
+    Public Event Selecao(ByVal Fase As o77ProcFase)
     Dim WithEvents fCadTF As f77CadTipoFase
     Dim oCadPF As New o77CadProcFase
     Dim oPF As New o77ProcFase

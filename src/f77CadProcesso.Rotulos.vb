@@ -38,6 +38,6 @@ Partial Friend Class f77CadProcesso
   ''' Handlers built from this delegate must take exactly one o77Processo argument, so changing its
   ''' type breaks every handler created from it.
   ''' </summary>
-  Public Delegate Sub SelecaoEventHandler(ByVal MotAudiencia As o77Processo)
+  Public Delegate Sub SelecaoEventHandler(ByVal Processo As o77Processo)
 
 End Class

@@ -10,7 +10,7 @@ Friend Class f77CadReclamante
     Inherits VB6Form
 
 
-    Public Event Selecao(ByVal MotAudiencia As o77Reclamante)
+    Public Event Selecao(ByVal Reclamante As o77Reclamante)
     Private oCadREC As New o77CadReclamante
     Private oREC As New o77Reclamante
     Private oAudit As New CRAudit80.CRTrilhaAuditoria
