@@ -1,7 +1,7 @@
 Partial Friend Class f77CadFaseDepJud
     Inherits VBLibrary.VB6Form
 
-    Public Event Selecao(ByVal Deposito As o77FaseDepJud) 'MDCR 38884
+    Public Event Selecao(ByVal Deposito As o77FaseDepJud)
     Private oCadFDJ As New o77CadFaseDepJud
     Private oFDJ As New o77FaseDepJud
 
@@ -405,7 +405,6 @@ L1:
 
         On Error Resume Next
 
-        'MDCR 39362
         If (HSIS.CustomID = "DMS0000" Or HSIS.CustomID = "CST0226") Then
             ' On Error Resume Next covers this step, so if the total cannot be computed or saved,
             ' the case screen keeps its previous value and nothing is reported. The field is
@@ -519,7 +518,6 @@ L1:
 
     Private Function fAtualizaDepRecursais(ByVal pNroProcesso As String) As Double
 
-        'MDCR 39362
         Dim sSQL As String
 
         ' Only rows with Pago = 1 are summed, and only by case number, so the total covers debits
