@@ -58,7 +58,7 @@ Partial Friend Class f77CadProcesso
         Dim i As Short
         Dim iPosic As Short
         sNome = ""
-        MousePointer = 11
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         ' fLoading stays True until Sair. It is cleared on both the normal path and the error
         ' path.
         fLoading = True
@@ -175,7 +175,7 @@ Sair:
         fLoading = False
         oCadReclamante = Nothing
         oReclamante = Nothing
-        MousePointer = 0
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Erro_:
         J_sExibeMsg(Err, "Carga da Tela")
@@ -195,7 +195,7 @@ Erro_:
         Dim iPosic As Short
         Dim i As Short
         sNome = ""
-        MousePointer = 11
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         fLoading = True
         With oCadReclamante
             .BDClasse = CR77LibLogin.HSIS.BDClasse
@@ -280,7 +280,7 @@ Erro_:
 Sair:
         fLoading = False
         oCadReclamante = Nothing
-        MousePointer = 0
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Erro_:
         J_sExibeMsg(Err, "Carga da Tela (Filtros)")
@@ -298,7 +298,7 @@ Erro_:
         Dim iPosic As Short
         Dim i As Short
         sNome = ""
-        MousePointer = 11
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         fLoading = True
         With oCadReclamante
             .BDClasse = CR77LibLogin.HSIS.BDClasse
@@ -381,7 +381,7 @@ Erro_:
 Sair:
         fLoading = False
         oCadReclamante = Nothing
-        MousePointer = 0
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Erro_:
         J_sExibeMsg(Err, "Carga da Tela")
@@ -402,7 +402,7 @@ Erro_:
         Dim sSql As String
         Dim vRetValor As Double
         sSql = ""
-        MousePointer = 11
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         fLoading = True
         ' The number cannot be edited once a process is loaded.
         txNumero.Enabled = False
@@ -614,7 +614,7 @@ Erro_:
 ' Reached on both success and error, so fLoading and the mouse pointer are always restored.
 Sair:
         fLoading = False
-        MousePointer = 0
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         If Not oDados Is Nothing Then
             If oDados.State = ADODB.ObjectStateEnum.adStateOpen Then oDados.Close()
             oDados = Nothing
