@@ -301,7 +301,8 @@ L_sCarregaObjeto:
     Private Sub sCarregaGrade()
         On Error GoTo L_sCarregaGrade
         Dim z As Short
-        Dim oAnterior As o77FaseBloqueioBens = oBB
+        ' A local oBB hides the form field, so the list leaves the field as it was.
+        Dim oBB As o77FaseBloqueioBens
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         fLoading = True
         With grGrid
@@ -348,7 +349,6 @@ L_sCarregaObjeto:
                 ' Keeps the window responsive while a long list loads.
                 VBLibrary.VB6Methods.DoEvents6()
             Next oBB
-            oBB = oAnterior
         End With
 		
 		' The tab control starts disabled, and only a non-empty list or INCLUI enables it.
