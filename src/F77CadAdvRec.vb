@@ -370,7 +370,7 @@ L1:
     End Sub
 
     Private Sub cmdAdvDef_Click() Handles cmdAdvDef.Click
-        If Not IsNothing(fCadAdv) Then Unload6(fCadAdv)
+        Unload6(fCadAdv)
         fCadAdv = New f77CadAdvogado
         fAdvRec = True
         fCadAdv.Exibe(True, 0, 2)

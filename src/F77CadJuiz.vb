@@ -36,7 +36,7 @@ Friend Class f77CadJuiz
 
     Private Sub cmdLetVara_Click() Handles cmdLetVara.Click
         ' Each click replaces fCadVara with a fresh screen, and WithEvents rebinds Selecao to it.
-        If Not IsNothing(fCadVara) Then Unload6(fCadVara)
+        Unload6(fCadVara)
         fCadVara = New f77CadVara
         fCadVara.Exibe(True, 0)
     End Sub

@@ -475,7 +475,7 @@ Trata_Erro:
 
     Private Sub cmdAdvDef_Click() Handles cmdAdvDef.Click
 
-        If Not IsNothing(fCadAdv) Then VBLibrary.VB6Methods.Unload6(fCadAdv)
+        VBLibrary.VB6Methods.Unload6(fCadAdv)
         fCadAdv = New f77CadAdvogado
 
         fAdvDef = False

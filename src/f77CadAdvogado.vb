@@ -32,7 +32,7 @@ Friend Class f77CadAdvogado
     Private iDefende As Short
 
     Private Sub cmdBuscaEscritorio_Click() Handles cmdBuscaEscritorio.Click
-        If Not IsNothing(fCadEA) Then VB6Methods.Unload6(fCadEA)
+        VB6Methods.Unload6(fCadEA)
         fCadEA = New PrcJud.f77CadEscritAdvocacia
         fCadEA.Exibe(True, 0)
     End Sub

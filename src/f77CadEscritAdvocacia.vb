@@ -97,7 +97,7 @@ Friend Class f77CadEscritAdvocacia
     Private Sub cmdEndereco_Click() Handles cmdEndereco.Click
         ' Each click makes a new address form, and WithEvents moves fCadCE_Selecao to that new
         ' instance.
-        If Not IsNothing(fCadCE) Then VBLibrary.VB6Methods.Unload6(fCadCE)
+        VBLibrary.VB6Methods.Unload6(fCadCE)
         fCadCE = New f77CadEndereco
         fCadCE.Exibe(True, 0)
     End Sub

@@ -86,7 +86,7 @@ Friend Class f77CadFaseAudiencia
 
     Private Sub cmdMotAud_Click() Handles cmdMotAud.Click
         ' A new instance each time rebinds Selecao through WithEvents to fCadMA_Selecao.
-        If Not IsNothing(fCadMA) Then Unload6(fCadMA)
+        Unload6(fCadMA)
         fCadMA = New f77CadMotivoAudiencia
         fCadMA.Exibe(True, 0)
     End Sub

@@ -215,7 +215,7 @@ L1:
     Private Sub cmdMotAud_Click() Handles cmdMotAud.Click
         ' Each click opens a new picker. Because the field is WithEvents, its Selecao event is
         ' handled by fCadMDJ_Selecao.
-        If Not IsNothing(fCadMDJ) Then VBLibrary.VB6Methods.Unload6(fCadMDJ)
+        VBLibrary.VB6Methods.Unload6(fCadMDJ)
         fCadMDJ = New f77CadMotivoDeposito
         fCadMDJ.Exibe(True, 0)
     End Sub

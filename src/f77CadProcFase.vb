@@ -181,7 +181,7 @@ Partial Friend Class f77CadProcFase
         Me.cmdDocumentos.Enabled = False
     End Sub
     Private Sub cmdPLst_Click() Handles cmdPlst.Click
-        If Not IsNothing(fCadTF) Then VB6Methods.Unload6(fCadTF)
+        VB6Methods.Unload6(fCadTF)
         fCadTF = New f77CadTipoFase
         Call fCadTF.Exibe(True, Val(txTipoFase.Text))
     End Sub

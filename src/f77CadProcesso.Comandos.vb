@@ -307,7 +307,7 @@ Partial Friend Class f77CadProcesso
     Private Sub cmdOutorgante_Click() Handles cmdOutorgante.Click
         ' Assigning to the WithEvents field, not a local, wires this new instance to the Selecao
         ' handler. A local variable would show the screen but no selection would come back.
-        If Not IsNothing(fCadOutorgante) Then VB6Methods.Unload6(fCadOutorgante)
+        VB6Methods.Unload6(fCadOutorgante)
         fCadOutorgante = New f77CadOutorgante()
         fCadOutorgante.Exibe(True, 0)
     End Sub
@@ -449,7 +449,7 @@ Partial Friend Class f77CadProcesso
     End Sub
 
     Private Sub cmdPreposto_Click() Handles cmdPreposto.Click
-        If Not IsNothing(fCadPreposto) Then VB6Methods.Unload6(fCadPreposto)
+        VB6Methods.Unload6(fCadPreposto)
         fCadPreposto = New f77CadPreposto()
         fCadPreposto.Exibe(True, 0)
     End Sub
@@ -461,7 +461,7 @@ Partial Friend Class f77CadProcesso
     End Sub
 
     Private Sub cmdVara_Click() Handles cmdVara.Click
-        If Not IsNothing(fCadVara) Then VB6Methods.Unload6(fCadVara)
+        VB6Methods.Unload6(fCadVara)
         fCadVara = New f77CadVara
         fCadVara.Exibe(True, 0)
     End Sub
@@ -547,7 +547,7 @@ Partial Friend Class f77CadProcesso
     End Sub
 
     Private Sub cmdJuiz_Click() Handles cmdJuiz.Click
-        If Not IsNothing(fCadJuiz) Then VB6Methods.Unload6(fCadJuiz)
+        VB6Methods.Unload6(fCadJuiz)
         fCadJuiz = New f77CadJuiz
         ' Set before Exibe so the flag is already in place when the Selecao event arrives.
         fJuizRec = True
