@@ -534,11 +534,12 @@ Erro_Ocorrido:
                 ' example, "10" sorts before "9".
                 sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} >= '" & sLotac & "'"
 
-                If sLotacFinal = "" Then
-                    sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotac & "'"
-                Else
-                    sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFinal & "'"
+                ' Without a final department the range ends at the initial one, for this print only.
+                Dim sLotacFim As String = sLotacFinal
+                If sLotacFim = "" Then
+                    sLotacFim = sLotac
                 End If
+                sSelFormula = sSelFormula & " AND {CPJ_PROCESSO_RECTE.CodLotacao} <= '" & sLotacFim & "'"
             End If
 
             'Trata período 
