@@ -262,7 +262,7 @@ Partial Friend Class f77CadProcFase
                     Exit Sub
                 End If
                 If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") <> vbYes Then
-                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CRTBSalvar)
+                    CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CRTBCANCELA)
                 Else
                     With Me.oPF
                         ' Exclusion is keyed by process number, phase date and phase type. The
@@ -558,9 +558,9 @@ Partial Friend Class f77CadProcFase
         End With
     End Sub
     Private Sub SSTab1_Click(ByRef PreviousTab As Short) Handles SSTab1.Click
-        ' Leaving the edit tab triggers Salvar and turns off Inclui Próximo.
+        ' Leaving the edit tab triggers Cancelar and turns off Inclui Próximo.
         If PreviousTab = 1 Then
-            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CRTBSalvar)
+            CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.CRTBCANCELA)
             Me.cmdIncluProximo.Enabled = False
         End If
     End Sub

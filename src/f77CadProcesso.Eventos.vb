@@ -130,14 +130,14 @@ Partial Class f77CadProcesso
                     oAudit.CR_Registra("Cad. Processos/Exclui/Número: " & txNumero.Text)
 
                 Else
-                    CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.crCRTBAR1Salvar)
-                    ' Both answers trigger the Save button once. The jump keeps the declined path
+                    CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.CRTBCANCELA)
+                    ' Both answers trigger the Cancel button once. The jump keeps the declined path
                     ' from reaching the second click after End If.
                     GoTo Padrao
                 End If
                 '-----------------------------------------------------------------
 
-                CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.crCRTBAR1Salvar)
+                CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.CRTBCANCELA)
 
             ' Each failing check focuses its field and leaves before oProc is touched, so the
             ' object keeps its previous data until every check has passed.
@@ -562,11 +562,11 @@ Private Sub opSituacao_Click(ByRef Index As Short)
 End Sub
 
 ''' <summary>
-''' Leaving the edit tab, which is tab 1, triggers a save.
+''' Leaving the edit tab, which is tab 1, triggers a cancel.
 ''' </summary>
 Private Sub SSTab1_Click(ByRef PreviousTab As Short) Handles SSTab1.Click
     If PreviousTab = 1 Then
-        CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.crCRTBAR1Salvar)
+        CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.CRTBCANCELA)
     End If
 End Sub
 

@@ -39,8 +39,6 @@ Namespace CRToolBar80
         CR_Cancela = 7
         tbRESTAURA = 7
         CRCRBtn_Desfazer = 7
-        CRTBSalvar = 7
-        crCRTBAR1Salvar = 7
     End Enum
 
     Public Enum CRTBARConstants

@@ -102,7 +102,7 @@ Public Class ProcessoTelaTests
         Reclamante(N, "MARIA DA SILVA", "12345678909")
         Cnx.Execute("INSERT INTO CPJ_PROCESSO_FASE (Numero, TipoFase, DataFase) VALUES ('" & N & "', 7, '2024-02-01')")
         Cnx.Execute("INSERT INTO CPJ_FASE_AUDIENCIA (Processo, CodFase, DataFase, DataAudiencia) VALUES ('" & N & "', 7, '2024-02-01', '2024-03-01')")
-        Botao(f, CRToolBar80.crEnumTBBotoes.crCRTBAR1Salvar)
+        Botao(f, CRToolBar80.crEnumTBBotoes.CRTBCANCELA)
         Assert.DoesNotContain(N, Lista(f))
         f.opSitProc(1).Value = True
         Escolhe(f, N)
